@@ -1,0 +1,57 @@
+Partial Class frmApplication
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents lblPipeVelocityUnits As System.Windows.Forms.Label
+    Friend WithEvents lblPipeVelocityMax As System.Windows.Forms.Label
+    Friend WithEvents lblPipeVelocityNom As System.Windows.Forms.Label
+    Friend WithEvents lblPipeVelocityMin As System.Windows.Forms.Label
+    Friend WithEvents sbpHelp As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents sbpWarnings As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents sbpDate As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
+    Friend WithEvents MenuItem21 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem22 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem23 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem24 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem25 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem26 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem28 As System.Windows.Forms.MenuItem
+    Friend WithEvents cboDIN_Number As System.Windows.Forms.ComboBox
+    Friend WithEvents txtOtherInsideDiameter As System.Windows.Forms.TextBox
+    Friend WithEvents txtOtherOutsideDia As System.Windows.Forms.TextBox
+    Friend WithEvents txtOtherWallThickness As System.Windows.Forms.TextBox
+    Friend WithEvents btnSizeMeters As System.Windows.Forms.Button
+    Friend WithEvents btnDatabaseLoad As System.Windows.Forms.Button
+    Friend WithEvents btnDatabaseStore As System.Windows.Forms.Button
+    Friend WithEvents btnSpecifyMeter As System.Windows.Forms.Button
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents oledbConnPipes As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbDaPipes As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbSelectCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand1 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents cboFlowRateTime As System.Windows.Forms.ComboBox
+    Friend WithEvents cboFlowRateUnit As System.Windows.Forms.ComboBox
+    Friend WithEvents OleDbConUnits As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbDaUnits As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents sbStatus As System.Windows.Forms.StatusBar
+    Friend WithEvents OleDbConFluid As System.Data.OleDb.OleDbConnection
+    Friend WithEvents OleDbDaFluids As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbSelectCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbInsertCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbUpdateCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents OleDbDeleteCommand3 As System.Data.OleDb.OleDbCommand
+    Friend WithEvents mnuAddOtherGas As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuAddOtherLiquid As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem13 As System.Windows.Forms.MenuItem
+    Friend WithEvents txtPressureMax As System.Windows.Forms.TextBox
+    Friend WithEvents OleDbDaDefaults As System.Data.OleDb.OleDbDataAdapter
+    Friend WithEvents OleDbConDefaults As System.Data.OleDb.OleDbConnection
+    Friend WithEvents mnuSizeMeters As System.Windows.Forms.MenuItem
+    Friend WithEvents tbAddFluid As System.Windows.Forms.ToolBarButton
+    Friend WithEvents mnuDeleteCustomer As System.Windows.Forms.MenuItem
+End Class
