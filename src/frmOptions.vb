@@ -76,7 +76,7 @@ Partial Public Class frmOptions
 
     Private Sub btnOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOK.Click
 
-        ' ChangeDefaultValues runs only when a format edit has set the flag.
+        ' ChangeDefaultValues runs only when an edit has set the flag.
         If bHasChanges Then ChangeDefaultValues()
 
         ' --- Close form
@@ -88,7 +88,7 @@ Partial Public Class frmOptions
     ''' This fires on every edit, so the format is written to cDefaults at once, before OK is
     ''' pressed.
     ''' </summary>
-    Private Sub cboDigitsFormat_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboDigitsFormat.TextChanged
+    Private Sub cboDigitsFormat_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboDigitsFormat.TextChanged, cboDigitsFormat.SelectedIndexChanged
         UpdateDefaultText()
     End Sub
 
@@ -114,8 +114,6 @@ Partial Public Class frmOptions
                 Case "Percentage" : cDefaults.PercentageDisplayDigitsFormat = cboDigitsFormat.Text.ToString
             End Select
 
-            ' This is the only place the flag is set. Unit and condition edits alone leave it
-            ' False.
             bHasChanges = True
         End If
 
@@ -131,6 +129,155 @@ Partial Public Class frmOptions
         (eventArgs.KeyChar.ToString <> vbBack) Then
             eventArgs.Handled = True
         End If
+    End Sub
+
+    ' --- Applies the form's values to cDefaults and stores them in the defaults table
+    Private Sub ChangeDefaultValues()
+        Dim dsDefaults As New DataSet
+        Dim drDefaults As DataRow
+
+        UpdateDefaults()
+        Try
+            OleDbDaDefaults.SelectCommand.CommandText = "SELECT defaults.* FROM defaults"
+            If OleDbConDefaults.State = ConnectionState.Closed Then OleDbConDefaults.Open()
+            OleDbDaDefaults.Fill(dsDefaults)
+            drDefaults = dsDefaults.Tables(0).Rows(0)
+            drDefaults("OutputDensity") = cDefaults.OutputDensity
+            drDefaults("OutputViscosity") = cDefaults.OutputViscosity
+            drDefaults("OutputVelocityLength") = cDefaults.OutputVelocityLength
+            drDefaults("OutputVelocityTime") = cDefaults.OutputVelocityTime
+            drDefaults("OutputPressureDrop") = cDefaults.OutputPressureDrop
+            drDefaults("DisplayedDigitsType") = cDefaults.DisplayDigitsType
+            drDefaults("FlowRateDisplayDigitsFormat") = cDefaults.FlowRateDisplayDigitsFormat
+            drDefaults("LengthDisplayDigitsFormat") = cDefaults.LengthDisplayDigitsFormat
+            drDefaults("MassDisplayDigitsFormat") = cDefaults.MassDisplayDigitsFormat
+            drDefaults("PressureDisplayDigitsFormat") = cDefaults.PressureDisplayDigitsFormat
+            drDefaults("TemperatureDisplayDigitsFormat") = cDefaults.TemperatureDisplayDigitsFormat
+            drDefaults("VolumeDisplayDigitsFormat") = cDefaults.VolumeDisplayDigitsFormat
+            drDefaults("AreaDisplayDigitsFormat") = cDefaults.AreaDisplayDigitsFormat
+            drDefaults("DensityDisplayDigitsFormat") = cDefaults.DensityDisplayDigitsFormat
+            drDefaults("VelocityDisplayDigitsFormat") = cDefaults.VelocityDisplayDigitsFormat
+            drDefaults("ViscosityDisplayDigitsFormat") = cDefaults.ViscosityDisplayDigitsFormat
+            drDefaults("UnitlessDisplayDigitsFormat") = cDefaults.UnitlessDisplayDigitsFormat
+            drDefaults("PercentageDisplayDigitsFormat") = cDefaults.PercentageDisplayDigitsFormat
+            drDefaults("StandConTempValue") = cDefaults.StandardCondTemperatureValue
+            drDefaults("StandConTempUnit") = cDefaults.StandardCondTemperatureUnit
+            drDefaults("StandConPressValue") = cDefaults.StandardCondPressureValue
+            drDefaults("StandConPressUnit") = cDefaults.StandardCondPressureUnit
+            drDefaults("NormConTempValue") = cDefaults.NormalCondTemperatureValue
+            drDefaults("NormConTempUnit") = cDefaults.NormalCondTemperatureUnit
+            drDefaults("NormConPressValue") = cDefaults.NormalCondPressureValue
+            drDefaults("NormConPressUnit") = cDefaults.NormalCondPressureUnit
+            drDefaults("BaroPressValue") = cDefaults.BarometricPressureValue
+            drDefaults("BaroPressUnit") = cDefaults.BarometricPressureUnit
+            OleDbDaDefaults.Update(dsDefaults)
+            bHasChanges = False
+        Catch
+            MsgBox("Error storing defaults", MsgBoxStyle.Critical, "Default Storage Error")
+        End Try
+        dsDefaults.Dispose()
+        OleDbConDefaults.Close()
+    End Sub
+
+    Private Sub frmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        FillUnitCombo(cboDensity, "Density", cDefaults.OutputDensity)
+        FillUnitCombo(cboViscosity, "Viscosity", cDefaults.OutputViscosity)
+        FillUnitCombo(cboPressureDrop, "Pressure", cDefaults.OutputPressureDrop)
+        FillUnitCombo(cboVelocityLength, "Length", cDefaults.OutputVelocityLength)
+        FillUnitCombo(cboVelocityTime, "TimeBase", cDefaults.OutputVelocityTime)
+        FillUnitCombo(cboStandardTemperature, "Temperature", cDefaults.StandardCondTemperatureUnit)
+        FillUnitCombo(cboStandardPressure, "Pressure", cDefaults.StandardCondPressureUnit)
+        FillUnitCombo(cboNormalTemperature, "Temperature", cDefaults.NormalCondTemperatureUnit)
+        FillUnitCombo(cboNormalPressure, "Pressure", cDefaults.NormalCondPressureUnit)
+        FillUnitCombo(cboAveragePressure, "Pressure", cDefaults.BarometricPressureUnit)
+        txtStandardTemperature.Text = CStr(cDefaults.StandardCondTemperatureValue)
+        txtStandardPressure.Text = CStr(cDefaults.StandardCondPressureValue)
+        txtNormalTemperature.Text = CStr(cDefaults.NormalCondTemperatureValue)
+        txtNormalPressure.Text = CStr(cDefaults.NormalCondPressureValue)
+        txtAveragePressure.Text = CStr(cDefaults.BarometricPressureValue)
+
+        cboDigitsType.Items.Clear()
+        cboDigitsType.Items.AddRange(New Object() {"Flow Rate", "Length", "Mass", "Pressure", "Temperature", "Volume", _
+            "Area", "Density", "Velocity", "Viscosity", "Unitless", "Percentage"})
+        cboDigitsType.Text = cDefaults.DisplayDigitsType
+
+        ' Showing the stored values raised the change events: nothing is pending yet.
+        bHasChanges = False
+    End Sub
+
+    ' --- Lists one unit table of dsgDataSetUnits in keyorder, as SetupProcessUnits does, and shows sUnit
+    Private Sub FillUnitCombo(ByVal cboUnit As System.Windows.Forms.ComboBox, ByVal sTable As String, ByVal sUnit As String)
+        Dim myView As New DataView(dsgDataSetUnits.Tables(sTable))
+        Dim i As Integer
+
+        myView.Sort = "keyorder ASC"
+        cboUnit.Items.Clear()
+        For i = 0 To myView.Count - 1
+            cboUnit.Items.Add(myView.Item(i).Item("abbrv"))
+        Next
+        cboUnit.Text = sUnit
+        myView.Dispose()
+    End Sub
+
+    Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
+        ChangeDefaultValues()
+        ' The defaults are stored now, so the caller refreshes its units even if Cancel follows.
+        btnOK.DialogResult = System.Windows.Forms.DialogResult.OK
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        ' Typed digit formats are already in cDefaults: the stored row puts them back.
+        If bHasChanges Then cDefaults.InitializeDefaults(OleDbConDefaults, OleDbDaDefaults)
+        Me.Close()
+    End Sub
+
+    Private Sub btnStandardDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStandardDefault.Click
+        txtStandardTemperature.Text = "60"
+        cboStandardTemperature.Text = "deg F"
+        txtStandardPressure.Text = "14.696"
+        cboStandardPressure.Text = "psi"
+    End Sub
+
+    Private Sub btnNormalDefaults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNormalDefaults.Click
+        txtNormalTemperature.Text = "0"
+        cboNormalTemperature.Text = "deg C"
+        txtNormalPressure.Text = "1"
+        cboNormalPressure.Text = "atm(std)"
+    End Sub
+
+    Private Sub btnAvgPressureDefaults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAvgPressureDefaults.Click
+        txtAveragePressure.Text = "1"
+        cboAveragePressure.Text = "atm(std)"
+    End Sub
+
+    ' --- Shows the format stored for the chosen type (FlowRateDisplayDigitsFormat for "Flow Rate", ...)
+    Private Sub cboDigitsType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboDigitsType.SelectedIndexChanged
+        cboDigitsFormat.Text = CStr(CallByName(cDefaults, Replace(cboDigitsType.Text, " ", "") & "DisplayDigitsFormat", CallType.Get))
+        bHasChanges = True
+    End Sub
+
+    Private Sub Options_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboDensity.SelectedIndexChanged, _
+            cboViscosity.SelectedIndexChanged, cboPressureDrop.SelectedIndexChanged, cboVelocityLength.SelectedIndexChanged, _
+            cboVelocityTime.SelectedIndexChanged, cboStandardTemperature.SelectedIndexChanged, cboStandardPressure.SelectedIndexChanged, _
+            cboNormalTemperature.SelectedIndexChanged, cboNormalPressure.SelectedIndexChanged, cboAveragePressure.SelectedIndexChanged, _
+            txtStandardTemperature.TextChanged, txtStandardPressure.TextChanged, txtNormalTemperature.TextChanged, _
+            txtNormalPressure.TextChanged, txtAveragePressure.TextChanged
+        bHasChanges = True
+    End Sub
+
+    Private Sub Conditions_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtStandardTemperature.Validating, _
+            txtStandardPressure.Validating, txtNormalTemperature.Validating, txtNormalPressure.Validating, txtAveragePressure.Validating
+        Dim txtValue As System.Windows.Forms.TextBox = CType(sender, System.Windows.Forms.TextBox)
+        Dim dNum As Double
+        Try
+            dNum = CDbl(txtValue.Text)
+            e.Cancel = False
+            txtValue.BackColor = System.Drawing.Color.White
+        Catch ex As Exception
+            MsgBox("Reference Condition Value Error", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, "Value Error")
+            e.Cancel = True
+            txtValue.BackColor = System.Drawing.Color.Yellow
+        End Try
     End Sub
 
 End Class
