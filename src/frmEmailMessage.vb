@@ -39,8 +39,8 @@ Partial Public Class frmEmailMessage
                     If Trim(cApplication.ApplicationName.ToString) = "" Then MsgBox("The quotation cannot be sent without giving the application a title.", MsgBoxStyle.Critical, "Application Name Error")
 
                 Else
-                    ' Only this path gives the caller an OK result.
-                    Me.DialogResult = DialogResult.OK
+                    ' Only this path gives the callers, which test btnSend.DialogResult, an OK result.
+                    btnSend.DialogResult = DialogResult.OK
                     Close()
                 End If
             End If
