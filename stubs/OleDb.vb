@@ -174,30 +174,16 @@ Namespace Global.System.Data.OleDb
             End Using
         End Function
 
-        ' The SQLite command for this statement: the first parameters, one for each "?" outside
-        ' quotes and brackets, go in by position.
+        ' The SQLite command for this statement, with the parameters in their order for its "?"
+        ' markers (Mono.Data.Sqlite leaves out those beyond the markers).
         Private Function ToSqlite() As SqliteCommand
             If Connection Is Nothing OrElse Connection.Sqlite Is Nothing Then
                 Throw New InvalidOperationException("The command's connection is not open.")
             End If
             Dim sSql As String = Regex.Replace(sCommandText, "(?<![\[\w])Index(?![\]\w])", "[Index]", RegexOptions.IgnoreCase)
-            Dim nMarkers As Integer = 0
-            Dim cClose As Char = Nothing
-            For Each c As Char In sSql
-                If cClose <> Nothing Then
-                    If c = cClose Then cClose = Nothing
-                ElseIf c = "'"c OrElse c = """"c Then
-                    cClose = c
-                ElseIf c = "["c Then
-                    cClose = "]"c
-                ElseIf c = "?"c Then
-                    nMarkers += 1
-                End If
-            Next
             Dim cmd As New SqliteCommand(sSql, Connection.Sqlite)
-            For i As Integer = 0 To Math.Min(nMarkers, colParameters.Count) - 1
-                Dim value As Object = colParameters(i).Value
-                cmd.Parameters.Add(New SqliteParameter With {.Value = If(value, DBNull.Value)})
+            For Each parameter As OleDbParameter In colParameters
+                cmd.Parameters.Add(New SqliteParameter With {.Value = If(parameter.Value, DBNull.Value)})
             Next
             Return cmd
         End Function

@@ -22,7 +22,7 @@ INSERT INTO pressure VALUES (1, 'psi', 6894.757293, 0.0), (2, 'bar', 100000.0, 0
 CREATE TABLE density (keyorder INTEGER, abbrv TEXT COLLATE NOCASE PRIMARY KEY, factor DOUBLE, offset DOUBLE);
 INSERT INTO density VALUES (1, 'lb/ft^3', 16.01846337, 0.0), (2, 'kg/m^3', 1.0, 0.0), (3, 'g/cm^3', 1000.0, 0.0);
 CREATE TABLE viscosity (keyorder INTEGER, abbrv TEXT COLLATE NOCASE PRIMARY KEY, factor DOUBLE, offset DOUBLE);
-INSERT INTO viscosity VALUES (1, 'cP', 1.0, 0.0), (2, 'P', 100.0, 0.0), (3, 'Pa*s', 1000.0, 0.0), (4, 'lb/ft-sec', 1488.16394, 0.0);
+INSERT INTO viscosity VALUES (1, 'cP', 1.0, 0.0), (2, 'P', 100.0, 0.0), (3, 'Pa*s', 1000.0, 0.0);
 CREATE TABLE length (keyorder INTEGER, abbrv TEXT COLLATE NOCASE PRIMARY KEY, factor DOUBLE, offset DOUBLE);
 INSERT INTO length VALUES (1, 'in', 1.0, 0.0), (2, 'ft', 12.0, 0.0), (3, 'mm', 0.0393700787, 0.0),
   (4, 'cm', 0.393700787, 0.0), (5, 'm', 39.3700787, 0.0), (6, 'km', 39370.0787, 0.0);
