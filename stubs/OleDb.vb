@@ -15,7 +15,9 @@ Namespace Global.System.Data.OleDb
         SmallInt = 2
         [Integer] = 3
         [Double] = 5
+        [Date] = 7
         [Boolean] = 11
+        DBDate = 133
         VarWChar = 202
     End Enum
 
