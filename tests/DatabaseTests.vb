@@ -41,7 +41,7 @@ Public Class DatabaseTests
     End Function
 
     ' What the main window does at start: the unit tables and the defaults.
-    Private Shared Function LoadReferenceData() As Object
+    Friend Shared Function LoadReferenceData() As Object
         Dim cn As Object = Connect("DCsizing")
         dsgDataSetUnits = New DataSet
         For Each sTable As String In New String() {"Density", "Viscosity", "Length", "TimeBase", "Temperature", "Pressure", "Flow", "mass"}
@@ -62,7 +62,7 @@ Public Class DatabaseTests
     End Sub
 
     ' Water at 60 to 80 deg F in a 2-inch schedule 40 ANSI pipe.
-    Private Shared Sub NewWaterApplication()
+    Friend Shared Sub NewWaterApplication()
         cApplication = New clsApplicationInfo
         cApplication.ApplicationName = "Cooling water"
         cApplication.ApplicationFluidType = "Water"

@@ -1,9 +1,0 @@
-Imports Xunit
-Imports VortexSizer
-
-Public Class ConversionTests
-    <Fact>
-    Public Sub Placeholder()
-        Assert.True(True)
-    End Sub
-End Class
