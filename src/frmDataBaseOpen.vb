@@ -27,9 +27,19 @@ Partial Public Class frmDataBaseOpen
         ' CurrentRowIndex as a position in the table sorted by Index.
         Dim dtTable As DataTable = DataGrid1.DataSource
         Dim oAdapter As OleDbDataAdapter = TableAdapter(dtTable)
+        ' The grid lays out its rows when it is bound (Mono's DataGrid does not follow the rows
+        ' that Fill adds), so it is bound again to the filled table.
+        DataGrid1.DataSource = Nothing
         GetSpecifiedTableData(oAdapter.SelectCommand.Connection, oAdapter, dtTable.TableName, "ORDER BY [Index]", dtTable.TableName, dtTable.DataSet)
-        ' An empty grid still reports row 0 as current, so there is nothing to open or delete.
+        DataGrid1.DataSource = dtTable
+        EnableChoice(dtTable)
+    End Sub
+
+    ' An empty grid still reports row 0 as current, so with no rows there is nothing to open or
+    ' delete, and the grid takes no focus.
+    Private Sub EnableChoice(ByVal dtTable As DataTable)
         btnOpen.Enabled = dtTable.Rows.Count > 0
+        DataGrid1.Enabled = btnOpen.Enabled
     End Sub
 
     Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpen.Click
@@ -49,7 +59,7 @@ Partial Public Class frmDataBaseOpen
         oAdapter.DeleteCommand.Connection.Open()
         oAdapter.Update(dtTable)
         oAdapter.DeleteCommand.Connection.Close()
-        btnOpen.Enabled = dtTable.Rows.Count > 0
+        EnableChoice(dtTable)
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
