@@ -9,9 +9,6 @@ Public Class CustomerTests
     ' store applications in the copies' source.
     Private Shared Sub FreshStores()
         ProgramFolder.Prepare()
-        For Each sTable As String In New String() {"Application", "Customer", "Address"}
-            Execute("DELETE FROM " & sTable)
-        Next
         cCustomer = New clsCustomer
     End Sub
 

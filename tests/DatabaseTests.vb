@@ -3,8 +3,8 @@ Imports System.Text.RegularExpressions
 Imports Xunit
 Imports VortexSizer
 
-' The two databases as the program opens them, in Databases\ beside it (each build copies them
-' afresh), through the program's own database code. Its OleDb classes (the stand-in) share their
+' The two databases as the program opens them, fresh copies in Databases\ beside it, through the
+' program's own database code. Its OleDb classes (the stand-in) share their
 ' names with System.Data's, so the tests hold them as Object.
 Public Class DatabaseTests
 
@@ -13,7 +13,8 @@ Public Class DatabaseTests
     End Function
 
     Private Shared Function Connect(ByVal sName As String) As Object
-        Dim sFolder As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)
+        ProgramFolder.Prepare()
+        Dim sFolder As String = System.Windows.Forms.Application.StartupPath
         Assert.True(File.Exists(Path.Combine(sFolder, "Databases", sName & ".mdb")))
         Dim cn As Object = NewOleDb("OleDbConnection")
         cn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sFolder & AppDataPath & sName & ".mdb"
