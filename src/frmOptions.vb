@@ -196,7 +196,6 @@ Partial Public Class frmOptions
         txtNormalPressure.Text = CStr(cDefaults.NormalCondPressureValue)
         txtAveragePressure.Text = CStr(cDefaults.BarometricPressureValue)
 
-        cboDigitsType.Items.Clear()
         cboDigitsType.Items.AddRange(New Object() {"Flow Rate", "Length", "Mass", "Pressure", "Temperature", "Volume", _
             "Area", "Density", "Velocity", "Viscosity", "Unitless", "Percentage"})
         cboDigitsType.Text = cDefaults.DisplayDigitsType

@@ -1,0 +1,98 @@
+Imports System.Windows.Forms
+Imports Xunit
+Imports VortexSizer
+
+Public Class OptionsTests
+
+    ' The state the program starts with (fresh databases, the unit tables, cDefaults from the
+    ' defaults table, an application); then Tools > Options shows the form.
+    Private Shared Function OpenOptions() As frmOptions
+        DatabaseTests.LoadReferenceData()
+        cApplication = New clsApplicationInfo
+        OpenOptions = New frmOptions
+        OpenOptions.Show()
+    End Function
+
+    Private Shared Function StoredDefaults() As clsDefaults
+        Dim f As New frmOptions
+        StoredDefaults = New clsDefaults
+        StoredDefaults.InitializeDefaults(f.OleDbConDefaults, f.OleDbDaDefaults)
+        f.Dispose()
+    End Function
+
+    <Fact>
+    Public Sub OkAppliesAndStoresUnitAndReferenceCondition()
+        Dim f As frmOptions = OpenOptions()
+        f.cboDensity.Text = "kg/m^3"
+        f.txtStandardTemperature.Text = "15"
+        f.cboStandardTemperature.Text = "deg C"
+        f.btnOK.PerformClick()
+
+        Assert.Equal(DialogResult.OK, f.btnOK.DialogResult)
+        Assert.Equal("kg/m^3", cDefaults.OutputDensity)
+        Assert.Equal(15.0, cApplication.cStandardConditions.TemperatureValue)
+        Dim stored As clsDefaults = StoredDefaults()
+        Assert.Equal("kg/m^3", stored.OutputDensity)
+        Assert.Equal(15.0, stored.StandardCondTemperatureValue)
+        Assert.Equal("deg C", stored.StandardCondTemperatureUnit)
+    End Sub
+
+    <Fact>
+    Public Sub CancelPutsBackUnitsAndTypedDigitFormats()
+        Dim f As frmOptions = OpenOptions()
+        Dim sLengthFormat As String = cDefaults.LengthDisplayDigitsFormat
+        f.cboDigitsType.Text = "Length"
+        Assert.Equal(sLengthFormat, f.cboDigitsFormat.Text)
+        f.cboDigitsFormat.Text = "#,##0.0"
+        f.cboViscosity.Text = "P"
+        f.btnCancel.PerformClick()
+
+        Assert.NotEqual(DialogResult.OK, f.btnOK.DialogResult)
+        Assert.Equal(sLengthFormat, cDefaults.LengthDisplayDigitsFormat)
+        Assert.Equal("cP", cDefaults.OutputViscosity)
+        Assert.Equal("cP", StoredDefaults().OutputViscosity)
+    End Sub
+
+    <Fact>
+    Public Sub DefaultsButtonThenApplyStoresWithoutClosing()
+        Dim f As frmOptions = OpenOptions()
+        f.txtNormalPressure.Text = "2"
+        f.TabControl1.SelectedTab = f.tpNormalConditions
+        f.btnNormalDefaults.PerformClick()
+        f.btnApply.PerformClick()
+
+        Assert.True(f.Visible)
+        Assert.Equal(DialogResult.OK, f.btnOK.DialogResult)
+        Assert.Equal(1.0, StoredDefaults().NormalCondPressureValue)
+        Assert.Equal("atm(std)", cApplication.cNormalConditions.PressureUnit)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NonNumericReferenceValueIsRefused()
+        Dim f As frmOptions = OpenOptions()
+        f.txtAveragePressure.Text = "abc"
+        Using New MessageBoxCloser
+            Assert.False(f.ValidateChildren())
+            Assert.Equal(Drawing.Color.Yellow, f.txtAveragePressure.BackColor)
+            f.Close()
+        End Using
+    End Sub
+
+End Class
+
+' Closes the message boxes a job shows, so that the test goes on.
+Public Class MessageBoxCloser
+    Implements IDisposable
+    Private WithEvents tmrClose As New Timer With {.Interval = 100, .Enabled = True}
+
+    Private Sub tmrClose_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrClose.Tick
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If frm.Modal Then frm.DialogResult = DialogResult.OK
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tmrClose.Dispose()
+    End Sub
+End Class
