@@ -44,7 +44,6 @@ Public Class frmPrint
         '
         'frmPrint
         '
-        Me.ShowInTaskbar = False
         Me.Text = "Print"
     End Sub
 
@@ -171,6 +170,12 @@ Public Class frmPrint
         Dim sHeaderLine As String
         Dim iFirstLine As Integer = iNextLine
 
+        ' libgdiplus draws text on a printer's page in points where the page unit is 1/100 inch, so
+        ' under Mono the printed text would come out 100/72 too large and run off the paper. Preview
+        ' pages are drawn right.
+        If Not Type.GetType("Mono.Runtime") Is Nothing AndAlso Not docApplication.PrintController.IsPreview Then
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
         sfTabs.SetTabStops(0, New Single() {80, 95, 95, 95, 95, 95})
         For Each sHeaderLine In sHeaderLines
             e.Graphics.DrawString(sHeaderLine, fntHeader, System.Drawing.Brushes.Black, e.MarginBounds.Left, sngTop)
