@@ -69,7 +69,7 @@ Partial Public Class frmApplication
     Private Sub btnDatabaseStore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDatabaseStore.Click
         StoreToDatabase()
     End Sub
-    Private Sub StoreToDatabase()
+    Friend Sub StoreToDatabase()
         ' This runs before the checks so that cApplication holds the form's current values when
         ' the checks and saves read it.
         CollectApplicationData()

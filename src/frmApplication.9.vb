@@ -570,7 +570,7 @@ Partial Public Class frmApplication
     End Sub
 
 
-    Private Sub LoadApplicationFromDatabase()
+    Friend Sub LoadApplicationFromDatabase()
         Dim frmDataBaseOpen_Renamed As New frmDataBaseOpen
 
         ' The grid lists only the application table of the open dialog's dataset.

@@ -29,7 +29,7 @@ Partial Public Class frmSpecifyMeter
 
     End Sub
 
-    Private Sub btnPrintSizing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrintSizing_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintSizing.Click
         PrintSizingData()
     End Sub
 
@@ -143,7 +143,7 @@ Partial Public Class frmSpecifyMeter
         dsAvailableAccessories.Dispose()
     End Sub
 
-    Private Sub ToolBar1_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs)
+    Private Sub ToolBar1_ButtonClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
 
         ' ***********************************************************************
         '*Added the toolbar button for Help. What happens when button is clicked.
@@ -190,7 +190,7 @@ Partial Public Class frmSpecifyMeter
 
     End Sub
 
-    Private Sub cbDoNotPrintMeter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cbDoNotPrintMeter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDoNotPrintMeter.CheckedChanged
 
     End Sub
 
@@ -352,7 +352,7 @@ Partial Public Class frmSpecifyMeter
             e.Handled = True
         End If
     End Sub
-    Private Sub mnuStoreToDatabase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStoreToDatabase.Click
+    Private Sub mnuStoreToDatabase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStoreToDatabase.Click, btnDatabaseStore.Click
         StoreToDatabase()
     End Sub
 
@@ -395,7 +395,7 @@ Partial Public Class frmSpecifyMeter
 
     End Sub
 
-    Private Sub cboM23ProcessConnection_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboM23ProcessConnection_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboM23ProcessConnection.SelectionChangeCommitted
         ' InStr is 1-based and returns 0 when "Flange" is absent, so entries without it change
         ' nothing.
         Dim iValue As Integer = InStr(CStr(cboM23ProcessConnection.Text.ToString), "Flange")
@@ -494,7 +494,7 @@ Partial Public Class frmSpecifyMeter
 
     End Sub
 
-    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
 
     End Sub
 End Class

@@ -61,11 +61,11 @@ Partial Public Class frmSpecifyMeter
 
 
     End Sub
-    Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
         Dim frmAbout As New frmAbout
         frmAbout.ShowDialog()
     End Sub
-    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 

@@ -242,7 +242,7 @@ Partial Public Class frmSpecifyMeter
 		Call UpdateModelCode()
 	End Sub
 	
-	Private Sub cboM23ProcessConnection_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub cboM23ProcessConnection_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboM23ProcessConnection.SelectedIndexChanged
 		Dim dvView As DataView
 		Dim indexFound As Integer
 		
@@ -263,7 +263,7 @@ Partial Public Class frmSpecifyMeter
 		Call UpdateModelCode()
 	End Sub
 	
-	Private Sub frmSpecifyMeter_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	Private Sub frmSpecifyMeter_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 		dsMeterAccessories.Dispose()
 		dsSelectedAccessories.Dispose()
 		cCurrentlySpecifiedMeter = Nothing
@@ -538,7 +538,7 @@ Partial Public Class frmSpecifyMeter
 		Return rtn
 	End Function
 	
-	Private Sub frmSpecifyMeter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub frmSpecifyMeter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Dim sFileName As String
 		Dim bmp As Bitmap
 		
@@ -611,11 +611,11 @@ Partial Public Class frmSpecifyMeter
 		End Try
 	End Sub
 	
-	Private Sub btnCustomer_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub btnCustomer_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCustomer.Click
 		ShowCustomerInformation(1)
 	End Sub
 	
-	Private Sub btnDatabaseLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub btnDatabaseLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDatabaseLoad.Click
 		Dim iResponse As MsgBoxResult
 		
 		If bApplicationChangesMade Then

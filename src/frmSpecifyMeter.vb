@@ -182,4 +182,231 @@ Partial Public Class frmSpecifyMeter
     ''' </summary>
     Dim fmApplicationForm As frmApplication
 
+    ''' <summary>
+    ''' The main window hands itself on: this window's Options, Store and Load go through it. The
+    ''' feature lists, the accessory catalogue and the Inline sizes are read here, before the
+    ''' caller fills the combos.
+    ''' </summary>
+    Public Sub New(ByVal frmApp As frmApplication)
+        MyBase.New()
+        InitializeComponent()
+        fmApplicationForm = frmApp
+        cCurrentlySpecifiedMeter = New clsSpecifiedMeter
+        dsSelectedAccessories = cCurrentlySpecifiedMeter.SelectedAccessories
+        dgSelectedAccessories.DataSource = dsSelectedAccessories.Tables("Accessories")
+        If colSpecifiedMeters Is Nothing Then
+            colSpecifiedMeters = New Collection
+        End If
+        SetupAccessoriesDataset()
+        GetModelM22Information()
+        GetModelM23Information()
+        GetSpecifiedTableData(OleDbConMeters, OleDbDaInline, "Inline", "", "Inline", dsgDataSetMeters)
+        GetSpecifiedTableData(OleDbConMeters, OleDbDaModelM23Features, "m23_featurelist", "", "M23_featurelist", dsgDataSetMeters)
+    End Sub
+
+    ''' <summary>
+    ''' Shows a meter: every value is read first, because each combo set below raises its
+    ''' SelectedIndexChanged, whose UpdateModelCode copies the half-filled boxes into the meter.
+    ''' </summary>
+    Public Sub UpdateForm(ByRef cMeter As clsSpecifiedMeter)
+        Dim sParent As String = cMeter.ParentNumber
+        Dim sFluid As String = cMeter.ProcessFluid
+        Dim sConnection As String = cMeter.ProcessConnection_Flange
+        Dim sMaterial As String = cMeter.ConnectionMaterial
+        Dim sSizeName As String = cMeter.MeterSizeName
+        Dim sProbeLength As String = cMeter.ProbeLength_MeterSize
+        Dim sMounting As String = cMeter.ElectronicsMounting
+        Dim sDisplay As String = cMeter.DisplayOptions
+        Dim sPower As String = cMeter.InputPower
+        Dim sOutput As String = cMeter.OutputSignal
+        Dim sTemperature As String = cMeter.ProcessTemperature
+        Dim sTransducer As String = cMeter.PressureTransducer
+        Dim sTag As String = cMeter.TagNumber
+        Dim sSerial As String = cMeter.SerialNumber
+        Dim sNotes As String = cMeter.SpecialNotes
+        Dim bPrint As Boolean = cMeter.PrintInfo
+
+        gbModelM22.Visible = (sParent = InlineModel)
+        gbModelM23.Visible = Not gbModelM22.Visible
+        If sParent = InlineModel Then
+            txtM22ParentModelNumber.Text = sParent
+            cboM22ParentModelNumber.Text = CStr(cboM22ParentModelNumber.Items(0))
+            SelectByOrderCode(cboM22ProcessFluid, dsDataSetM22Features.Tables("ProcessFluid"), sFluid)
+            SetupMeterSize(sSizeName)
+            cboM22Material.Text = sMaterial
+            SelectByOrderCode(cboM22Flange, dsDataSetM22Features.Tables("Flange"), sConnection)
+            SelectByOrderCode(cboM22ElectronicsMounting, dsDataSetM22Features.Tables("ElectronicsMounting"), Strings.Left(sMounting, 2))
+            SelectByOrderCode(cboM22DisplayOption, dsDataSetM22Features.Tables("DisplayOption"), sDisplay)
+            SelectByOrderCode(cboM22InputPower, dsDataSetM22Features.Tables("InputPower"), sPower)
+            SelectOutputSignal(cboM22OutputSignal, dsDataSetM22Features.Tables("OutputSignal"), sFluid, sOutput)
+            SelectByOrderCode(cboM22ProcessTemperature, dsDataSetM22Features.Tables("ProcessTemperature"), sTemperature)
+            SelectByOrderCode(cboM22PressureTransducer, dsDataSetM22Features.Tables("PressureTransducer"), sTransducer)
+            txtM22ElectronicsMountingM22.Text = sMounting
+            txtM22TagNumber.Text = sTag
+        Else
+            txtM23ParentModelNumber.Text = sParent
+            cboM23ParentModelNumber.Text = CStr(cboM23ParentModelNumber.Items(1))
+            SelectByOrderCode(cboM23ProcessFluid, dsDataSetM23Features.Tables("ProcessFluid"), sFluid)
+            SelectByOrderCode(cboM23ProbeLength, dsDataSetM23Features.Tables("ProbeLength"), sProbeLength)
+            SelectByOrderCode(cboM23ProcessConnection, dsDataSetM23Features.Tables("ProcessConnection"), sConnection)
+            SelectByOrderCode(cboM23ElectronicsMounting, dsDataSetM23Features.Tables("ElectronicsMounting"), Strings.Left(sMounting, 2))
+            SelectByOrderCode(cboM23DisplayOption, dsDataSetM23Features.Tables("DisplayOption"), sDisplay)
+            SelectByOrderCode(cboM23InputPower, dsDataSetM23Features.Tables("InputPower"), sPower)
+            SelectOutputSignal(cboM23OutputSignal, dsDataSetM23Features.Tables("OutputSignal"), sFluid, sOutput)
+            SelectByOrderCode(cboM23ProcessTemperature, dsDataSetM23Features.Tables("ProcessTemperature"), sTemperature)
+            SelectByOrderCode(cboM23PressureTransducer, dsDataSetM23Features.Tables("PressureTransducer"), sTransducer)
+            txtM23ElectronicsMounting.Text = sMounting
+            txtM23TagNumber.Text = sTag
+        End If
+        txtSerialNumber.Text = sSerial
+        txtSpecialNotes.Text = sNotes
+        cbDoNotPrintMeter.Checked = bPrint
+
+        dsSelectedAccessories = cMeter.SelectedAccessories
+        dsAvailableAccessories = cMeter.AvailableAccessories
+        dgSelectedAccessories.DataSource = dsSelectedAccessories.Tables("Accessories")
+        dgAvailableAccessories.DataSource = dsAvailableAccessories.Tables("Accessories")
+        UpdateModelCode()
+    End Sub
+
+    Private Sub SelectByOrderCode(ByVal cboBox As ComboBox, ByVal dtFeatures As DataTable, ByVal sOrderCode As String)
+        Dim dvView As New DataView(dtFeatures)
+        Dim iFound As Integer
+
+        dvView.Sort = "ordercode ASC"
+        iFound = dvView.Find(sOrderCode)
+        If iFound >= 0 Then
+            cboBox.Text = CStr(dvView(iFound).Item("description"))
+        End If
+        dvView.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' For volume meters the output list holds the two fixed HART and MODBUS entries in place of the
+    ''' table rows (UpdateOutputSignalCombo).
+    ''' </summary>
+    Private Sub SelectOutputSignal(ByVal cboBox As ComboBox, ByVal dtFeatures As DataTable, ByVal sFluid As String, ByVal sOrderCode As String)
+        If sFluid = V_METER And sOrderCode = ONE_OUTPUT Then
+            cboBox.Text = HART_ONLY
+        ElseIf sFluid = V_METER And sOrderCode = NO_ALARM_MODBUS_OUTPUT Then
+            cboBox.Text = MODBUS_ONLY
+        Else
+            SelectByOrderCode(cboBox, dtFeatures, sOrderCode)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Hands the store on to the main window, which saves the application with every specified
+    ''' meter and clears bApplicationChangesMade once the store went through.
+    ''' </summary>
+    Private Sub StoreToDatabase()
+        fmApplicationForm.StoreToDatabase()
+        If Not bApplicationChangesMade Then
+            btnDatabaseStore.Enabled = False
+            ToolBar1.Buttons.Item(6).Enabled = False
+            mnuStoreToDatabase.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Hands the load on to the main window. True when another stored application was opened.
+    ''' </summary>
+    Private Function LoadApplicationFromDatabase() As Boolean
+        Dim sApplicationIndex As String = cApplication.ApplicationIndex
+
+        fmApplicationForm.LoadApplicationFromDatabase()
+        Return cApplication.ApplicationIndex <> sApplicationIndex
+    End Function
+
+    ''' <summary>
+    ''' The meter's warnings: the sizing warnings at its size, then the process connection's.
+    ''' ResizeMeter also refills the sizing grid with that size.
+    ''' </summary>
+    Private Function ValidateAll(ByRef cMeter As clsSpecifiedMeter) As String
+        Dim sWarnings As String = ""
+        Dim cSizedMeter As clsSizedMeters
+
+        If cMeter.ParentNumber = InlineModel Then
+            cSizedMeter = New clsSizedMeters("MODEL_M22")
+            cSizedMeter.cMeterM22.MeterSizeName = cMeter.MeterSizeName
+            cSizedMeter.cMeterM22.MeterInsideDiameter = cMeter.InsideDiameter
+            cSizedMeter.cMeterM22.MeterInsideDiameterUnit = cMeter.InsidiameterUnit
+        Else
+            cSizedMeter = New clsSizedMeters("MODEL_M23")
+            cSizedMeter.cMeterM23.MeterSizeName = cMeter.MeterSizeName
+            cSizedMeter.cMeterM23.MeterInsideDiameter = cMeter.InsideDiameter
+            cSizedMeter.cMeterM23.MeterInsideDiameterUnit = cMeter.InsidiameterUnit
+        End If
+        ResizeMeter(cSizedMeter)
+        With cSizedMeter
+            For Each sWarning As String In New String() {.MinFlowWarning, .MaxFlowWarning, .PressureDropWarning, .MinReyWarning, .MaxReyWarning, .MinVelocityWarning, .NomVelocityWarning, .MaxVelocityWarning}
+                If sWarning <> "" Then
+                    sWarnings = sWarnings & sWarning & vbCrLf
+                End If
+            Next
+        End With
+        TestProcessConnection(cMeter, sWarnings)
+        Return sWarnings
+    End Function
+
+    ''' <summary>
+    ''' Adds a warning when the application's maximum pressure is above the rating of the meter's
+    ''' flange or flanged connection at ambient temperature: ASME B16.5 Group 2.2 (316 stainless)
+    ''' at -29 to 38 deg C for the classes, EN 1092-1 (the PN in bar) for the DIN flanges.
+    ''' Wafer and NPT connections have no rating here.
+    ''' </summary>
+    Private Sub TestProcessConnection(ByRef cMeter As clsSpecifiedMeter, ByRef sWarning As String)
+        Dim sRating As String
+        Dim dblRatingPsi As Double
+
+        Select Case cMeter.ProcessConnection_Flange
+            Case ANSI_150, C150, P150, P150R
+                sRating = "150#"
+                dblRatingPsi = 275
+            Case ANSI_300, C300, P300, P300R
+                sRating = "300#"
+                dblRatingPsi = 720
+            Case ANSI_600, C600, P600, P600R
+                sRating = "600#"
+                dblRatingPsi = 1440
+            Case DN_PN16, C16, P16, P16R
+                sRating = "PN 16"
+                dblRatingPsi = 16 * 14.5038
+            Case DN_PN40, C40, P40, P40R
+                sRating = "PN 40"
+                dblRatingPsi = 40 * 14.5038
+            Case DN_PN64, C64, P64, P64R
+                sRating = "PN 64"
+                dblRatingPsi = 64 * 14.5038
+            Case Else
+                Exit Sub
+        End Select
+        If ConvertPressureTo("psi-G", cApplication.cProcessCondMax) > dblRatingPsi Then
+            sWarning = sWarning & "Maximum pressure is above the " & sRating & " rating of the process connection" & vbCrLf
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' A click is the user's own choice (SelectedIndexChanged also runs while the form is filled):
+    ''' it marks the application changed, and a click on the size lets cboM22Size resize the meter.
+    ''' </summary>
+    Private Sub cboModelCode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboM22DisplayOption.Click, cboM22ElectronicsMounting.Click, cboM22Flange.Click, cboM22InputPower.Click, cboM22Material.Click, cboM22OutputSignal.Click, cboM22ParentModelNumber.Click, cboM22PressureTransducer.Click, cboM22ProcessFluid.Click, cboM22ProcessTemperature.Click, cboM22Size.Click, cboM23DisplayOption.Click, cboM23ElectronicsMounting.Click, cboM23InputPower.Click, cboM23OutputSignal.Click, cboM23ParentModelNumber.Click, cboM23PressureTransducer.Click, cboM23ProbeLength.Click, cboM23ProcessFluid.Click, cboM23ProcessTemperature.Click
+        If sender Is cboM22Size Then
+            bUserClick = True
+        End If
+        MarkApplicationChanged()
+    End Sub
+
+    Private Sub txtTagNumber_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtM22TagNumber.TextChanged, txtM23TagNumber.TextChanged
+        cCurrentlySpecifiedMeter.TagNumber = CType(sender, TextBox).Text
+        MarkApplicationChanged()
+    End Sub
+
+    Private Sub MarkApplicationChanged()
+        bApplicationChangesMade = True
+        btnDatabaseStore.Enabled = True
+        ToolBar1.Buttons.Item(6).Enabled = True
+        mnuStoreToDatabase.Enabled = True
+    End Sub
+
 End Class
