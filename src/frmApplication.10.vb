@@ -264,7 +264,7 @@ Partial Public Class frmApplication
         btnAddEditFluid.Text = "Application"
         ' The icon is loaded from the startup folder. A missing file throws here, and the caller's
         ' Catch then reports it as a meter input error.
-        btnAddEditFluid.Image = Image.FromFile(Application.StartupPath & "\application.ico")
+        btnAddEditFluid.Image = Image.FromFile(Application.StartupPath & "/application.ico")
         btnAddEditFluid.Enabled = True
         btnCustomer.Visible = False
 

@@ -132,11 +132,11 @@ Partial Public Class frmApplication
         cApplication.cProcessCondMax.PressureGuageAbsolute = cboAbsoluteGuage.Text
     End Sub
 
-    Private Sub cboFluidType_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboFluidType_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFluidType.Click
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub cboFluid_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboFluid_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFluid.Click
         bApplicationChangesMade = True
     End Sub
 
@@ -148,11 +148,11 @@ Partial Public Class frmApplication
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub cboTypeOfPipe_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTypeOfPipe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTypeOfPipe.Click
         bApplicationChangesMade = True
     End Sub
 
-    Private Sub cboPipeSchedule_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeSchedule_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeSchedule.SelectedIndexChanged
 
         'declare the local variables
         Dim dView As New DataView
@@ -188,13 +188,13 @@ Partial Public Class frmApplication
         txtInsideDiameter.Text = CStr(dView.Item(0)("diameter"))
 
     End Sub
-    Private Sub cboPipeSchedule_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeSchedule_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeSchedule.Click
         bApplicationChangesMade = True
     End Sub
-    Private Sub txtInsideDiameter_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtInsideDiameter_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInsideDiameter.TextChanged
         bApplicationChangesMade = True
     End Sub
-    Private Sub cboPipeUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeUnit.Click
         bApplicationChangesMade = True
     End Sub
     Private Sub cboFlowRateUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFlowRateUnit.Click
@@ -203,13 +203,13 @@ Partial Public Class frmApplication
     Private Sub cboFlowRateTime_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFlowRateTime.Click
         bApplicationChangesMade = True
     End Sub
-    Private Sub cboTemperatureUnits_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTemperatureUnits_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTemperatureUnits.Click
         bApplicationChangesMade = True
     End Sub
-    Private Sub cboPressureUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPressureUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPressureUnit.Click
         bApplicationChangesMade = True
     End Sub
-    Private Sub cboAbsoluteGuage_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboAbsoluteGuage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboAbsoluteGuage.Click
         bApplicationChangesMade = True
     End Sub
     Private Sub btnSpecifyMeter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSpecifyMeter.Click
@@ -302,10 +302,10 @@ Partial Public Class frmApplication
 
         End With
     End Sub
-    Private Sub txtFlowRateMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMin.TextChanged
         bApplicationChangesMade = True
     End Sub
-    Private Sub mnuPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrint.Click
         Dim fPrint As New frmPrint
         Dim result As DialogResult
         Dim RFQmessage As Microsoft.VisualBasic.MsgBoxResult
@@ -328,7 +328,7 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub mnuPrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuPrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrintPreview.Click
         Dim fPrint As New frmPrint
         Dim result As DialogResult
         fPrint.PrintPreviewCustomerData(colSpecifiedMeters)
@@ -380,7 +380,7 @@ Partial Public Class frmApplication
         SetupOtherLiquid()
 
     End Sub
-    Private Sub txtApplicationName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtApplicationName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApplicationName.LostFocus
         ' Any failure while assigning the name is ignored, and the previous name stays in
         ' cApplication.
         Try
@@ -434,7 +434,7 @@ Partial Public Class frmApplication
 
         fPrintPref.Dispose()
     End Sub
-    Private Sub frmApplication_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub frmApplication_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
 
 
         Dim answer As Microsoft.VisualBasic.MsgBoxResult
@@ -456,7 +456,7 @@ Partial Public Class frmApplication
         Timer1.Enabled = False
         SetupSpecifyForm()
     End Sub
-    Private Sub frmApplication_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs)
+    Private Sub frmApplication_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested
         Call Help.ShowHelp(Me, helpfile)
     End Sub
     Private Sub mnuSizingHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSizingHelp.Click
@@ -469,7 +469,7 @@ Partial Public Class frmApplication
         PasteText()
     End Sub
 
-    Private Sub cboFluid_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboFluid_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFluid.GotFocus
         ' Toolbar buttons 8 to 10 and the Cut, Copy and Paste menus are disabled while a control
         ' that is not a text box has focus. CutText, CopyText and PasteText act only on a TextBox.
         ToolBar1.Buttons(8).Enabled = False
@@ -507,7 +507,7 @@ Partial Public Class frmApplication
         mnuPaste.Enabled = False
     End Sub
 
-    Private Sub btnAddEditFluid_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnAddEditFluid_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAddEditFluid.GotFocus
         ToolBar1.Buttons(8).Enabled = False
         ToolBar1.Buttons(9).Enabled = False
         ToolBar1.Buttons(10).Enabled = False
@@ -601,10 +601,10 @@ Partial Public Class frmApplication
         CopyText()
     End Sub
 
-    Private Sub mnuDatabaseLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuDatabaseLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDatabaseLoad.Click
         LoadFromDatabase()
     End Sub
-    Private Sub frmApplication_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmApplication_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' This keeps the splash screen above the main form for as long as the splash is visible.
         If fmSplash.Visible Then
             fmSplash.BringToFront()
@@ -628,7 +628,7 @@ Partial Public Class frmApplication
     ''' example, nominal 100 and max 80 gives max 100. A non-numeric nominal also lands in the
     ''' catch, which copies it over.
     ''' </summary>
-    Private Sub txtFlowRateMax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMax.LostFocus
         'test to see if the max flow rate equals or exceeds the nominal flow rate
         Try
             If Not Trim(txtFlowRateMax.Text) = "" Then
@@ -643,14 +643,14 @@ Partial Public Class frmApplication
         End Try
     End Sub
 
-    Private Sub txtTemperatureMax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMax_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMax.LostFocus
         Try
         Catch
             txtTemperatureMax.Text = txtTemperatureNom.Text
         End Try
     End Sub
 
-    Private Sub txtPressureMin_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureMin_LocationChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureMin.LocationChanged
 
     End Sub
 
@@ -680,6 +680,17 @@ Partial Public Class frmApplication
         Catch ex As Exception
             MsgBox("Could not clear the temperature", MsgBoxStyle.Critical, _
             "Temperature Clear Error")
+        End Try
+    End Sub
+
+    Private Sub btnClearPressure_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClearPressure.Click
+        Try
+            txtPressureMin.Clear()
+            txtPressureNom.Clear()
+            txtPressureMax.Clear()
+        Catch ex As Exception
+            MsgBox("Could not clear the pressure", MsgBoxStyle.Critical, _
+            "Pressure Clear Error")
         End Try
     End Sub
 End Class

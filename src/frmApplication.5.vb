@@ -29,7 +29,7 @@ Partial Public Class frmApplication
         End
     End Sub
 
-    Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click
         Dim iResponse As MsgBoxResult
 
         OpenFileDialog1.Filter = "Sizing Files (*.vta)|*.vta"
@@ -67,7 +67,7 @@ Partial Public Class frmApplication
         End If
     End Sub
 
-    Private Sub mnuSaveFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuSaveFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveFile.Click
 
         ' Required fields depend on the fluid. Saturated Pressure steam needs flow and pressure,
         ' Saturated Temperature needs flow and temperature, and everything else needs all nine
@@ -111,7 +111,7 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub ToolBar1_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs)
+    Private Sub ToolBar1_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
         Dim iResponse As MsgBoxResult
         Dim frmGas As frmOtherGas
         Dim frmLiquid As frmOtherLiquid
@@ -181,7 +181,7 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub frmApplication_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmApplication_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '   Load the application form
 
         'Start the splash screen
@@ -192,16 +192,16 @@ Partial Public Class frmApplication
         Dim curDir As String = System.Windows.Forms.Application.StartupPath
         ' Icons are read from the program's startup folder. A missing file makes the Bitmap or
         ' Icon constructor throw during Load.
-        Dim lFilePath As String = curDir + "\SpecifyMeter.ico"
+        Dim lFilePath As String = curDir + "/SpecifyMeter.ico"
         Dim TypeBitmapProg As New Bitmap(lFilePath.ToString)
         btnSpecifyMeter.Image = TypeBitmapProg
 
-        lFilePath = curDir + "\SizeMeter.ico"
+        lFilePath = curDir + "/SizeMeter.ico"
         TypeBitmapProg = New Bitmap(lFilePath.ToString)
         btnSizeMeters.Image = TypeBitmapProg
 
         Me.Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath + "\MeterSmall.ico")
-        lFilePath = curDir + "\MeterSmall.ico"
+        lFilePath = curDir + "/MeterSmall.ico"
         TypeBitmapProg = New Bitmap(lFilePath.ToString)
         ' RemoveAt(10) needs at least eleven images in ImageList1. Add puts the new icon at the
         ' end, not at index 10, so every image after 10 moves down one place.
@@ -260,7 +260,7 @@ Partial Public Class frmApplication
         cboFluidType.Text = "Steam"
     End Sub
 
-    Private Sub cboFluidType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboFluidType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFluidType.SelectedIndexChanged
         '   See what fluid is selected
         cboFluid.Items.Clear()
 
@@ -338,7 +338,7 @@ Partial Public Class frmApplication
 
     End Sub
 
-    Private Sub cboTypeOfPipe_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTypeOfPipe_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTypeOfPipe.SelectedIndexChanged
         Call SetupPipeTypes()
 
     End Sub

@@ -8,7 +8,7 @@ Partial Public Class frmApplication
 	Inherits System.Windows.Forms.Form
 
 #Region "Input Data"
-    Private Sub cboPipeOD_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeOD_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPipeOD.SelectedIndexChanged
         Dim myView As New DataView
         Dim ds As New DataSet, i As Integer
         ' OLE DB matches "?" placeholders by position, not by name. The adapter's command is
@@ -73,7 +73,7 @@ Partial Public Class frmApplication
         UpdateCalculatedData()
     End Sub
 
-    Private Sub txtInsideDiameter_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtInsideDiameter_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtInsideDiameter.Validating
         Try
             Dim id As Double
             ' A non-numeric entry throws in CDbl and a zero or negative one raises error 1001.
@@ -478,7 +478,7 @@ Partial Public Class frmApplication
     End Sub
 
 #End Region
-    Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNew.Click
         If bApplicationChangesMade = True Then
             '    'The user made changes to the application
             '    'ask the user if these changes should be saved.
@@ -622,7 +622,7 @@ Partial Public Class frmApplication
         ShowCustomerInformation(-1)
     End Sub
 
-    Private Sub cboFluid_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboFluid_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFluid.SelectedIndexChanged
 
         ' The fluid name alone decides this branch, so any fluid named "Saturated Pressure" or
         ' "Saturated Temperature" gets the steam handling whatever its fluid type.

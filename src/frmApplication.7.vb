@@ -5,7 +5,7 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class frmApplication
 	Inherits System.Windows.Forms.Form
 
-	Private Sub txtFlowRateMin_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	Private Sub txtFlowRateMin_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtFlowRateMin.Validating
 		Dim dNum As Double
 		Try
 			' CDbl parses with the current culture and throws on blank or non-numeric text, so
@@ -38,7 +38,7 @@ Partial Public Class frmApplication
 		End Try
 	End Sub
 
-	Private Sub txtFlowRateNom_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	Private Sub txtFlowRateNom_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtFlowRateNom.Validating
 		Dim dNum As Double
 		Try
 			dNum = CDbl(txtFlowRateNom.Text)
@@ -68,7 +68,7 @@ Partial Public Class frmApplication
 		End Try
 	End Sub
 
-	Private Sub txtFlowRateMax_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	Private Sub txtFlowRateMax_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtFlowRateMax.Validating
 		Dim dNum As Double
 		Try
 			dNum = CDbl(txtFlowRateMax.Text)
@@ -88,7 +88,7 @@ Partial Public Class frmApplication
 		End Try
 	End Sub
 
-	Private Sub txtTemperatureMin_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	Private Sub txtTemperatureMin_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTemperatureMin.Validating
 		Dim dNum As Double
 		Try
 			' Temperatures are only checked as numbers; any sign and any order against the other
@@ -104,7 +104,7 @@ Partial Public Class frmApplication
 		End Try
 	End Sub
 
-	Private Sub txtTemperatureNom_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	Private Sub txtTemperatureNom_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTemperatureNom.Validating
 		Dim dNum As Double
 		Try
 			dNum = CDbl(txtTemperatureNom.Text)
@@ -118,7 +118,7 @@ Partial Public Class frmApplication
 		End Try
 	End Sub
 
-	Private Sub txtTemperatureMax_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	Private Sub txtTemperatureMax_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTemperatureMax.Validating
 		Dim dNum As Double
 		Try
 			dNum = CDbl(txtTemperatureMax.Text)
@@ -132,7 +132,7 @@ Partial Public Class frmApplication
 		End Try
 	End Sub
 
-	Private Sub txtPressureMin_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	Private Sub txtPressureMin_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtPressureMin.Validating
 		Dim dNum As Double
 		Try
 			' Pressures are only checked as numbers; any sign and any order against the other
@@ -148,7 +148,7 @@ Partial Public Class frmApplication
 		End Try
 	End Sub
 
-	Private Sub txtPressureNom_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+	Private Sub txtPressureNom_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtPressureNom.Validating
 		Dim dNum As Double
 		Try
 			dNum = CDbl(txtPressureNom.Text)
@@ -176,7 +176,7 @@ Partial Public Class frmApplication
 		End Try
 	End Sub
 
-	Private Sub btnAddEditFluid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub btnAddEditFluid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddEditFluid.Click
 		Call ResetForm()
 
 	End Sub
@@ -223,7 +223,7 @@ Partial Public Class frmApplication
 			Case "Application"
 				btnAddEditFluid.Text = "Add/Edit Fluid"
 				' FromFile throws if the icon is missing from the startup folder.
-				btnAddEditFluid.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\fluid.ico")
+				btnAddEditFluid.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/fluid.ico")
 				'Enable or disable the Add/Edit Fluid dependent on Fluid
 				If cboFluidType.Text = "Other Gas" Or cboFluidType.Text = "Other Liquid" Then
 					' Only the two custom fluid types enable the button here.

@@ -4,7 +4,7 @@ Partial Public Class frmApplication
 	Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
 #End Region
-    Private Sub txtFlowRateMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMin.LostFocus
         Try
             If Trim(txtFlowRateMin.Text) <> "" Then
                 ' Nominal is raised so that it is never below minimum. For example, minimum 50 and
@@ -20,7 +20,7 @@ Partial Public Class frmApplication
         End Try
 
     End Sub
-    Private Sub txtFlowRateNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateNom.LostFocus
         Try
             If Trim(txtFlowRateNom.Text) <> "" Then
                 ' Maximum is raised so that it is never below nominal. For example, nominal 120
@@ -38,27 +38,27 @@ Partial Public Class frmApplication
         End Try
 
     End Sub
-    Private Sub txtTemperatureMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMin.LostFocus
         Try
         Catch
             txtTemperatureNom.Text = txtTemperatureMin.Text
         End Try
     End Sub
-    Private Sub txtTemperatureNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureNom.LostFocus
         Try
         Catch
             txtTemperatureMax.Text = txtTemperatureNom.Text
         End Try
 
     End Sub
-    Private Sub txtPressureMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureMin.LostFocus
         Try
         Catch
             txtPressureNom.Text = txtPressureMin.Text
         End Try
 
     End Sub
-    Private Sub txtPressureNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureNom_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureNom.LostFocus
         Try
         Catch
             txtPressureMax.Text = txtPressureNom.Text
@@ -73,19 +73,19 @@ Partial Public Class frmApplication
         'Change the units for flow rate
         Call UpdateCalculatedData()
     End Sub
-    Private Sub cboTemperatureUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTemperatureUnits_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTemperatureUnits.SelectedIndexChanged
         'Change the units for temperature
         Call UpdateCalculatedData()
     End Sub
-    Private Sub cboPressureUnit_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPressureUnit_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPressureUnit.SelectedIndexChanged
         'Change the units for pressure
         Call UpdateCalculatedData()
     End Sub
-    Private Sub cboAbsoluteGuage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboAbsoluteGuage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboAbsoluteGuage.SelectedIndexChanged
         'Used for special circumstances (i.e. fluid pipe other than Air or N2)
         Call UpdateCalculatedData()
     End Sub
-    Private Sub frmApplication_Closed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmApplication_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         'Destroy objects
         cApplication = Nothing
         cDefaults = Nothing
@@ -98,7 +98,7 @@ Partial Public Class frmApplication
         dsDataSetM22Features.Dispose()
         dsDataSetM23Features.Dispose()
     End Sub
-    Private Sub cboPipeUnit_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeUnit_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeUnit.SelectedIndexChanged
         Try
             ' Any exception from the recalculation is discarded while the pipe unit changes.
             Call UpdateCalculatedData()
@@ -113,43 +113,43 @@ Partial Public Class frmApplication
         Catch
         End Try
     End Sub
-    Private Sub txtFlowRateMax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMax.TextChanged
         ' This flag decides whether LoadFromDatabase asks to save before loading another
         ' application.
         bApplicationChangesMade = True
     End Sub
-    Private Sub txtTemperatureMax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMax.TextChanged
         bApplicationChangesMade = True
     End Sub
     Private Sub txtPressureMax_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureMax.TextChanged
         bApplicationChangesMade = True
     End Sub
-    Private Sub txtFlowRateNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateNom.TextChanged
         bApplicationChangesMade = True
     End Sub
-    Private Sub txtTemperatureNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureNom.TextChanged
         bApplicationChangesMade = True
     End Sub
-    Private Sub txtPressureNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureNom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureNom.TextChanged
         bApplicationChangesMade = True
     End Sub
-    Private Sub txtTemperatureMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMin.TextChanged
         bApplicationChangesMade = True
     End Sub
-    Private Sub txtPressureMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureMin_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureMin.TextChanged
         bApplicationChangesMade = True
     End Sub
     Private Sub txtOtherInsideDiameter_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOtherInsideDiameter.TextChanged
         bApplicationChangesMade = True
     End Sub
-    Private Sub txtApplicationName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtApplicationName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApplicationName.TextChanged
         bApplicationChangesMade = True
     End Sub
     ''' <summary>
     ''' Panel 0 holds the hint for the focused field and panel 1 holds the next step. Toolbar
     ''' buttons 8 to 10 and Cut, Copy and Paste are enabled only while a text box has focus.
     ''' </summary>
-    Private Sub txtApplicationName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtApplicationName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApplicationName.GotFocus
         sbStatus.Panels(0).Text = "Enter a name for the application"
         sbStatus.Panels(1).Text = "Next, Select a fluid"
         'Backups
@@ -164,7 +164,7 @@ Partial Public Class frmApplication
     ''' <summary>
     ''' Every combo box handler turns off toolbar buttons 8 to 10 and the edit menu items.
     ''' </summary>
-    Private Sub cboFluidType_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboFluidType_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboFluidType.GotFocus
         sbStatus.Panels(0).Text = "Select a type of fluid from the list"
         sbStatus.Panels(1).Text = "Next, Select a specific fluid, or set the pipe size"
         'Backups
@@ -176,7 +176,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = False
         mnuPaste.Enabled = False
     End Sub
-    Private Sub cboTypeOfPipe_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTypeOfPipe_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTypeOfPipe.GotFocus
         sbStatus.Panels(0).Text = "Select a type of pipe"
         sbStatus.Panels(1).Text = "Next, set the size of the pipe"
         'Backups
@@ -188,7 +188,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = False
         mnuPaste.Enabled = False
     End Sub
-    Private Sub cboPipeOD_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeOD_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeOD.GotFocus
         sbStatus.Panels(0).Text = "Find the ID of your pipe"
         sbStatus.Panels(1).Text = "Next, select the pipe schedule"
         'Backups
@@ -200,7 +200,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = False
         mnuPaste.Enabled = False
     End Sub
-    Private Sub cboPipeSchedule_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeSchedule_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeSchedule.GotFocus
         sbStatus.Panels(0).Text = "Set the pipe schedule"
         sbStatus.Panels(1).Text = "Next, enter the process parameters"
         'Backups
@@ -212,7 +212,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = False
         mnuPaste.Enabled = False
     End Sub
-    Private Sub txtFlowRateMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMin.GotFocus
         sbStatus.Panels(0).Text = "Enter the minimum flow rate"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         txtFlowRateMin.SelectAll()
@@ -225,7 +225,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = True
         mnuPaste.Enabled = True
     End Sub
-    Private Sub txtFlowRateNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateNom.GotFocus
         sbStatus.Panels(0).Text = "Enter the nominal flow rate"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         txtFlowRateNom.SelectAll()
@@ -238,7 +238,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = True
         mnuPaste.Enabled = True
     End Sub
-    Private Sub txtFlowRateMax_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtFlowRateMax_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMax.GotFocus
         sbStatus.Panels(0).Text = "Enter the maximum flow rate"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         txtFlowRateMax.SelectAll()
@@ -263,7 +263,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = False
         mnuPaste.Enabled = False
     End Sub
-    Private Sub txtTemperatureMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMin.GotFocus
         sbStatus.Panels(0).Text = "Enter the minimum temperature"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         txtTemperatureMin.SelectAll()
@@ -276,7 +276,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = True
         mnuPaste.Enabled = True
     End Sub
-    Private Sub txtTemperatureNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureNom.GotFocus
         sbStatus.Panels(0).Text = "Enter the nominal temperature"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         ' An empty nominal temperature starts as the minimum. SelectAll below then lets typing
@@ -294,7 +294,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = True
         mnuPaste.Enabled = True
     End Sub
-    Private Sub txtTemperatureMax_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtTemperatureMax_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTemperatureMax.GotFocus
         sbStatus.Panels(0).Text = "Enter the maximum temperature"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         ' An empty maximum temperature starts as the nominal. This gives the chain min to nom to
@@ -312,7 +312,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = True
         mnuPaste.Enabled = True
     End Sub
-    Private Sub cboTemperatureUnits_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTemperatureUnits_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTemperatureUnits.GotFocus
         sbStatus.Panels(0).Text = "Choose the temperature units"
         sbStatus.Panels(1).Text = "Next, enter the pressures"
         'Backups
@@ -324,7 +324,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = False
         mnuPaste.Enabled = False
     End Sub
-    Private Sub txtPressureMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureMin_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureMin.GotFocus
         sbStatus.Panels(0).Text = "Enter the minimum pressure"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         txtPressureMin.SelectAll()
@@ -337,7 +337,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = True
         mnuPaste.Enabled = True
     End Sub
-    Private Sub txtPressureNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtPressureNom_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPressureNom.GotFocus
         sbStatus.Panels(0).Text = "Enter the nominal pressure"
         sbStatus.Panels(1).Text = "Next, hit TAB to move to the next box"
         ' An empty nominal pressure starts as the minimum pressure.
@@ -371,7 +371,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = True
         mnuPaste.Enabled = True
     End Sub
-    Private Sub cboPressureUnit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPressureUnit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPressureUnit.GotFocus
         sbStatus.Panels(0).Text = "Choose the pressure units"
         sbStatus.Panels(1).Text = "Next, click the Size Meter button"
         'Backups
@@ -383,7 +383,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = False
         mnuPaste.Enabled = False
     End Sub
-    Private Sub cboAbsoluteGuage_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboAbsoluteGuage_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboAbsoluteGuage.GotFocus
         sbStatus.Panels(0).Text = "Choose the pressure units"
         sbStatus.Panels(1).Text = "Next, click the Size Meter button"
         'Backups
@@ -419,7 +419,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = False
         mnuPaste.Enabled = False
     End Sub
-    Private Sub txtInsideDiameter_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtInsideDiameter_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtInsideDiameter.GotFocus
         sbStatus.Panels(0).Text = "Enter the inside diameter of the pipe"
         sbStatus.Panels(1).Text = "Next, enter the process parameters"
         txtInsideDiameter.SelectAll()
@@ -445,7 +445,7 @@ Partial Public Class frmApplication
         mnuCopy.Enabled = True
         mnuPaste.Enabled = True
     End Sub
-    Private Sub cboPipeUnit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboPipeUnit_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeUnit.GotFocus
         sbStatus.Panels(0).Text = "Select the pipe dimension units"
         sbStatus.Panels(1).Text = "Next, enter the process parameters"
         'Backups

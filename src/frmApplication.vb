@@ -227,6 +227,58 @@ Partial Public Class frmApplication
 
 #Region " Windows Form Designer generated code "
 
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        ' Everything Sub Main's CheckStartup and the Load event read is set up here. The reference
+        ' tables are in DCsizing.mdb and the saved applications in NewApps.mdb, in the program's
+        ' Databases folder.
+        Dim sConnection As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & AppDataPath
+        oledbConnPipes.ConnectionString = sConnection & "DCsizing.mdb"
+        OleDbConUnits.ConnectionString = sConnection & "DCsizing.mdb"
+        OleDbConFluid.ConnectionString = sConnection & "DCsizing.mdb"
+        OleDbConDefaults.ConnectionString = sConnection & "DCsizing.mdb"
+        OleDbConMeters.ConnectionString = sConnection & "DCsizing.mdb"
+        OleDbConNewApps.ConnectionString = sConnection & "NewApps.mdb"
+        OleDbConNewAppUpdate.ConnectionString = sConnection & "NewApps.mdb"
+
+        ' clsApplicationInfo's constructor reads cDefaults, and every conversion reads the unit
+        ' tables.
+        cDefaults = New clsDefaults
+        cDefaults.InitializeDefaults(OleDbConDefaults, OleDbDaDefaults)
+        Dim sTable As String
+        For Each sTable In New String() {"Density", "Viscosity", "Length", "TimeBase", "Temperature", "Pressure", "Flow", "mass"}
+            GetAllDatabaseTableInfo(OleDbConUnits, OleDbDaUnits, dsgDataSetUnits, sTable)
+        Next
+        GetAllDatabaseTableInfo(OleDbConMeters, OleDbDaMeters, dsgDataSetMeters, "Inline")
+        GetAllDatabaseTableInfo(OleDbConMeters, OleDbDaMeters, dsgDataSetMeters, "M23_featurelist")
+        cApplication = New clsApplicationInfo
+        cCustomer = New clsCustomer
+
+        SetupFluidTypeCombo()
+        SetupPipeTypeCombo()
+        SetupProcessUnits()
+        SetupProcessControls()
+        sbpDate.Text = Today.ToShortDateString
+        bApplicationChangesMade = False
+
+        fmSplash = New frmSplashScreen
+        fmSplash.Show()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 

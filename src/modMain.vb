@@ -10,23 +10,13 @@ Module modMain
 
     End Sub
     Public Sub CheckStartup(ByRef myform As frmApplication)
-        Dim ctemp, appatt As String
-        Dim cnt, len_app As Integer
+        Dim ctemp As String
 
         Try
-            Dim startupstr As String = Environment.CommandLine.ToString
-            len_app = Len(startupstr)
-
-            ' Option Compare Text makes InStr case-insensitive here. Mid starts seven characters
-            ' after the "." of ".exe".
-            cnt = InStr(startupstr, ".exe")
-            appatt = Mid(startupstr, (cnt + 7), len_app)
-
-            cnt = InStr(appatt, ".vta")
-            ' Keeps the text from the second character through the end of ".vta". For example,
-            ' with ".vta" at position 10, characters 2 to 13 are kept.
-            ctemp = Mid(appatt, 2, (cnt + 2))
-            ctemp = Trim(ctemp)
+            ' The first argument is the .vta file to open. GetCommandLineArgs splits the command
+            ' line by Windows' quoting rules, so a quoted path may hold spaces. With no argument
+            ' the index is out of range and the Catch ends the sub.
+            ctemp = Environment.GetCommandLineArgs(1)
 
             LoadApplicationData(ctemp.ToString)
             myform.UpdateFormWithApp()
