@@ -309,7 +309,7 @@ Partial Public Class frmApplication
         "Id, CustomerName) VALUES (?, ?, ?, ?, ?, ?, ?)"
         Me.OleDbInsertCommand6.Connection = Me.OleDbConNewAppUpdate
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("Title", System.Data.OleDb.OleDbType.VarWChar, 50, "Title"))
-        Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("CreationDate", System.Data.OleDb.OleDbType.DBDate, 0, "CreationDate"))
+        Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("CreationDate", System.Data.OleDb.OleDbType.[Date], 0, "CreationDate"))
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("FluidType", System.Data.OleDb.OleDbType.VarWChar, 50, "FluidType"))
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("Fluid", System.Data.OleDb.OleDbType.VarWChar, 50, "Fluid"))
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("PipeType", System.Data.OleDb.OleDbType.VarWChar, 50, "PipeType"))
