@@ -184,7 +184,7 @@ Partial Public Class frmApplication
         fGridWindow.Dispose()
     End Sub
 
-    Private Sub btnSizeMeters_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSizeMeters.Click
+    Private Sub btnSizeMeters_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSizeMeters.Click, mnuSizeMeters.Click
         'by the time this event is entered, all the application data has been entered
         'by using the gui (ie, fluid type and fluid are chosen, pipe size is chosen and
         'all process condition values have been entered

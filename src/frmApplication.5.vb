@@ -176,6 +176,9 @@ Partial Public Class frmApplication
             Case "SizerHelp"
                 Help.ShowHelp(Me, helpfile)
 
+            Case "Meter"
+                Call btnSpecifyMeter_Click(sender, e)
+
 
         End Select
 
