@@ -69,7 +69,7 @@ Partial Public Class frmApplication
     Private Sub btnDatabaseStore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDatabaseStore.Click
         StoreToDatabase()
     End Sub
-    Private Sub StoreToDatabase()
+    Friend Sub StoreToDatabase()
         ' This runs before the checks so that cApplication holds the form's current values when
         ' the checks and saves read it.
         CollectApplicationData()
@@ -184,7 +184,7 @@ Partial Public Class frmApplication
         fGridWindow.Dispose()
     End Sub
 
-    Private Sub btnSizeMeters_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSizeMeters.Click
+    Private Sub btnSizeMeters_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSizeMeters.Click, mnuSizeMeters.Click
         'by the time this event is entered, all the application data has been entered
         'by using the gui (ie, fluid type and fluid are chosen, pipe size is chosen and
         'all process condition values have been entered
@@ -264,7 +264,7 @@ Partial Public Class frmApplication
         btnAddEditFluid.Text = "Application"
         ' The icon is loaded from the startup folder. A missing file throws here, and the caller's
         ' Catch then reports it as a meter input error.
-        btnAddEditFluid.Image = Image.FromFile(Application.StartupPath & "\application.ico")
+        btnAddEditFluid.Image = Image.FromFile(Application.StartupPath & "/application.ico")
         btnAddEditFluid.Enabled = True
         btnCustomer.Visible = False
 
