@@ -152,8 +152,8 @@ Namespace Global.AxMSHierarchicalFlexGridLib
         End Property
         ''' <summary>
         ''' "&lt;a|^b|&gt;c;r0|r1": the part before ";" gives the headers of row 0, one column each,
-        ''' sized to their text and aligned left, centre or right by the first character; the part
-        ''' after it gives the headers of column 0, one row each. The grid takes on those counts.
+        ''' sized to their text and aligned left, centre or right by the first character (columns past
+        ''' the last entry stay); the part after it gives the headers of column 0, one row each.
         ''' </summary>
         Public WriteOnly Property FormatString() As String
             Set(ByVal Value As String)
@@ -162,7 +162,7 @@ Namespace Global.AxMSHierarchicalFlexGridLib
                 Dim i As Integer
                 If sColPart <> "" Then
                     Dim sEntries() As String = sColPart.Split("|"c)
-                    ResizeCells(sCells.GetLength(0), sEntries.Length)
+                    ResizeCells(sCells.GetLength(0), Math.Max(sEntries.Length, sCells.GetLength(1)))
                     For i = 0 To sEntries.Length - 1
                         Dim sText As String = sEntries(i)
                         aColAlign(i) = StringAlignment.Near
