@@ -90,7 +90,7 @@ Partial Public Class frmSpecifyMeter
         "Id, customername) VALUES (?, ?, ?, ?, ?, ?, ?)"
         Me.OleDbInsertCommand6.Connection = Me.OleDbConNewAppUpdate
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("title", System.Data.OleDb.OleDbType.VarWChar, 50, "title"))
-        Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("creationdate", System.Data.OleDb.OleDbType.[Date], 0, "creationdate"))
+        Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("creationdate", System.Data.OleDb.OleDbType.DBDate, 0, "creationdate"))
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("fluidtype", System.Data.OleDb.OleDbType.VarWChar, 50, "fluidtype"))
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("fluid", System.Data.OleDb.OleDbType.VarWChar, 50, "fluid"))
         Me.OleDbInsertCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("pipetype", System.Data.OleDb.OleDbType.VarWChar, 50, "pipetype"))
@@ -109,7 +109,7 @@ Partial Public Class frmSpecifyMeter
         "etype = ?, CustomerId = ?, customername = ? WHERE ([Index] = ?)"
         Me.OleDbUpdateCommand6.Connection = Me.OleDbConNewAppUpdate
         Me.OleDbUpdateCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("title", System.Data.OleDb.OleDbType.VarWChar, 50, "title"))
-        Me.OleDbUpdateCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("creationdate", System.Data.OleDb.OleDbType.[Date], 0, "creationdate"))
+        Me.OleDbUpdateCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("creationdate", System.Data.OleDb.OleDbType.DBDate, 0, "creationdate"))
         Me.OleDbUpdateCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("fluidtype", System.Data.OleDb.OleDbType.VarWChar, 50, "fluidtype"))
         Me.OleDbUpdateCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("fluid", System.Data.OleDb.OleDbType.VarWChar, 50, "fluid"))
         Me.OleDbUpdateCommand6.Parameters.Add(New System.Data.OleDb.OleDbParameter("pipetype", System.Data.OleDb.OleDbType.VarWChar, 50, "pipetype"))

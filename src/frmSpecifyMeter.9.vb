@@ -570,7 +570,7 @@ Partial Public Class frmSpecifyMeter
 		Me.Icon = New System.Drawing.Icon(Application.StartupPath & "\SpecifyMeter.ico")
 		
 		'use this code to provide an icon to a MDI child window
-		sFileName = Application.StartupPath & "\MeterSmall.ico"
+		sFileName = Application.StartupPath & "/MeterSmall.ico"
 		bmp = New Bitmap(sFileName.ToString)
 		' The image list must hold at least 21 images. The new bitmap is appended at the end, so
 		' it takes slot 20 only when that was the last image.

@@ -235,7 +235,7 @@ Partial Public Class frmSpecifyMeter
             SetupMeterSize(sSizeName)
             cboM22Material.Text = sMaterial
             SelectByOrderCode(cboM22Flange, dsDataSetM22Features.Tables("Flange"), sConnection)
-            SelectByOrderCode(cboM22ElectronicsMounting, dsDataSetM22Features.Tables("ElectronicsMounting"), Strings.Left(sMounting, 2))
+            SelectByOrderCode(cboM22ElectronicsMounting, dsDataSetM22Features.Tables("ElectronicsMounting"), If(sMounting = LocalStr, LocalStr, RemoteStr))
             SelectByOrderCode(cboM22DisplayOption, dsDataSetM22Features.Tables("DisplayOption"), sDisplay)
             SelectByOrderCode(cboM22InputPower, dsDataSetM22Features.Tables("InputPower"), sPower)
             SelectOutputSignal(cboM22OutputSignal, dsDataSetM22Features.Tables("OutputSignal"), sFluid, sOutput)
@@ -249,7 +249,7 @@ Partial Public Class frmSpecifyMeter
             SelectByOrderCode(cboM23ProcessFluid, dsDataSetM23Features.Tables("ProcessFluid"), sFluid)
             SelectByOrderCode(cboM23ProbeLength, dsDataSetM23Features.Tables("ProbeLength"), sProbeLength)
             SelectByOrderCode(cboM23ProcessConnection, dsDataSetM23Features.Tables("ProcessConnection"), sConnection)
-            SelectByOrderCode(cboM23ElectronicsMounting, dsDataSetM23Features.Tables("ElectronicsMounting"), Strings.Left(sMounting, 2))
+            SelectByOrderCode(cboM23ElectronicsMounting, dsDataSetM23Features.Tables("ElectronicsMounting"), If(sMounting = LocalStr, LocalStr, RemoteStr))
             SelectByOrderCode(cboM23DisplayOption, dsDataSetM23Features.Tables("DisplayOption"), sDisplay)
             SelectByOrderCode(cboM23InputPower, dsDataSetM23Features.Tables("InputPower"), sPower)
             SelectOutputSignal(cboM23OutputSignal, dsDataSetM23Features.Tables("OutputSignal"), sFluid, sOutput)
@@ -326,7 +326,10 @@ Partial Public Class frmSpecifyMeter
         Dim sWarnings As String = ""
         Dim cSizedMeter As clsSizedMeters
 
-        If cMeter.ParentNumber = InlineModel Then
+        ' A meter that has no size yet (the combos are filled before the size is copied) has no
+        ' sizing warnings.
+        If cMeter.MeterSizeName = "" Then
+        ElseIf cMeter.ParentNumber = InlineModel Then
             cSizedMeter = New clsSizedMeters("MODEL_M22")
             cSizedMeter.cMeterM22.MeterSizeName = cMeter.MeterSizeName
             cSizedMeter.cMeterM22.MeterInsideDiameter = cMeter.InsideDiameter
@@ -337,14 +340,16 @@ Partial Public Class frmSpecifyMeter
             cSizedMeter.cMeterM23.MeterInsideDiameter = cMeter.InsideDiameter
             cSizedMeter.cMeterM23.MeterInsideDiameterUnit = cMeter.InsidiameterUnit
         End If
-        ResizeMeter(cSizedMeter)
-        With cSizedMeter
-            For Each sWarning As String In New String() {.MinFlowWarning, .MaxFlowWarning, .PressureDropWarning, .MinReyWarning, .MaxReyWarning, .MinVelocityWarning, .NomVelocityWarning, .MaxVelocityWarning}
-                If sWarning <> "" Then
-                    sWarnings = sWarnings & sWarning & vbCrLf
-                End If
-            Next
-        End With
+        If Not cSizedMeter Is Nothing Then
+            ResizeMeter(cSizedMeter)
+            With cSizedMeter
+                For Each sWarning As String In New String() {.MinFlowWarning, .MaxFlowWarning, .PressureDropWarning, .MinReyWarning, .MaxReyWarning, .MinVelocityWarning, .NomVelocityWarning, .MaxVelocityWarning}
+                    If sWarning <> "" Then
+                        sWarnings = sWarnings & sWarning & vbCrLf
+                    End If
+                Next
+            End With
+        End If
         TestProcessConnection(cMeter, sWarnings)
         Return sWarnings
     End Function
