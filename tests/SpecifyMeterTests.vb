@@ -1,0 +1,144 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports VortexSizer
+
+' The Specify Meter window as the main window opens it: a water application is sized, a meter
+' column chosen and Specify Meter clicked; the steps run while the window is up, then it closes.
+Public Class SpecifyMeterTests
+
+    Private Shared Function Ctl(ByVal f As Control, ByVal sName As String) As Object
+        Return f.Controls.Find(sName, True)(0)
+    End Function
+
+    ' The description's order code in a feature table, as the window's combo handlers find it.
+    Private Shared Function Code(ByVal ds As DataSet, ByVal sTable As String, ByVal cbo As ComboBox) As String
+        Return CStr(ds.Tables(sTable).Select("description = '" & cbo.Text & "'")(0)("ordercode"))
+    End Function
+
+    ' A user's pick: the click that the window takes as the user's, then the choice.
+    Private Shared Sub Pick(ByVal cbo As ComboBox, ByVal sText As String)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cbo, {EventArgs.Empty})
+        cbo.Text = sText
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cbo, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub Specify(ByVal iColumn As Integer, ByVal Steps As Action(Of frmSpecifyMeter))
+        ProgramFolder.Prepare()
+        Dim f As New frmApplication
+        Dim exFailed As Exception = Nothing
+        f.Show()
+        f.cboFluidType.Text = "Water"
+        f.txtFlowRateMin.Text = "20" : f.txtFlowRateNom.Text = "60" : f.txtFlowRateMax.Text = "100"
+        f.txtTemperatureMin.Text = "60" : f.txtTemperatureNom.Text = "70" : f.txtTemperatureMax.Text = "80"
+        f.txtPressureMin.Text = "50" : f.txtPressureNom.Text = "60" : f.txtPressureMax.Text = "350"
+        f.cboPipeOD.Text = "2"
+        f.btnSizeMeters.PerformClick()
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               Dim s As frmSpecifyMeter = Nothing
+                               For Each fo As Form In Application.OpenForms
+                                   If TypeOf fo Is frmSpecifyMeter Then s = fo
+                               Next
+                               Try
+                                   Steps(s)
+                               Catch ex As Exception
+                                   exFailed = ex
+                               End Try
+                               s.Close()
+                           End Sub
+        t.Start()
+        f.fgSizedMeters.Col = iColumn : f.fgSizedMeters.ColSel = iColumn
+        f.btnSpecifyMeter.Enabled = True
+        f.btnSpecifyMeter.PerformClick()
+        bApplicationChangesMade = False
+        f.Close()
+        f.Dispose()
+        If exFailed IsNot Nothing Then Throw New Exception("in the window", exFailed)
+    End Sub
+
+    <Fact>
+    Public Sub InlineMeterCodeFollowsCombosAndSizeResizes()
+        Specify(2, Sub(s)
+                       Pick(s.cboM22ProcessFluid, "Mass flow, temperature")
+                       Pick(s.cboM22InputPower, "100 to 240 VAC, 50/60 Hz")
+                       Pick(s.cboM22DisplayOption, "No display")
+                       Pick(s.cboM22Size, "4-inch")
+                       Pick(s.cboM22Flange, "ANSI 300# Flange")
+                       Dim ds As DataSet = dsDataSetM22Features
+                       Assert.Equal("Model Code: 240-VT-G" & Code(ds, "Material", s.cboM22Material) & "04-E2-ND-AC-" &
+                                    Code(ds, "OutputSignal", s.cboM22OutputSignal) & "-ST-P0", s.lblModelCode.Text)
+                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
+                       Assert.Equal("4-inch", m.MeterSizeName)
+                       Assert.Equal(3.826, m.InsideDiameter)
+                       Assert.Equal("G", m.ProcessConnection_Flange)
+                       Assert.True(bApplicationChangesMade)
+                       Assert.True(s.btnDatabaseStore.Enabled)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InsertionMeterCodeAndFlangeRating()
+        Specify(1, Sub(s)
+                       Pick(s.cboM23ProcessFluid, "Mass flow, temperature and pressure")
+                       Pick(s.cboM23ProbeLength, "Extended length")
+                       Pick(s.cboM23ElectronicsMounting, "Local mounting")
+                       Pick(s.cboM23ProcessConnection, "Packing Gland, 2 inch 150# Flange")
+                       Dim ds As DataSet = dsDataSetM23Features
+                       Assert.Equal("Model Code: 241-VTP-LE-E2-DD-DCH-" & Code(ds, "OutputSignal", s.cboM23OutputSignal) & "-ST-" &
+                                    Code(ds, "PressureTransducer", s.cboM23PressureTransducer) & "-PF", s.lblModelCode.Text)
+                       ' 350 psig is above class 150 (275 psig) and below class 300 (720 psig).
+                       Assert.Contains("150#", s.txtSpecifiedMeterWarnings.Text)
+                       Pick(s.cboM23ProcessConnection, "Packing Gland, 2 inch 300# Flange")
+                       Assert.DoesNotContain("rating", s.txtSpecifiedMeterWarnings.Text)
+                       Assert.Equal("PG", CType(colSpecifiedMeters(1), clsSpecifiedMeter).ProcessConnection_Flange)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AccessoriesAddCountAndRemove()
+        Specify(2, Sub(s)
+                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
+                       Dim iAvailable As Integer = m.AvailableAccessories.Tables(0).Rows.Count
+                       s.TabControl1.SelectedTab = s.tpAccessories
+                       s.btnAdd.PerformClick()
+                       s.btnAdd.PerformClick()
+                       s.btnIncrement.PerformClick()
+                       s.btnIncrement.PerformClick()
+                       s.btnDecrement.PerformClick()
+                       Dim dt As DataTable = m.SelectedAccessories.Tables(0)
+                       Assert.Equal(2, dt.Rows.Count)
+                       Assert.Equal(iAvailable - 2, m.AvailableAccessories.Tables(0).Rows.Count)
+                       Assert.Equal("2", dt.Rows(s.dgSelectedAccessories.CurrentRowIndex)("Qty"))
+                       s.btnRemoveItem.PerformClick()
+                       Assert.Equal(1, m.SelectedAccessories.Tables(0).Rows.Count)
+                       s.btnRemoveAll.PerformClick()
+                       Assert.Equal(0, m.SelectedAccessories.Tables(0).Rows.Count)
+                       Assert.Equal(iAvailable, m.AvailableAccessories.Tables(0).Rows.Count)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StoredApplicationReadsBackWithMeterAndAccessories()
+        Specify(2, Sub(s)
+                       s.txtM22TagNumber.Text = "FT-101"
+                       s.TabControl1.SelectedTab = s.tpAccessories
+                       s.btnAdd.PerformClick()
+                       ' An application stored before and a customer: no name or customer is asked for.
+                       cApplication.ApplicationIndex = "0"
+                       cCustomer.CustomerIndex = "0"
+                       cCustomer.CompanyName = "Acme"
+                       s.btnDatabaseStore.PerformClick()
+                       Assert.False(s.btnDatabaseStore.Enabled)
+                       colSpecifiedMeters = Nothing
+                       GetSpecifiedMeterInformation(s.OleDbConNewApps, s.OleDbDaSpecMeters, s.OleDbDaAccessories)
+                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
+                       Assert.Equal("FT-101", m.TagNumber)
+                       Assert.Equal("240", m.ParentNumber)
+                       Assert.Equal("1.5-inch", m.MeterSizeName)
+                       Assert.Equal("F", m.ProcessConnection_Flange)
+                       Assert.Equal("RD", CStr(m.SelectedAccessories.Tables("Accessories").Rows(0)("OrderCode")))
+                   End Sub)
+    End Sub
+End Class
