@@ -25,6 +25,7 @@ Public Class SpecifyMeterTests
 
     Private Shared Sub Specify(ByVal iColumn As Integer, ByVal Steps As Action(Of frmSpecifyMeter))
         ProgramFolder.Prepare()
+        colSpecifiedMeters = Nothing
         Dim f As New frmApplication
         Dim exFailed As Exception = Nothing
         f.Show()
@@ -52,8 +53,9 @@ Public Class SpecifyMeterTests
         f.fgSizedMeters.Col = iColumn : f.fgSizedMeters.ColSel = iColumn
         f.btnSpecifyMeter.Enabled = True
         f.btnSpecifyMeter.PerformClick()
+        ' Disposed without Close, as the main window's tests do: under Mono, Close validates every box.
         bApplicationChangesMade = False
-        f.Close()
+        t.Dispose()
         f.Dispose()
         If exFailed IsNot Nothing Then Throw New Exception("in the window", exFailed)
     End Sub
