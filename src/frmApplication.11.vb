@@ -186,6 +186,7 @@ Partial Public Class frmApplication
         ' Only the first matching row is used. If no row matches the OD and schedule, indexing row
         ' 0 raises an exception.
         txtInsideDiameter.Text = CStr(dView.Item(0)("diameter"))
+        UpdateCalculatedData()
 
     End Sub
     Private Sub cboPipeSchedule_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPipeSchedule.Click

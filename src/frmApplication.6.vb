@@ -97,11 +97,11 @@ Partial Public Class frmApplication
             Dim dblWallThickness As Double
             Dim dblOutsideDiameter As Double
             ' Both inputs are rounded to one decimal before the sum, e.g. 50.04 and 3.96 become
-            ' 50.0 and 4.0, giving 54.0. Digit grouping is off so the formatted text converts back
+            ' 50.0 and 4.0, giving 58.0. Digit grouping is off so the formatted text converts back
             ' as a plain number.
             dblInsideDiameter = CDbl(FormatNumber(txtOtherInsideDiameter.Text, 1, TriState.True, TriState.False, TriState.False))
             dblWallThickness = CDbl(FormatNumber(txtOtherWallThickness.Text, 1, TriState.True, TriState.False, TriState.False))
-            dblOutsideDiameter = dblInsideDiameter + dblWallThickness
+            dblOutsideDiameter = dblInsideDiameter + 2 * dblWallThickness
             txtOtherOutsideDia.Text = CStr(FormatNumber(dblOutsideDiameter, 1, TriState.True, TriState.False, TriState.False))
         Catch
             MsgBox("Error Populating Other Pipe Type Information", MsgBoxStyle.Critical, "Other Information Error")

@@ -68,7 +68,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = VB.Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         ' The unit key is built as length, "/" and time. For example, "ft" and "s"
                         ' give "ft/s".
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
@@ -96,7 +96,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = VB.Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, cApplication.cProcessCondNom)
@@ -117,7 +117,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = VB.Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, cApplication.cProcessCondMax)
@@ -143,7 +143,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = VB.Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         ' The pressure key joins unit and absolute/gauge with "-". For example,
@@ -168,7 +168,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = VB.Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertPressureTo(cboPressureUnit.Text.ToString & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondNom)
@@ -189,7 +189,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = VB.Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertPressureTo(cboPressureUnit.Text.ToString & "-" & cboAbsoluteGuage.Text, cApplication.cProcessCondMax)
@@ -246,10 +246,10 @@ Partial Public Class frmApplication
                             ' The modal message runs in the middle of the update, and the
                             ' remaining rows are processed only after it is closed.
                             MsgBox("Process Minimum Temperature Too Low." & vbNewLine & "Corrected temperature entered.", MsgBoxStyle.Critical, "Value Error")
-                            ' This stores the copy's own temperature value, not the rounded
-                            ' display figure, so the calculations below use it rather than the
-                            ' rounded text.
-                            cApplication.cProcessCondMin.TemperatureValue = cStmPrssInfoMin.cProcessCondMin.TemperatureValue
+                            ' This stores the copy's own temperature value, in the form's unit
+                            ' but not rounded to the display figure, so the calculations below
+                            ' use it rather than the rounded text.
+                            cApplication.cProcessCondMin.TemperatureValue = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, cStmPrssInfoMin.cProcessCondMin)
                         End If
                         cStmPrssInfoMin = Nothing
 
@@ -266,7 +266,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = VB.Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Else
@@ -299,7 +299,7 @@ Partial Public Class frmApplication
                             txtTemperatureNom.Text = VB.Format(yConvertTo, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                             MsgBox("Process Nominal Temperature Too Low." & vbNewLine & "Corrected temperature entered.", MsgBoxStyle.Critical, "Value Error")
                             ' This takes the copy's unrounded value, matching the minimum row.
-                            cApplication.cProcessCondNom.TemperatureValue = cStmPrssInfoNom.cProcessCondNom.TemperatureValue
+                            cApplication.cProcessCondNom.TemperatureValue = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, cStmPrssInfoNom.cProcessCondNom)
                         End If
                         cStmPrssInfoNom = Nothing
 
@@ -310,7 +310,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = VB.Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Else
@@ -346,7 +346,7 @@ Partial Public Class frmApplication
                             txtTemperatureMax.Text = VB.Format(yConvertTo, cDefaults.TemperatureDisplayDigitsFormat.ToString)
                             MsgBox("Process Maximum Temperature Too Low." & vbNewLine & "Corrected temperature entered.", MsgBoxStyle.Critical, "Value Error")
                             ' This takes the copy's unrounded value, matching the minimum row.
-                            cApplication.cProcessCondMax.TemperatureValue = cStmPrssInfoMax.cProcessCondMax.TemperatureValue
+                            cApplication.cProcessCondMax.TemperatureValue = ConvertTemperatureTo(cboTemperatureUnits.Text.ToString, cStmPrssInfoMax.cProcessCondMax)
                         End If
                         cStmPrssInfoMax = Nothing
 
@@ -357,7 +357,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = VB.Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Else
@@ -390,7 +390,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = VB.Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
 
@@ -406,7 +406,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = VB.Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Liquid" 'liquid
@@ -421,7 +421,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = VB.Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Water" 'water
@@ -436,7 +436,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = VB.Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Other Liquid" 'other liquid
@@ -451,7 +451,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = VB.Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Liquified Gas" 'liquified gas
@@ -466,7 +466,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMin)
                         lblDensityMin.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMin)
-                        lblViscosityMin.Text = VB.Format(cApplication.cProcessCondMin.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMin.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMin.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                 End Select
@@ -491,7 +491,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = VB.Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Other Gas" 'other gas
@@ -502,7 +502,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = VB.Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Liquid" 'liquid
@@ -516,7 +516,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = VB.Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Water" 'water
@@ -527,7 +527,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = VB.Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Other Liquid" 'other liquid
@@ -538,7 +538,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = VB.Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Liquified Gas" 'liquified gas
@@ -549,7 +549,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondNom)
                         lblDensityNom.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondNom)
-                        lblViscosityNom.Text = VB.Format(cApplication.cProcessCondNom.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityNom.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityNom.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                 End Select
@@ -574,7 +574,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = VB.Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Other Gas" 'other gas
@@ -585,7 +585,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = VB.Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Liquid" 'liquid
@@ -600,7 +600,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = VB.Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Water" 'water
@@ -611,7 +611,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = VB.Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Other Liquid" 'other liquid
@@ -622,7 +622,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = VB.Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                     Case "Liquified Gas" 'liquified gas
@@ -633,7 +633,7 @@ Partial Public Class frmApplication
                         yConvertTo = ConvertDensityTo(cDefaults.OutputDensity, cApplication.cProcessCondMax)
                         lblDensityMax.Text = VB.Format(yConvertTo, cDefaults.DensityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertViscosityTo(cDefaults.OutputViscosity, cApplication.cProcessCondMax)
-                        lblViscosityMax.Text = VB.Format(cApplication.cProcessCondMax.ViscosityValue, cDefaults.ViscosityDisplayDigitsFormat.ToString)
+                        lblViscosityMax.Text = VB.Format(yConvertTo, cDefaults.ViscosityDisplayDigitsFormat.ToString)
                         yConvertTo = ConvertVelocityTo(cDefaults.OutputVelocityLength & "/" & cDefaults.OutputVelocityTime, cApplication.cPipeData)
                         lblPipeVelocityMax.Text = VB.Format(yConvertTo, cDefaults.VelocityDisplayDigitsFormat.ToString)
                 End Select

@@ -602,14 +602,14 @@ Partial Public Class frmApplication
             Call cApplication.cProcessCondNom.GetApplicationProcessParameters(OleDbConNewApps, OleDbDaNewApps, cApplication.ApplicationIndex, 2)
             Call cApplication.cProcessCondMax.GetApplicationProcessParameters(OleDbConNewApps, OleDbDaNewApps, cApplication.ApplicationIndex, 3)
 
-            ' Only these three application names load extra fluid properties. Any other name loads
+            ' Only these three fluid types load extra fluid properties. Any other type loads
             ' nothing from the fluid tables here.
-            If cApplication.ApplicationName = "Other Gas" Then
-                Call SetupOtherGasProperties(OleDbConFluid, OleDbDaOtherLiquids, cApplication.ApplicationFluid)
-            ElseIf cApplication.ApplicationName = "Other Liquid" Then
+            If cApplication.ApplicationFluidType = "Other Gas" Then
+                Call SetupOtherGasProperties(OleDbConFluid, OleDbDaOtherGas, cApplication.ApplicationFluid)
+            ElseIf cApplication.ApplicationFluidType = "Other Liquid" Then
                 Call SetupOtherLiquidProperties(OleDbConFluid, OleDbDaOtherLiquids, cApplication.ApplicationFluid)
-            ElseIf cApplication.ApplicationName = "Liquified Gas" Then
-                Call SetupLiquifiedGasProperties(OleDbConFluid, OleDbDaOtherLiquids, cApplication.ApplicationFluid)
+            ElseIf cApplication.ApplicationFluidType = "Liquified Gas" Then
+                Call SetupLiquifiedGasProperties(OleDbConFluid, OleDbDaLiquifiedGas, cApplication.ApplicationFluid)
             End If
 
             Call GetSpecifiedMeterInformation(OleDbConNewApps, OleDbDaSpecMeters, OleDbDaAccessories)

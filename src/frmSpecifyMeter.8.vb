@@ -337,7 +337,7 @@ Partial Public Class frmSpecifyMeter
         If InStr(cboM22InputPower.Text, "loop", CompareMethod.Text) > 0 Then
             UpdateOutputSignalCombo(dsDataSetM22Features, cboM22OutputSignal, txtM22OutputSignal, "OutputSignal", txtM22ProcessFluid.Text, txtM22InputPower.Text)
         ElseIf sTemp = "PV1L" Then
-            UpdateOutputSignalCombo(dsDataSetM22Features, cboM22OutputSignal, txtM23OutputSignal, "OutputSignal", txtM22ProcessFluid.Text, txtM22InputPower.Text)
+            UpdateOutputSignalCombo(dsDataSetM22Features, cboM22OutputSignal, txtM22OutputSignal, "OutputSignal", txtM22ProcessFluid.Text, txtM22InputPower.Text)
         End If
 
         dvDataView.Dispose()

@@ -21,21 +21,21 @@ Public Class MainWindowTests
         tmrBoxes.Dispose()
     End Sub
 
-    Private Shared Function NewMainWindow() As frmApplication
+    Friend Shared Function NewMainWindow() As frmApplication
         Dim f As New frmApplication
         f.Show()
         Return f
     End Function
 
     ' Disposed without Close: under Mono, closing validates every box, and an empty one cancels it.
-    Private Shared Sub CloseMainWindow(ByVal f As frmApplication)
+    Friend Shared Sub CloseMainWindow(ByVal f As frmApplication)
         bApplicationChangesMade = False
         f.Dispose()
     End Sub
 
     ' Water in a 2-inch schedule 40 pipe: 10/50/100 gal/min, 60/70/80 deg F, 50/60/70 psi g. The
     ' boxes' Validating handlers end in UpdateCalculatedData.
-    Private Shared Function WaterApplication() As frmApplication
+    Friend Shared Function WaterApplication() As frmApplication
         Dim f As frmApplication = NewMainWindow()
         f.cboFluidType.Text = "Water"
         f.cboPipeOD.Text = "2"

@@ -17,13 +17,13 @@ Public Class SpecifyMeterTests
     End Function
 
     ' A user's pick: the click that the window takes as the user's, then the choice.
-    Private Shared Sub Pick(ByVal cbo As ComboBox, ByVal sText As String)
+    Friend Shared Sub Pick(ByVal cbo As ComboBox, ByVal sText As String)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cbo, {EventArgs.Empty})
         cbo.Text = sText
         GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cbo, {EventArgs.Empty})
     End Sub
 
-    Private Shared Sub Specify(ByVal iColumn As Integer, ByVal Steps As Action(Of frmSpecifyMeter))
+    Friend Shared Sub Specify(ByVal iColumn As Integer, ByVal Steps As Action(Of frmSpecifyMeter))
         ProgramFolder.Prepare()
         colSpecifiedMeters = Nothing
         Dim f As New frmApplication
