@@ -9,6 +9,7 @@ cd "$(dirname "$0")"
 dotnet build src/VortexSizer.vbproj -v q -nologo >/dev/null
 if ! (exec 3<>/dev/tcp/127.0.0.1/25) 2>/dev/null; then
     /usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:25 -c aiosmtpd.handlers.Debugging stdout &
+    trap "kill $!" EXIT
 fi
 pgrep -x cupsd >/dev/null || cupsd
 until lpstat -r 2>/dev/null | grep -q "is running"; do sleep 0.5; done
@@ -16,7 +17,7 @@ lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/p
 lpstat -d 2>/dev/null | grep -q PDF || lpadmin -d PDF
 export MONO_IOMAP=all MONO_HELP_VIEWER="$PWD/stubs/help-viewer"
 if [ -n "$DISPLAY" ]; then
-    exec mono src/bin/Debug/net48/VortexSizer.exe "${args[@]}"
+    mono src/bin/Debug/net48/VortexSizer.exe "${args[@]}"
 else
-    exec xvfb-run -a mono src/bin/Debug/net48/VortexSizer.exe "${args[@]}"
+    xvfb-run -a mono src/bin/Debug/net48/VortexSizer.exe "${args[@]}"
 fi

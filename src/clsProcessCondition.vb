@@ -1,7 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System
-Imports System.Data
 ''' <summary>
 ''' One operating point: flow rate, temperature and pressure as entered, each with its units, and
 ''' the density and viscosity calculated for it.

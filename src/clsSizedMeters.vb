@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System
 ''' <summary>
 ''' One candidate meter, "MODEL_M22" (in-line) or "MODEL_M23" (insertion), with its size data
 ''' and the results and warnings of the sizing.

@@ -1,7 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System
-Imports System.Data
 ''' <summary>
 ''' One meter the user has specified: its size, the model-code options, notes and accessories.
 ''' PrintInfo True means the meter is not printed.

@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 ''' <summary>
 ''' Holds the print document of the current application and its print and preview dialogs; the
 ''' form itself is never shown. PrintCustomerData and PrintPreviewCustomerData gather the lines to

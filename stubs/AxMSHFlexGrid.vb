@@ -4,8 +4,6 @@
 ' the program calls. Widths are in twips, as in the original; one band only.
 Option Strict Off
 Option Explicit On
-Imports System.Drawing
-Imports System.Windows.Forms
 
 Namespace Global.MSHierarchicalFlexGridLib
     Public Enum AlignmentSettings

@@ -4,10 +4,6 @@
 ' (see src/Databases/*.sql). "?" markers take the parameters in their order, parameters beyond a
 ' statement's markers are left out, and the bare word Index, which SQLite won't take as a name, is
 ' bracketed. Fill and Update are System.Data.Common's own.
-Imports System.Collections.Generic
-Imports System.Data.Common
-Imports System.Text.RegularExpressions
-Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
 
