@@ -234,6 +234,8 @@ Partial Public Class frmSpecifyMeter
             SelectByOrderCode(cboM22ProcessFluid, dsDataSetM22Features.Tables("ProcessFluid"), sFluid)
             SetupMeterSize(sSizeName)
             cboM22Material.Text = sMaterial
+            ' The database keeps no material: its one-letter code leads the size code (S03).
+            If sMaterial = "" Then SelectByOrderCode(cboM22Material, dsDataSetM22Features.Tables("Material"), Strings.Left(sProbeLength, 1))
             SelectByOrderCode(cboM22Flange, dsDataSetM22Features.Tables("Flange"), sConnection)
             SelectByOrderCode(cboM22ElectronicsMounting, dsDataSetM22Features.Tables("ElectronicsMounting"), If(sMounting = LocalStr, LocalStr, RemoteStr))
             SelectByOrderCode(cboM22DisplayOption, dsDataSetM22Features.Tables("DisplayOption"), sDisplay)

@@ -757,6 +757,8 @@ Module modMeterSizing
 
         utilLabel.AutoSize = True
         utilLabel.Font = fgSizedMeters.Font
+        ' Under Mono a label with AutoSize takes its width only inside a parent.
+        utilLabel.Parent = New Panel
 
         iMaxWidth = 0
         sResultData = ""

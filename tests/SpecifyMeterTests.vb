@@ -23,7 +23,7 @@ Public Class SpecifyMeterTests
         GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cbo, {EventArgs.Empty})
     End Sub
 
-    Private Shared Sub Specify(ByVal iColumn As Integer, ByVal Steps As Action(Of frmSpecifyMeter))
+    Friend Shared Sub Specify(ByVal iColumn As Integer, ByVal Steps As Action(Of frmSpecifyMeter))
         ProgramFolder.Prepare()
         colSpecifiedMeters = Nothing
         Dim f As New frmApplication
