@@ -271,6 +271,43 @@ Partial Public Class frmSpecifyMeter
         UpdateModelCode()
     End Sub
 
+    ''' <summary>
+    ''' Previous and Next show the neighbouring meter of colSpecifiedMeters, Load's "i of n" and
+    ''' button states following.
+    ''' </summary>
+    Private Sub btnPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrevious.Click, btnNext.Click
+        iMeterIndex += If(sender Is btnNext, 1, -1)
+        ShowSpecifiedMeter()
+    End Sub
+
+    ''' <summary>
+    ''' Delete takes the shown meter out of colSpecifiedMeters and shows its neighbour; with none
+    ''' left the window closes. The application has changed, so it can be stored.
+    ''' </summary>
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+        colSpecifiedMeters.Remove(iMeterIndex)
+        bApplicationChangesMade = True
+        btnDatabaseStore.Enabled = True
+        ToolBar1.Buttons.Item(6).Enabled = True
+        mnuStoreToDatabase.Enabled = True
+        If colSpecifiedMeters.Count = 0 Then
+            Close()
+            Exit Sub
+        End If
+        iMeterIndex = Math.Min(iMeterIndex, colSpecifiedMeters.Count)
+        ShowSpecifiedMeter()
+    End Sub
+
+    Private Sub ShowSpecifiedMeter()
+        cCurrentlySpecifiedMeter = colSpecifiedMeters(iMeterIndex)
+        UpdateForm(cCurrentlySpecifiedMeter)
+        cCurrentlySpecifiedMeter.SpecifiedMeterWarnings = ValidateAll(cCurrentlySpecifiedMeter)
+        txtSpecifiedMeterWarnings.Text = cCurrentlySpecifiedMeter.SpecifiedMeterWarnings
+        StatusBar1.Panels(0).Text = CStr(iMeterIndex) & " of " & CStr(colSpecifiedMeters.Count)
+        btnPrevious.Enabled = iMeterIndex > 1
+        btnNext.Enabled = iMeterIndex < colSpecifiedMeters.Count
+    End Sub
+
     Private Sub SelectByOrderCode(ByVal cboBox As ComboBox, ByVal dtFeatures As DataTable, ByVal sOrderCode As String)
         Dim dvView As New DataView(dtFeatures)
         Dim iFound As Integer

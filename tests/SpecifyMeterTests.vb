@@ -143,4 +143,34 @@ Public Class SpecifyMeterTests
                        Assert.Equal("RD", CStr(m.SelectedAccessories.Tables("Accessories").Rows(0)("OrderCode")))
                    End Sub)
     End Sub
+
+    ' A second meter through the parent-model combo, Yes to its question; then Previous, Next and Delete.
+    <Fact>
+    Public Sub PreviousNextAndDeleteWalkTheSpecifiedMeters()
+        Specify(2, Sub(s)
+                       Dim tmrYes As New Timer With {.Interval = 100}
+                       AddHandler tmrYes.Tick, Sub()
+                                                   For Each fo As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                       If fo.GetType.Name.Contains("MessageBox") Then fo.DialogResult = DialogResult.Yes
+                                                   Next
+                                               End Sub
+                       tmrYes.Start()
+                       Pick(s.cboM22ParentModelNumber, "Insertion Multi-Parameter Vortex Flow Meter")
+                       tmrYes.Dispose()
+                       Assert.Equal(2, colSpecifiedMeters.Count)
+                       s.btnPrevious.PerformClick()
+                       Assert.Equal("1 of 2", s.StatusBar1.Panels(0).Text)
+                       Assert.True(s.gbModelM22.Visible)
+                       Assert.True(s.btnNext.Enabled And Not s.btnPrevious.Enabled)
+                       s.btnNext.PerformClick()
+                       Assert.True(s.gbModelM23.Visible)
+                       s.btnPrevious.PerformClick()
+                       s.btnDelete.PerformClick()
+                       Assert.Equal(1, colSpecifiedMeters.Count)
+                       Assert.Equal("241", CType(colSpecifiedMeters(1), clsSpecifiedMeter).ParentNumber)
+                       Assert.Equal("1 of 1", s.StatusBar1.Panels(0).Text)
+                       Assert.True(s.gbModelM23.Visible)
+                   End Sub)
+    End Sub
+
 End Class
