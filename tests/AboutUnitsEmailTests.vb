@@ -5,27 +5,10 @@ Imports VortexSizer
 
 Public Class AboutUnitsEmailTests
 
-    ' While the program's modal windows are open, hands each open window to act; message boxes are
-    ' closed and their captions kept in boxes.
-    Private Shared Function Answer(ByVal boxes As List(Of String), ByVal act As Action(Of Form)) As Timer
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType.Name.Contains("MessageBox") Then
-                                       boxes.Add(f.Text) : f.Close()
-                                   Else
-                                       act(f)
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
     <Fact>
     Public Sub AboutShowsTheModelsAndClosesOnOK()
         Dim about As New frmAbout
-        Dim t = Answer(New List(Of String), Sub(f) If f Is about Then about.btnOK.PerformClick())
+        Dim t As New BoxAnswerer(actOther:=Sub(f) If f Is about Then about.btnOK.PerformClick())
         Assert.Equal(DialogResult.OK, about.ShowDialog())
         t.Dispose()
         Assert.Equal(InlineModelStr & vbCrLf & InsertionModelStr, about.lblModels.Text)
@@ -47,14 +30,13 @@ Public Class AboutUnitsEmailTests
         Assert.Equal(14.696, Math.Round(CDbl(convert("Pressure", "1", "atm(std)-A", "psi-A")), 3))
         Assert.Equal(212, Math.Round(CDbl(convert("Temperature", "100", "deg C", "deg F")), 6))
 
-        Dim boxes As New List(Of String)
-        Dim t = Answer(boxes, Sub(f) Return)
+        Dim t As New BoxAnswerer
         Assert.Equal("", convert("Temperature", "1O0", "deg C", "deg F"))
         Assert.Equal(Drawing.Color.Yellow, units.txtValue.BackColor)
         ' Mass and volume flow convert only with a fluid's density, which the converter has not got.
         Assert.Equal("", convert("Flow", "1", "lb/sec", "ft^3/sec"))
         t.Dispose()
-        Assert.Equal({"Value Error", "Units Error"}, boxes)
+        Assert.Equal({"Value Error", "Units Error"}, t.Titles)
         units.Close()
     End Sub
 
@@ -70,26 +52,26 @@ Public Class AboutUnitsEmailTests
         colSpecifiedMeters.Add(New clsSpecifiedMeter With {.TagNumber = "FT-2", .InsidiameterUnit = "in"})
         Dim sSaved = Path.Combine(Application.StartupPath, "QuoteTest.vta")
         Dim sMailDir = Path.Combine(Path.GetTempPath(), "vta-mail-" & Guid.NewGuid.ToString("N"))
-        Dim boxes As New List(Of String)
         File.Delete(sSaved)
         Dim smtp = Process.Start("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:25 -c aiosmtpd.handlers.Mailbox " & sMailDir)
         Try
             ' Cancel: nothing is saved or sent.
-            Dim t = Answer(boxes, Sub(f) If TypeOf f Is frmEmailMessage Then CType(f, frmEmailMessage).btnCancel.PerformClick())
+            Dim t As New BoxAnswerer(actOther:=Sub(f) If TypeOf f Is frmEmailMessage Then CType(f, frmEmailMessage).btnCancel.PerformClick())
             SendEmailForQuote()
             t.Dispose()
+            Assert.Empty(t.Titles)
             Assert.False(File.Exists(sSaved))
 
             WaitForPort(25)
-            t = Answer(boxes, Sub(f)
-                                  If TypeOf f Is frmEmailMessage Then
-                                      CType(f, frmEmailMessage).txtSenderEmail.Text = "buyer@plant.example"
-                                      CType(f, frmEmailMessage).btnSend.PerformClick()
-                                  End If
-                              End Sub)
+            t = New BoxAnswerer(actOther:=Sub(f)
+                                              If TypeOf f Is frmEmailMessage Then
+                                                  CType(f, frmEmailMessage).txtSenderEmail.Text = "buyer@plant.example"
+                                                  CType(f, frmEmailMessage).btnSend.PerformClick()
+                                              End If
+                                          End Sub)
             SendEmailForQuote()
             t.Dispose()
-            Assert.Equal({"Message Sent"}, boxes)
+            Assert.Equal({"Message Sent"}, t.Titles)
             Dim sMail = File.ReadAllText(Directory.GetFiles(Path.Combine(sMailDir, "new")).Single())
             Assert.Contains("To: <application_engineers@meterco.example>", sMail)
             Dim iPart = sMail.IndexOf("filename=""QuoteTest.vta""")

@@ -78,7 +78,7 @@ Public Class FluidDialogTests
         fLiquid.txtName.Text = "Bad Oil"
         fLiquid.txtDensity.Text = "heavy"
         fLiquid.txtViscosity.Text = "1"
-        Using New MessageBoxCloser
+        Using New BoxAnswerer
             fGas.btnOK.PerformClick()
             fLiquid.btnOK.PerformClick()
             fGas.Close()

@@ -7,18 +7,11 @@ Imports VortexSizer
 Public Class MainWindowTests
     Implements IDisposable
 
-    ' Message boxes that a path shows are closed, and counted, so that a failing job can't block the run.
-    Private iMessageBoxes As Integer
-    Private WithEvents tmrBoxes As New Timer With {.Interval = 200, .Enabled = True}
-
-    Private Sub tmrBoxes_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrBoxes.Tick
-        For Each fm As Form In Application.OpenForms
-            If fm.GetType.Name.Contains("MessageBox") Then iMessageBoxes += 1 : fm.Close() : Exit For
-        Next
-    End Sub
+    ' Message boxes that a path shows are answered, and counted, so that a failing job can't block the run.
+    Private ReadOnly boxes As New BoxAnswerer
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        tmrBoxes.Dispose()
+        boxes.Dispose()
     End Sub
 
     Friend Shared Function NewMainWindow() As frmApplication
@@ -63,7 +56,7 @@ Public Class MainWindowTests
         Finally
             CloseMainWindow(f)
         End Try
-        Assert.Equal(0, iMessageBoxes)
+        Assert.Equal(0, boxes.Titles.Count)
     End Sub
 
     <Fact>
@@ -78,7 +71,7 @@ Public Class MainWindowTests
         Finally
             CloseMainWindow(f)
         End Try
-        Assert.Equal(0, iMessageBoxes)
+        Assert.Equal(0, boxes.Titles.Count)
     End Sub
 
     <Fact>
@@ -86,7 +79,7 @@ Public Class MainWindowTests
         Dim f As frmApplication = WaterApplication()
         Try
             f.btnSizeMeters.PerformClick()
-            Assert.Equal(0, iMessageBoxes)
+            Assert.Equal(0, boxes.Titles.Count)
             Assert.True(f.gbSizedMeters.Visible)
             Assert.Equal("Application", f.btnAddEditFluid.Text)
             Assert.True(colSizedMeters.Count > 0)
@@ -104,7 +97,7 @@ Public Class MainWindowTests
             bApplicationChangesMade = True
             f.btnSizeMeters.PerformClick()
             Application.DoEvents()
-            Assert.Equal(1, iMessageBoxes)
+            Assert.Equal(1, boxes.Titles.Count)
             Assert.False(f.gbSizedMeters.Visible)
         Finally
             CloseMainWindow(f)
@@ -144,7 +137,7 @@ Public Class MainWindowTests
             CloseMainWindow(f)
             File.Delete(sFile)
         End Try
-        Assert.Equal(0, iMessageBoxes)
+        Assert.Equal(0, boxes.Titles.Count)
     End Sub
 
 End Class

@@ -72,27 +72,11 @@ Public Class OptionsTests
     Public Sub NonNumericReferenceValueIsRefused()
         Dim f As frmOptions = OpenOptions()
         f.txtAveragePressure.Text = "abc"
-        Using New MessageBoxCloser
+        Using New BoxAnswerer
             Assert.False(f.ValidateChildren())
             Assert.Equal(Drawing.Color.Yellow, f.txtAveragePressure.BackColor)
             f.Close()
         End Using
     End Sub
 
-End Class
-
-' Closes the message boxes a job shows, so that the test goes on.
-Public Class MessageBoxCloser
-    Implements IDisposable
-    Private WithEvents tmrClose As New Timer With {.Interval = 100, .Enabled = True}
-
-    Private Sub tmrClose_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrClose.Tick
-        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If frm.Modal Then frm.DialogResult = DialogResult.OK
-        Next
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        tmrClose.Dispose()
-    End Sub
 End Class

@@ -6,23 +6,16 @@ Imports VortexSizer
 Public Class SlipTests
     Implements IDisposable
 
-    ' A message box is closed and a database list is answered with its first row, so that no
+    ' Message boxes are answered and a database list is answered with its first row, so that no
     ' path blocks the run.
-    Private WithEvents tmrBoxes As New Timer With {.Interval = 200, .Enabled = True}
+    Private ReadOnly boxes As New BoxAnswerer(actOther:=Sub(fm) If TypeOf fm Is frmDataBaseOpen Then CType(fm, frmDataBaseOpen).btnOpen.PerformClick())
 
     Public Sub New()
         ProgramFolder.Prepare()
     End Sub
 
-    Private Sub tmrBoxes_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrBoxes.Tick
-        For Each fm As Form In Application.OpenForms
-            If fm.GetType.Name.Contains("MessageBox") Then fm.Close() : Exit For
-            If TypeOf fm Is frmDataBaseOpen Then CType(fm, frmDataBaseOpen).btnOpen.PerformClick() : Exit For
-        Next
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        tmrBoxes.Dispose()
+        boxes.Dispose()
     End Sub
 
     ' Water at 70 deg F is about 0.98 cP, 0.0098 P.

@@ -148,15 +148,9 @@ Public Class SpecifyMeterTests
     <Fact>
     Public Sub PreviousNextAndDeleteWalkTheSpecifiedMeters()
         Specify(2, Sub(s)
-                       Dim tmrYes As New Timer With {.Interval = 100}
-                       AddHandler tmrYes.Tick, Sub()
-                                                   For Each fo As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                                       If fo.GetType.Name.Contains("MessageBox") Then fo.DialogResult = DialogResult.Yes
-                                                   Next
-                                               End Sub
-                       tmrYes.Start()
-                       Pick(s.cboM22ParentModelNumber, "Insertion Multi-Parameter Vortex Flow Meter")
-                       tmrYes.Dispose()
+                       Using New BoxAnswerer(DialogResult.Yes)
+                           Pick(s.cboM22ParentModelNumber, "Insertion Multi-Parameter Vortex Flow Meter")
+                       End Using
                        Assert.Equal(2, colSpecifiedMeters.Count)
                        s.btnPrevious.PerformClick()
                        Assert.Equal("1 of 2", s.StatusBar1.Panels(0).Text)
