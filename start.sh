@@ -15,7 +15,7 @@ pgrep -x cupsd >/dev/null || cupsd
 until lpstat -r 2>/dev/null | grep -q "is running"; do sleep 0.5; done
 lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
 lpstat -d 2>/dev/null | grep -q PDF || lpadmin -d PDF
-export MONO_IOMAP=all MONO_HELP_VIEWER="$PWD/stubs/help-viewer"
+export MONO_IOMAP=all MONO_HELP_VIEWER="$PWD/stubs/help-viewer" FONTCONFIG_FILE="$PWD/fonts.conf"
 if [ -n "$DISPLAY" ]; then
     mono src/bin/Debug/net48/VortexSizer.exe "${args[@]}"
 else
