@@ -15,6 +15,7 @@ Public Class MainWindowTests
     End Sub
 
     Friend Shared Function NewMainWindow() As frmApplication
+        ProgramFolder.Prepare()
         Dim f As New frmApplication
         f.Show()
         Return f

@@ -13,26 +13,7 @@ Public Class PrintTests
         DatabaseTests.LoadReferenceData()
         cCustomer.CompanyName = "Acme Mills"
         cCustomer.Address0 = "12 Canal Road"
-        ' Water at 60 to 80 deg F in a 2-inch schedule 40 pipe.
-        cApplication = New clsApplicationInfo
-        cApplication.ApplicationName = "Cooling water"
-        cApplication.ApplicationFluidType = "Water"
-        cApplication.ApplicationFluid = "Water"
-        With cApplication.cPipeData
-            .ApplicationPipeType = "ANSI Pipe" : .ApplicationPipeOD = "2" : .ApplicationPipeSchedule = "40"
-            .PipeInsideDiameter = 2.067 : .ApplicationPipeUnits = "in"
-        End With
-        SetCondition(cApplication.cProcessCondMin, 10, 60)
-        SetCondition(cApplication.cProcessCondNom, 50, 70)
-        SetCondition(cApplication.cProcessCondMax, 100, 80)
-    End Sub
-
-    Private Shared Sub SetCondition(ByVal c As clsProcessCondition, ByVal dblFlow As Double, ByVal dblTemperature As Double)
-        c.FlowRateValue = dblFlow : c.FlowRateUnit = "gal" : c.FlowRateTime = "min"
-        c.TemperatureValue = dblTemperature : c.TemperatureUnit = "deg F"
-        c.PressureValue = 40 : c.PressureUnit = "psi" : c.PressureGuageAbsolute = "G"
-        WaterCalculation_Density(c)
-        WaterCalculation_Viscosity(c)
+        DatabaseTests.NewWaterApplication()
     End Sub
 
     Private Shared Function Meter(ByVal sTag As String, ByVal bDoNotPrint As Boolean) As clsSpecifiedMeter

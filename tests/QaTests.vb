@@ -9,16 +9,8 @@ Public Class QaTests
     ' measures the texts with a label, ResizeGridCells hands the widest to FormatString).
     <Fact>
     Public Sub SizedMeterColumnsFitTheirText()
-        ProgramFolder.Prepare()
-        Dim f As New frmApplication
-        f.Show()
+        Dim f As frmApplication = MainWindowTests.WaterApplication()
         Try
-            f.cboFluidType.Text = "Water"
-            f.cboPipeOD.Text = "2"
-            f.txtFlowRateMin.Text = "10" : f.txtFlowRateNom.Text = "50" : f.txtFlowRateMax.Text = "100"
-            f.txtTemperatureMin.Text = "60" : f.txtTemperatureNom.Text = "70" : f.txtTemperatureMax.Text = "80"
-            f.txtPressureMin.Text = "50" : f.txtPressureNom.Text = "60" : f.txtPressureMax.Text = "70"
-            f.UpdateCalculatedData()
             f.btnSizeMeters.PerformClick()
             With f.fgSizedMeters
                 For c As Integer = 1 To .Cols - 1
@@ -27,8 +19,7 @@ Public Class QaTests
                 Next
             End With
         Finally
-            bApplicationChangesMade = False
-            f.Dispose()
+            MainWindowTests.CloseMainWindow(f)
         End Try
     End Sub
 
