@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Windows.Forms
-Imports Xunit
-Imports VortexSizer
-
 Public Class AboutUnitsEmailTests
 
     <Fact>

@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-
 ' While it lives, answers the boxes that a job shows, so that no test blocks: each message box's
 ' title is kept and the box answered (OK unless told otherwise); every other open window is handed
 ' to the test's action, if it gave one.

@@ -1,7 +1,3 @@
-Imports System.IO
-Imports Xunit
-Imports VortexSizer
-
 ' The computing core: conversions, fluid properties, velocity and Reynolds number, the sizing rules
 ' and the .vta file, on the shipped unit tables.
 Public Class CoreTests

@@ -1,6 +1,3 @@
-Imports Xunit
-Imports VortexSizer
-
 ' The customer window and the database list dialog, driven as the program drives them, on fresh
 ' databases.
 Public Class CustomerTests

@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Text.RegularExpressions
-Imports Xunit
-Imports VortexSizer
-
 ' The two databases as the program opens them, fresh copies in Databases\ beside it, through the
 ' program's own database code. Its OleDb classes (the stand-in) share their
 ' names with System.Data's, so the tests hold them as Object.

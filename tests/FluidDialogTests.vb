@@ -1,7 +1,3 @@
-Imports System.Windows.Forms
-Imports Xunit
-Imports VortexSizer
-
 Public Class FluidDialogTests
 
     ' Fresh databases and the unit tables the program loads at start; a connection and adapter on

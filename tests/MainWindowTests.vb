@@ -1,8 +1,3 @@
-Imports System.IO
-Imports System.Windows.Forms
-Imports Xunit
-Imports VortexSizer
-
 ' The main window as Sub Main makes it (New frmApplication), on the shipped databases.
 Public Class MainWindowTests
     Implements IDisposable

@@ -1,7 +1,3 @@
-Imports System.Windows.Forms
-Imports Xunit
-Imports VortexSizer
-
 Public Class OptionsTests
 
     ' The state the program starts with (fresh databases, the unit tables, cDefaults from the

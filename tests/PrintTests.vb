@@ -1,7 +1,3 @@
-Imports System.IO
-Imports Xunit
-Imports VortexSizer
-
 ' Printing as File > Print does it, with the print dialog's "Print to file" chosen: Mono writes the
 ' pages as PostScript, and ghostscript's ps2ascii reads their text back. Mono prints only when CUPS
 ' has a default queue (README).

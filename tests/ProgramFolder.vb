@@ -1,5 +1,3 @@
-Imports System.IO
-
 ' The program finds its databases, icons and help file in Application.StartupPath, which under the
 ' test host is the host's own folder, not the test output. Each test that runs the program's forms
 ' first lays fresh copies of those files there, from the build's output beside the tests.

@@ -1,7 +1,3 @@
-Imports System.Windows.Forms
-Imports Xunit
-Imports VortexSizer
-
 ' Faults found by trying the program's jobs as a user does.
 Public Class QaTests
 

@@ -1,7 +1,3 @@
-Imports System.Windows.Forms
-Imports Xunit
-Imports VortexSizer
-
 ' Slips that gave wrong results in the main window's jobs and in the Specify Meter window.
 Public Class SlipTests
     Implements IDisposable

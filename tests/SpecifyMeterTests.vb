@@ -1,8 +1,3 @@
-Imports System.Reflection
-Imports System.Windows.Forms
-Imports Xunit
-Imports VortexSizer
-
 ' The Specify Meter window as the main window opens it: a water application is sized, a meter
 ' column chosen and Specify Meter clicked; the steps run while the window is up, then it closes.
 Public Class SpecifyMeterTests
