@@ -62,6 +62,7 @@ Public Class clsEncription
             iNumberEntries = 0
             While sStringToWork.Length > 0
                 iPos = InStr(sStringToWork, " ")
+                If iPos = 0 Then Exit While
                 iNumberEntries = iNumberEntries + 1
                 sStringToWork = Mid(sStringToWork, iPos + 1)
             End While

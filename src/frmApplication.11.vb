@@ -27,8 +27,7 @@ Partial Public Class frmApplication
                 cApplication.cPipeData.ApplicationPipeOD = cboPipeOD.Text
                 cApplication.cPipeData.ApplicationPipeSchedule = cboPipeSchedule.Text
                 cApplication.cPipeData.PipeInsideDiameter = txtInsideDiameter.Text
-                ' The ANSI branch resets the DIN number and the Other wall and outside diameter to
-                ' zero. The DIN and Other branches do not reset the fields of the other types.
+                ' Each branch resets the fields of the other pipe types to zero.
                 cApplication.cPipeData.DIN_Number = CStr(0)
                 cApplication.cPipeData.AppOtherWallThick = 0
                 cApplication.cPipeData.AppOtherOutsideDia = 0
@@ -36,11 +35,18 @@ Partial Public Class frmApplication
             Case "DIN Pipe"
                 cApplication.cPipeData.DIN_Number = cboDIN_Number.Text
                 cApplication.cPipeData.PipeInsideDiameter = txtInsideDiameter.Text
+                cApplication.cPipeData.ApplicationPipeOD = CStr(0)
+                cApplication.cPipeData.ApplicationPipeSchedule = CStr(0)
+                cApplication.cPipeData.AppOtherWallThick = 0
+                cApplication.cPipeData.AppOtherOutsideDia = 0
             Case "Other"
                 'collect other pipe data
                 cApplication.cPipeData.PipeInsideDiameter = txtOtherInsideDiameter.Text
                 cApplication.cPipeData.AppOtherWallThick = txtOtherWallThickness.Text
                 cApplication.cPipeData.AppOtherOutsideDia = txtOtherOutsideDia.Text
+                cApplication.cPipeData.ApplicationPipeOD = CStr(0)
+                cApplication.cPipeData.ApplicationPipeSchedule = CStr(0)
+                cApplication.cPipeData.DIN_Number = CStr(0)
         End Select
 
         'application ids

@@ -159,7 +159,7 @@ Partial Public Class frmApplication
                 End Select
 
             Case "DatabaseLoad"
-                Call LoadApplicationFromDatabase()
+                Call LoadFromDatabase()
 
             Case "DatabaseSave"
                 Call StoreToDatabase()

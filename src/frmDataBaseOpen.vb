@@ -58,6 +58,9 @@ Partial Public Class frmDataBaseOpen
         oAdapter.DeleteCommand.Connection.Open()
         oAdapter.Update(dtTable)
         oAdapter.DeleteCommand.Connection.Close()
+        ' Mono's DataGrid keeps its current row on a deleted last row: bound again, it starts at row 0.
+        DataGrid1.DataSource = Nothing
+        DataGrid1.DataSource = dtTable
         EnableChoice(dtTable)
     End Sub
 

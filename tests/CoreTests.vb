@@ -135,4 +135,16 @@ Public Class CoreTests
         Assert.Equal("RD", back.SelectedAccessories.Tables(0).Rows(0)("OrderCode"))
     End Sub
 
+    ' A file that is not a .vta (its line holds no numbers) is refused as in the wrong format.
+    <Fact>
+    Public Sub PlainTextFileIsRefusedAsWrongFormat()
+        Dim sFile As String = Path.Combine(Path.GetTempPath(), "plain.vta")
+        File.WriteAllText(sFile, "Notes" & vbCrLf)
+        Assert.True(Task.Run(Function() New clsEncription().DecriptString("Notes")).Wait(5000))
+        Using boxes As New BoxAnswerer
+            LoadApplicationData(sFile)
+            Assert.Equal(New String() {"Wrong Format"}, boxes.Titles)
+        End Using
+    End Sub
+
 End Class

@@ -100,15 +100,18 @@ Public Class CustomerTests
         End Using
     End Sub
 
+    ' The last row deleted, another row can still be chosen and deleted.
     <Fact>
     Public Sub DataBaseOpenListsApplicationsInOrderAndDeletesTheChosenOne()
         FreshStores()
-        For Each sTitle As String In New String() {"First", "Second", "Third"}
+        For Each sTitle As String In New String() {"First", "Second", "Third", "Fourth"}
             Execute("INSERT INTO Application (Title, CustomerId, CustomerName) VALUES (?, 0, ' ')", sTitle)
         Next
         Using f As New frmDataBaseOpen
             f.btnOpen.Text = "Delete"
-            Assert.Equal(New String() {"First", "Second", "Third"}, Listed(f, f.dsApplicationReview.Application, "Title"))
+            Assert.Equal(New String() {"First", "Second", "Third", "Fourth"}, Listed(f, f.dsApplicationReview.Application, "Title"))
+            f.DataGrid1.CurrentRowIndex = 3
+            f.btnOpen.PerformClick()
             f.DataGrid1.CurrentRowIndex = 1
             f.btnOpen.PerformClick()
             Assert.Equal(2, f.dsApplicationReview.Application.Rows.Count)

@@ -22,13 +22,14 @@ Public Class MainWindowTests
         f.Dispose()
     End Sub
 
-    ' Water in a 2-inch schedule 40 pipe: 10/50/100 gal/min, 60/70/80 deg F, 50/60/70 psi g. The
-    ' boxes' Validating handlers end in UpdateCalculatedData.
-    Friend Shared Function WaterApplication() As frmApplication
+    ' Water in a 2-inch schedule 40 pipe (or the first size of another pipe type): 10/50/100 gal/min,
+    ' 60/70/80 deg F, 50/60/70 psi g. The boxes' Validating handlers end in UpdateCalculatedData.
+    Friend Shared Function WaterApplication(Optional ByVal sPipe As String = "ANSI Pipe") As frmApplication
         Dim f As frmApplication = NewMainWindow()
         f.cboFluidType.Text = "Water"
         f.cboPipeOD.Text = "2"
         f.cboPipeSchedule.Text = "40"
+        f.cboTypeOfPipe.Text = sPipe
         f.txtFlowRateMin.Text = "10" : f.txtFlowRateNom.Text = "50" : f.txtFlowRateMax.Text = "100"
         f.txtTemperatureMin.Text = "60" : f.txtTemperatureNom.Text = "70" : f.txtTemperatureMax.Text = "80"
         f.txtPressureMin.Text = "50" : f.txtPressureNom.Text = "60" : f.txtPressureMax.Text = "70"
@@ -134,6 +135,28 @@ Public Class MainWindowTests
             File.Delete(sFile)
         End Try
         Assert.Equal(0, boxes.Titles.Count)
+    End Sub
+
+    ' A DIN and an Other pipe are saved to a .vta, and open back with their own pipe.
+    <Fact>
+    Public Sub DinAndOtherPipesSaveAndOpenBack()
+        Dim sFile As String = Path.Combine(Path.GetTempPath(), "pipes " & Guid.NewGuid.ToString & ".vta")
+        For Each sPipe As String In New String() {"DIN Pipe", "Other"}
+            Dim f As frmApplication = WaterApplication(sPipe)
+            Dim sSize As String = f.cboDIN_Number.Text & f.txtOtherOutsideDia.Text
+            StoreApplicationData(sFile)
+            CloseMainWindow(f)
+            f = NewMainWindow()
+            Try
+                LoadApplicationData(sFile)
+                f.UpdateFormWithApp()
+                Assert.Equal(sPipe, f.cboTypeOfPipe.Text)
+                Assert.Equal(sSize, f.cboDIN_Number.Text & f.txtOtherOutsideDia.Text)
+            Finally
+                CloseMainWindow(f)
+                File.Delete(sFile)
+            End Try
+        Next
     End Sub
 
 End Class

@@ -102,4 +102,21 @@ Public Class SlipTests
                                          Assert.Equal("V3H", s.txtM22OutputSignal.Text)
                                      End Sub)
     End Sub
+    ' The tool bar's Database Load, as the Database Load button, starts the loaded application
+    ' without the meters of the one before.
+    <Fact>
+    Public Sub ToolBarDatabaseLoadDropsThePreviousMeters()
+        Dim f As frmApplication = MainWindowTests.WaterApplication()
+        Try
+            cApplication.ApplicationIndex = "0" : cCustomer.CustomerIndex = "0" : cCustomer.CompanyName = " "
+            f.StoreToDatabase()
+            colSpecifiedMeters = New Collection
+            colSpecifiedMeters.Add(New clsSpecifiedMeter)
+            Dim button As ToolBarButton = f.ToolBar1.Buttons.Cast(Of ToolBarButton).First(Function(b) b.Tag = "DatabaseLoad")
+            GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ToolBar1, {New ToolBarButtonClickEventArgs(button)})
+            Assert.True(colSpecifiedMeters Is Nothing OrElse colSpecifiedMeters.Count = 0)
+        Finally
+            MainWindowTests.CloseMainWindow(f)
+        End Try
+    End Sub
 End Class
