@@ -364,7 +364,7 @@ Partial Public Class frmApplication
 
         fDeleteOtherGas.Dispose()
 
-        SetupIdealGas()
+        If cboFluidType.Text = "Other Gas" Then SetupIdealGas()
     End Sub
     Private Sub DeleteUserLiquid_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteUserLiquid.Click
         Dim fDeleteOtherLiquid As New frmDataBaseOpen
@@ -384,7 +384,7 @@ Partial Public Class frmApplication
 
         fDeleteOtherLiquid.Dispose()
 
-        SetupOtherLiquid()
+        If cboFluidType.Text = "Other Liquid" Then SetupOtherLiquid()
 
     End Sub
     Private Sub txtApplicationName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtApplicationName.LostFocus

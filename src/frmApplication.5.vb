@@ -142,6 +142,7 @@ Partial Public Class frmApplication
                     Case "Other Gas"
                         frmGas = New frmOtherGas
                         frmGas.ShowDialog()
+                        Call SetupIdealGas()
                         ' The name is read after the dialog closes and before Dispose. Whatever
                         ' the box holds, including empty text, becomes the fluid name.
                         cboFluid.Text = frmGas.txtName.Text()
@@ -149,11 +150,13 @@ Partial Public Class frmApplication
                     Case "Other Liquid"
                         frmLiquid = New frmOtherLiquid
                         frmLiquid.ShowDialog()
+                        Call SetupOtherLiquid()
                         cboFluid.Text = frmLiquid.txtName.Text
                         frmLiquid.Dispose()
                     Case "Liquified Gas"
                         frmLiqGas = New frmLiquifiedGas
                         frmLiqGas.ShowDialog()
+                        Call SetupLiquifiedGas()
                         cboFluid.Text = frmLiqGas.txtName.Text()
                         frmLiqGas.Dispose()
                 End Select
@@ -191,6 +194,9 @@ Partial Public Class frmApplication
         tmrSplash.Enabled = True
 
         mnuSizingHelp.Text = "TalraNia Help..."
+        ' Mono's tool bar takes the focus on a click, where .NET's does not: Cut, Copy and Paste
+        ' act on the box the user was in.
+        GetType(Control).GetMethod("SetStyle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ToolBar1, New Object() {ControlStyles.Selectable, False})
 
         Dim curDir As String = System.Windows.Forms.Application.StartupPath
         ' Icons are read from the program's startup folder. A missing file makes the Bitmap or
@@ -314,6 +320,8 @@ Partial Public Class frmApplication
                 txtPressureMin.Enabled = True
                 txtPressureNom.Enabled = True
                 txtPressureMax.Enabled = True
+                ' With no fluid to choose, the recalculation that a fluid choice makes runs here.
+                UpdateCalculatedData()
 
             Case "Other Liquid"
                 SetupOtherLiquid()
@@ -427,7 +435,7 @@ Partial Public Class frmApplication
     End Sub
 
     ''' <summary>
-    ''' CDbl and CSng throw on non-numeric text and Err.Raise throws below 0.5. The Catch sets
+    ''' CDbl and CSng throw on non-numeric text and Err.Raise throws below 0.5 inch. The Catch sets
     ''' e.Cancel, which keeps focus in this box until the entry is accepted.
     ''' </summary>
     Private Sub txtOtherInsideDiameter_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOtherInsideDiameter.Validating
@@ -437,12 +445,15 @@ Partial Public Class frmApplication
         Dim sngDia As Single
         Dim sngOD As Single
         Dim sngWall As Single
+        Dim cInsideDiameter As New clsPipeData
 
         Try
 
             'Validation of diameter for minimums
             'Less than 0.5 inch raises an error
-            If CDbl(txtOtherInsideDiameter.Text) < 0.5 Then Err.Raise(1001)
+            cInsideDiameter.PipeInsideDiameter = CDbl(txtOtherInsideDiameter.Text)
+            cInsideDiameter.ApplicationPipeUnits = cboPipeUnit.Text
+            If ConvertPipeID_To("in", cInsideDiameter) < 0.5 Then Err.Raise(1001)
 
             'If we are here we have a valid number
             sngDia = CSng(txtOtherInsideDiameter.Text)

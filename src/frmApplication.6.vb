@@ -280,6 +280,8 @@ Partial Public Class frmApplication
         Dim frmOtherGas As New frmOtherGas
         frmOtherGas.ShowDialog()
         If frmOtherGas.btnOK.DialogResult = DialogResult.OK Then
+            ' A new fluid type loads its list; the type already chosen is loaded again.
+            If cboFluidType.Text = "Other Gas" Then SetupIdealGas()
             cboFluidType.Text = "Other Gas"
             cboFluid.Text = frmOtherGas.txtName.Text
         End If
@@ -439,6 +441,7 @@ Partial Public Class frmApplication
         Dim fa As New frmOtherLiquid
         fa.ShowDialog()
         If fa.btnOK.DialogResult = DialogResult.OK Then
+            If cboFluidType.Text = "Other Liquid" Then SetupOtherLiquid()
             cboFluidType.Text = "Other Liquid"
             cboFluid.Text = fa.txtName.Text
         End If

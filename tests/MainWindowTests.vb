@@ -37,6 +37,14 @@ Public Class MainWindowTests
         Return f
     End Function
 
+    ' A click on a tool bar button, as Mono's window system hands it to the tool bar.
+    Friend Shared Sub ClickToolBar(ByVal f As frmApplication, ByVal button As ToolBarButton)
+        Dim wndProc As MethodInfo = GetType(ToolBar).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each iMessage As Integer In New Integer() {&H201, &H202}
+            wndProc.Invoke(f.ToolBar1, {Message.Create(f.ToolBar1.Handle, iMessage, New IntPtr(1), New IntPtr((button.Rectangle.Top + 4) << 16 Or (button.Rectangle.Left + 4)))})
+        Next
+    End Sub
+
     <Fact>
     Public Sub StartFillsCombosFromTheDatabase()
         Dim f As frmApplication = NewMainWindow()
@@ -157,6 +165,102 @@ Public Class MainWindowTests
                 File.Delete(sFile)
             End Try
         Next
+    End Sub
+
+    ' A liquid added from the menu and a gas added from the tool bar, while their type is chosen,
+    ' are listed and chosen, with their density computed.
+    <Fact>
+    Public Sub AddedFluidIsListedAndChosen()
+        Dim f As frmApplication = WaterApplication()
+        Dim fill As Action(Of Form) = Sub(fm)
+                                          If TypeOf fm Is frmOtherLiquid Then
+                                              CType(fm, frmOtherLiquid).txtName.Text = "Test Oil" : CType(fm, frmOtherLiquid).txtDensity.Text = "53"
+                                              CType(fm, frmOtherLiquid).txtViscosity.Text = "5" : CType(fm, frmOtherLiquid).btnOK.PerformClick()
+                                          ElseIf TypeOf fm Is frmOtherGas Then
+                                              CType(fm, frmOtherGas).txtName.Text = "Test Gas" : CType(fm, frmOtherGas).txtSpecificGravity.Text = "2"
+                                              CType(fm, frmOtherGas).txtCompressibility.Text = "1" : CType(fm, frmOtherGas).txtViscosity.Text = "0.02"
+                                              CType(fm, frmOtherGas).btnOK.PerformClick()
+                                          End If
+                                      End Sub
+        Try
+            Using New BoxAnswerer(actOther:=fill)
+                f.cboFluidType.Text = "Other Liquid"
+                f.mnuAddOtherLiquid.PerformClick()
+                Assert.Equal("Test Oil", f.cboFluid.Text)
+                Assert.InRange(CDbl(f.lblDensityNom.Text), 52.9, 53.1)
+                f.cboFluidType.Text = "Other Gas"
+                ClickToolBar(f, f.tbAddFluid)
+                Assert.Equal("Test Gas", f.cboFluid.Text)
+            End Using
+        Finally
+            CloseMainWindow(f)
+        End Try
+    End Sub
+
+    ' Deleting gases while Other Liquid is chosen leaves the liquids listed.
+    <Fact>
+    Public Sub DeleteGasLeavesTheLiquidList()
+        Dim f As frmApplication = WaterApplication()
+        Try
+            f.cboFluidType.Text = "Other Liquid"
+            Using New BoxAnswerer(actOther:=Sub(fm) If TypeOf fm Is frmDataBaseOpen Then CType(fm, frmDataBaseOpen).btnCancel.PerformClick())
+                f.mnuDeleteUserGas.PerformClick()
+            End Using
+            Assert.Contains("Glycerin", f.cboFluid.Items.Cast(Of Object).Select(Function(o) o.ToString))
+        Finally
+            CloseMainWindow(f)
+        End Try
+    End Sub
+
+    ' Water chosen after another fluid (a click marks the change) shows water's own density.
+    <Fact>
+    Public Sub ChoosingWaterShowsWatersOwnValues()
+        Dim f As frmApplication = WaterApplication()
+        Try
+            f.cboFluidType.Text = "Other Liquid"
+            bApplicationChangesMade = True
+            f.cboFluidType.Text = "Water"
+            Assert.InRange(CDbl(f.lblDensityNom.Text), 62.2, 62.4)
+            Assert.Equal("Water", cApplication.ApplicationFluidType)
+        Finally
+            CloseMainWindow(f)
+        End Try
+    End Sub
+
+    ' The Other pipe's inside diameter is at least 0.5 inch, in the pipe's unit: 0.25 m passes,
+    ' 5 mm is refused.
+    <Fact>
+    Public Sub OtherPipeInsideDiameterLimitIsHalfAnInch()
+        Dim f As frmApplication = WaterApplication("Other")
+        Dim validate As MethodInfo = GetType(Control).GetMethod("OnValidating", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Try
+            f.cboPipeUnit.Text = "m"
+            f.txtOtherInsideDiameter.Text = "0.25"
+            validate.Invoke(f.txtOtherInsideDiameter, {New System.ComponentModel.CancelEventArgs})
+            Assert.Equal(0, boxes.Titles.Count)
+            f.cboPipeUnit.Text = "mm"
+            f.txtOtherInsideDiameter.Text = "5"
+            validate.Invoke(f.txtOtherInsideDiameter, {New System.ComponentModel.CancelEventArgs})
+            Assert.Equal(New String() {"Value Entry Error"}, boxes.Titles)
+        Finally
+            CloseMainWindow(f)
+        End Try
+    End Sub
+
+    ' The tool bar's Cut and Paste act on the box the user was in.
+    <Fact>
+    Public Sub ToolBarCutAndPasteActOnTheTextBox()
+        Dim f As frmApplication = WaterApplication()
+        Try
+            f.txtFlowRateNom.Focus()
+            f.txtFlowRateNom.SelectAll()
+            ClickToolBar(f, f.tbCut)
+            Assert.Equal("", f.txtFlowRateNom.Text)
+            ClickToolBar(f, f.tbPaste)
+            Assert.Equal("50", f.txtFlowRateNom.Text)
+        Finally
+            CloseMainWindow(f)
+        End Try
     End Sub
 
 End Class

@@ -112,8 +112,7 @@ Public Class SlipTests
             f.StoreToDatabase()
             colSpecifiedMeters = New Collection
             colSpecifiedMeters.Add(New clsSpecifiedMeter)
-            Dim button As ToolBarButton = f.ToolBar1.Buttons.Cast(Of ToolBarButton).First(Function(b) b.Tag = "DatabaseLoad")
-            GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ToolBar1, {New ToolBarButtonClickEventArgs(button)})
+            MainWindowTests.ClickToolBar(f, f.tbDatabaseLoad)
             Assert.True(colSpecifiedMeters Is Nothing OrElse colSpecifiedMeters.Count = 0)
         Finally
             MainWindowTests.CloseMainWindow(f)
