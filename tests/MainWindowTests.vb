@@ -121,28 +121,25 @@ Public Class MainWindowTests
         End Try
     End Sub
 
-    ' CheckStartup reads the first argument of the process's own command line, which a test can't
-    ' set; this runs what it does with that path.
+    ' Sub Main opens the .vta named on the command line, as the program's own process: the file's
+    ' meter brings up a Specify Meter window (one more on the display than the tests' own).
     <Fact>
-    Public Sub VtaFileOpensInTheMainWindow()
-        Dim sFile As String = Path.Combine(Path.GetTempPath(), "main window " & Guid.NewGuid.ToString & ".vta")
-        Dim f As frmApplication = WaterApplication()
-        StoreApplicationData(sFile)
-        CloseMainWindow(f)
-        f = NewMainWindow()
+    Public Sub StartOpensTheVtaNamedOnTheCommandLine()
+        Dim sFile As String = Path.Combine(Path.GetTempPath(), "start " & Guid.NewGuid.ToString & ".vta")
+        Dim specifyWindows As Func(Of Integer) = Function() Regex.Matches(Process.Start(New ProcessStartInfo("xwininfo", "-root -children") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd(), """Specify").Count
+        SpecifyMeterTests.Specify(2, Sub(s) StoreApplicationData(sFile))
+        Dim nBefore As Integer = specifyWindows()
+        Dim program As Process = Process.Start("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VortexSizer.exe") & """ """ & sFile & """")
         Try
-            LoadApplicationData(sFile)
-            f.UpdateFormWithApp()
-            f.UpdateCalculatedData()
-            Assert.Equal("Water", f.cboFluidType.Text)
-            Assert.Equal("2", f.cboPipeOD.Text)
-            Assert.Equal("100", f.txtFlowRateMax.Text)
-            Assert.InRange(CDbl(f.lblPipeVelocityNom.Text), 4.77, 4.79)
+            For i As Integer = 1 To 60
+                Threading.Thread.Sleep(500)
+                If specifyWindows() > nBefore Then Exit For
+            Next
+            Assert.True(specifyWindows() > nBefore)
         Finally
-            CloseMainWindow(f)
+            program.Kill()
             File.Delete(sFile)
         End Try
-        Assert.Equal(0, boxes.Titles.Count)
     End Sub
 
     ' A DIN and an Other pipe are saved to a .vta, and open back with their own pipe.
