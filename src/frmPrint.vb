@@ -5,7 +5,8 @@ Option Explicit On
 ''' form itself is never shown. PrintCustomerData and PrintPreviewCustomerData gather the lines to
 ''' print: the customer, the application with its process conditions and calculated values, and
 ''' the specified meters that are to be printed. docApplication's PrintPage draws them, with the
-''' print header of frmPrintPreferences at the top of every page.
+''' print header of frmPrintPreferences and the data sheet's title, product and company at the top
+''' of every page.
 ''' </summary>
 Public Class frmPrint
     Inherits System.Windows.Forms.Form
@@ -52,7 +53,10 @@ Public Class frmPrint
     Public Sub PrintCustomerData(ByVal colMeters As Collection)
         Dim cMeter As clsSpecifiedMeter
 
-        sHeaderLines = Split(Replace(frmPrintPreferences.PrintHeader(), vbCr, ""), vbLf)
+        sHeaderLines = Split(Replace(frmPrintPreferences.PrintHeader(), vbCr, "") & vbLf & DATA_SHEET & ": " & CODE_DESCRIPTION & vbLf & _
+            ZENDETEC_NAME & ", " & ZENDETEC_ADDRESS0 & ", " & ZENDETEC_ADDRESS1 & vbLf & _
+            ZENDETEC_CITY & ", " & ZENDETEC_STATE & " " & ZENDETEC_POSTAL_CODE & "  " & ZENDETEC_COUNTRY & vbLf & _
+            ZENDETEC_TELEPHONE & "  " & ZENDETEC_FAX, vbLf)
         colPrintLines = New Collection
 
         'customer; the address only where the customer's print flag is set

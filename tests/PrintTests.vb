@@ -89,12 +89,17 @@ Public Class PrintTests
         Dim controller As New System.Drawing.Printing.PreviewPrintController
         fPrint.docApplication.PrintController = controller
         fPrint.docApplication.Print()
-        Assert.True(controller.GetPreviewPageInfo().Length > 1)
+        Dim iPages As Integer = controller.GetPreviewPageInfo().Length
+        Assert.True(iPages > 1)
         fPrint.docApplication.PrintController = New System.Drawing.Printing.StandardPrintController
         Dim sText As String = PrintedText(fPrint)
 
         Assert.Contains("No Data", sText)
         Assert.Contains("FT-501", sText)
         Assert.Contains("FT-520", sText)
+        ' Every page carries the data sheet's title, product and company.
+        For Each sDataSheet As String In New String() {DATA_SHEET, CODE_DESCRIPTION, ZENDETEC_NAME, ZENDETEC_ADDRESS0, ZENDETEC_TELEPHONE, ZENDETEC_FAX}
+            Assert.Equal(iPages, Regex.Matches(sText, sDataSheet).Count)
+        Next
     End Sub
 End Class
