@@ -59,20 +59,22 @@ Public Class frmPrint
             ZENDETEC_TELEPHONE & "  " & ZENDETEC_FAX, vbLf)
         colPrintLines = New Collection
 
-        'customer; the address only where the customer's print flag is set
-        colPrintLines.Add("Customer: " & cCustomer.CompanyName)
-        colPrintLines.Add("Contact: " & cCustomer.FirstName & " " & cCustomer.LastName & "  " & cCustomer.Title)
-        If cCustomer.PrintAddress Then
-            colPrintLines.Add(cCustomer.Address0)
-            colPrintLines.Add(cCustomer.Address1)
-            colPrintLines.Add(cCustomer.City & ", " & cCustomer.State & " " & cCustomer.PostalCode & "  " & cCustomer.Country)
-            colPrintLines.Add("Phone: " & cCustomer.Telephone & " " & cCustomer.Extension & "  Fax: " & cCustomer.FAX & "  E-mail: " & cCustomer.Email)
+        'customer, where the application has one; the address only where the customer's print flag is set
+        If cCustomer.CustomerIndex <> "" Then
+            colPrintLines.Add("Customer: " & cCustomer.CompanyName)
+            colPrintLines.Add("Contact: " & cCustomer.FirstName & " " & cCustomer.LastName & "  " & cCustomer.Title)
+            If cCustomer.PrintAddress Then
+                colPrintLines.Add(cCustomer.Address0)
+                colPrintLines.Add(cCustomer.Address1)
+                colPrintLines.Add(cCustomer.City & ", " & cCustomer.State & " " & cCustomer.PostalCode & "  " & cCustomer.Country)
+                colPrintLines.Add("Phone: " & cCustomer.Telephone & " " & cCustomer.Extension & "  Fax: " & cCustomer.FAX & "  E-mail: " & cCustomer.Email)
+            End If
+            colPrintLines.Add("")
         End If
-        colPrintLines.Add("")
 
         'application, pipe and process conditions
         colPrintLines.Add("Application: " & cApplication.ApplicationName)
-        colPrintLines.Add("Fluid: " & cApplication.ApplicationFluidType & ", " & cApplication.ApplicationFluid)
+        colPrintLines.Add("Fluid: " & cApplication.ApplicationFluidType & IIf(cApplication.ApplicationFluid = "", "", ", " & cApplication.ApplicationFluid))
         With cApplication.cPipeData
             Select Case .ApplicationPipeType
                 Case "ANSI Pipe"

@@ -7,7 +7,7 @@ Public Class PrintTests
         ' The print header goes to a folder of the test's own, not the user's.
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Path.GetTempPath(), "PrintTests"))
         DatabaseTests.LoadReferenceData()
-        cCustomer.CompanyName = "Acme Mills"
+        cCustomer.CustomerIndex = "1" : cCustomer.CompanyName = "Acme Mills"
         cCustomer.Address0 = "12 Canal Road"
         DatabaseTests.NewWaterApplication()
     End Sub
@@ -101,5 +101,21 @@ Public Class PrintTests
         For Each sDataSheet As String In New String() {DATA_SHEET, CODE_DESCRIPTION, ZENDETEC_NAME, ZENDETEC_ADDRESS0, ZENDETEC_TELEPHONE, ZENDETEC_FAX}
             Assert.Equal(iPages, Regex.Matches(sText, sDataSheet).Count)
         Next
+    End Sub
+
+    ' No customer block for an application without a customer, and no comma after a fluid type
+    ' that has no fluid name.
+    <Fact>
+    Public Sub NoCustomerAndNoFluidNamePrintOnlyWhatIsThere()
+        cCustomer = New clsCustomer
+        cApplication.ApplicationFluid = ""
+        Dim fPrint As New frmPrint
+        fPrint.PrintCustomerData(Nothing)
+        Dim sText As String = PrintedText(fPrint)
+
+        Assert.Contains("Cooling water", sText)
+        Assert.DoesNotContain("Customer:", sText)
+        Assert.DoesNotContain("E-mail:", sText)
+        Assert.DoesNotContain("Water,", sText)
     End Sub
 End Class
