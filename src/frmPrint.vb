@@ -5,7 +5,8 @@ Option Explicit On
 ''' form itself is never shown. PrintCustomerData and PrintPreviewCustomerData gather the lines to
 ''' print: the customer, the application with its process conditions and calculated values, and
 ''' the specified meters that are to be printed. docApplication's PrintPage draws them, with the
-''' print header of frmPrintPreferences at the top of every page.
+''' print header of frmPrintPreferences and the data sheet's title, product and company at the top
+''' of every page.
 ''' </summary>
 Public Class frmPrint
     Inherits System.Windows.Forms.Form
@@ -52,23 +53,28 @@ Public Class frmPrint
     Public Sub PrintCustomerData(ByVal colMeters As Collection)
         Dim cMeter As clsSpecifiedMeter
 
-        sHeaderLines = Split(Replace(frmPrintPreferences.PrintHeader(), vbCr, ""), vbLf)
+        sHeaderLines = Split(Replace(frmPrintPreferences.PrintHeader(), vbCr, "") & vbLf & DATA_SHEET & ": " & CODE_DESCRIPTION & vbLf & _
+            ZENDETEC_NAME & ", " & ZENDETEC_ADDRESS0 & ", " & ZENDETEC_ADDRESS1 & vbLf & _
+            ZENDETEC_CITY & ", " & ZENDETEC_STATE & " " & ZENDETEC_POSTAL_CODE & "  " & ZENDETEC_COUNTRY & vbLf & _
+            ZENDETEC_TELEPHONE & "  " & ZENDETEC_FAX, vbLf)
         colPrintLines = New Collection
 
-        'customer; the address only where the customer's print flag is set
-        colPrintLines.Add("Customer: " & cCustomer.CompanyName)
-        colPrintLines.Add("Contact: " & cCustomer.FirstName & " " & cCustomer.LastName & "  " & cCustomer.Title)
-        If cCustomer.PrintAddress Then
-            colPrintLines.Add(cCustomer.Address0)
-            colPrintLines.Add(cCustomer.Address1)
-            colPrintLines.Add(cCustomer.City & ", " & cCustomer.State & " " & cCustomer.PostalCode & "  " & cCustomer.Country)
-            colPrintLines.Add("Phone: " & cCustomer.Telephone & " " & cCustomer.Extension & "  Fax: " & cCustomer.FAX & "  E-mail: " & cCustomer.Email)
+        'customer, where the application has one; the address only where the customer's print flag is set
+        If cCustomer.CustomerIndex <> "" Then
+            colPrintLines.Add("Customer: " & cCustomer.CompanyName)
+            colPrintLines.Add("Contact: " & cCustomer.FirstName & " " & cCustomer.LastName & "  " & cCustomer.Title)
+            If cCustomer.PrintAddress Then
+                colPrintLines.Add(cCustomer.Address0)
+                colPrintLines.Add(cCustomer.Address1)
+                colPrintLines.Add(cCustomer.City & ", " & cCustomer.State & " " & cCustomer.PostalCode & "  " & cCustomer.Country)
+                colPrintLines.Add("Phone: " & cCustomer.Telephone & " " & cCustomer.Extension & "  Fax: " & cCustomer.FAX & "  E-mail: " & cCustomer.Email)
+            End If
+            colPrintLines.Add("")
         End If
-        colPrintLines.Add("")
 
         'application, pipe and process conditions
         colPrintLines.Add("Application: " & cApplication.ApplicationName)
-        colPrintLines.Add("Fluid: " & cApplication.ApplicationFluidType & ", " & cApplication.ApplicationFluid)
+        colPrintLines.Add("Fluid: " & cApplication.ApplicationFluidType & IIf(cApplication.ApplicationFluid = "", "", ", " & cApplication.ApplicationFluid))
         With cApplication.cPipeData
             Select Case .ApplicationPipeType
                 Case "ANSI Pipe"

@@ -7,7 +7,7 @@ Public Class PrintTests
         ' The print header goes to a folder of the test's own, not the user's.
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Path.GetTempPath(), "PrintTests"))
         DatabaseTests.LoadReferenceData()
-        cCustomer.CompanyName = "Acme Mills"
+        cCustomer.CustomerIndex = "1" : cCustomer.CompanyName = "Acme Mills"
         cCustomer.Address0 = "12 Canal Road"
         DatabaseTests.NewWaterApplication()
     End Sub
@@ -89,12 +89,33 @@ Public Class PrintTests
         Dim controller As New System.Drawing.Printing.PreviewPrintController
         fPrint.docApplication.PrintController = controller
         fPrint.docApplication.Print()
-        Assert.True(controller.GetPreviewPageInfo().Length > 1)
+        Dim iPages As Integer = controller.GetPreviewPageInfo().Length
+        Assert.True(iPages > 1)
         fPrint.docApplication.PrintController = New System.Drawing.Printing.StandardPrintController
         Dim sText As String = PrintedText(fPrint)
 
         Assert.Contains("No Data", sText)
         Assert.Contains("FT-501", sText)
         Assert.Contains("FT-520", sText)
+        ' Every page carries the data sheet's title, product and company.
+        For Each sDataSheet As String In New String() {DATA_SHEET, CODE_DESCRIPTION, ZENDETEC_NAME, ZENDETEC_ADDRESS0, ZENDETEC_TELEPHONE, ZENDETEC_FAX}
+            Assert.Equal(iPages, Regex.Matches(sText, sDataSheet).Count)
+        Next
+    End Sub
+
+    ' No customer block for an application without a customer, and no comma after a fluid type
+    ' that has no fluid name.
+    <Fact>
+    Public Sub NoCustomerAndNoFluidNamePrintOnlyWhatIsThere()
+        cCustomer = New clsCustomer
+        cApplication.ApplicationFluid = ""
+        Dim fPrint As New frmPrint
+        fPrint.PrintCustomerData(Nothing)
+        Dim sText As String = PrintedText(fPrint)
+
+        Assert.Contains("Cooling water", sText)
+        Assert.DoesNotContain("Customer:", sText)
+        Assert.DoesNotContain("E-mail:", sText)
+        Assert.DoesNotContain("Water,", sText)
     End Sub
 End Class
