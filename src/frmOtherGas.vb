@@ -59,6 +59,11 @@ Partial Public Class frmOtherGas
         Me.Close()
     End Sub
 
+    ' Mono validates every box before a form closes; Cancel and the close box close it at once.
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
+
     Private Sub Values_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSpecificGravity.Validating, _
             txtCompressibility.Validating, txtViscosity.Validating
         e.Cancel = Not IsValueOK(CType(sender, System.Windows.Forms.TextBox))

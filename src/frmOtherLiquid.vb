@@ -61,6 +61,11 @@ Partial Public Class frmOtherLiquid
         Me.Close()
     End Sub
 
+    ' Mono validates every box before a form closes; Cancel and the close box close it at once.
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
+
     Private Sub Values_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtDensity.Validating, _
             txtViscosity.Validating
         e.Cancel = Not IsValueOK(CType(sender, System.Windows.Forms.TextBox))

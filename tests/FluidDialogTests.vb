@@ -88,4 +88,19 @@ Public Class FluidDialogTests
         Assert.Equal(nLiquids, RowCount("otherliquid"))
     End Sub
 
+    ' Cancel, and the close box (Close), close an untouched dialog without a message.
+    <Fact>
+    Public Sub CancelOrCloseEndsAnUntouchedDialog()
+        Dim fGas As New frmOtherGas
+        Dim fLiquid As New frmLiquifiedGas
+        fGas.Show()
+        fLiquid.Show()
+        Using boxes As New BoxAnswerer
+            fGas.btnCancel.PerformClick()
+            fLiquid.Close()
+            Assert.Empty(boxes.Titles)
+        End Using
+        Assert.True(fGas.IsDisposed And fLiquid.IsDisposed)
+    End Sub
+
 End Class
