@@ -452,6 +452,10 @@ Partial Public Class frmApplication
         End If
 
     End Sub
+    ' Mono validates every box before a form closes, and an empty one cancels the close.
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The timer is disabled first so SetupSpecifyForm runs only once.
         Timer1.Enabled = False

@@ -16,7 +16,6 @@ Public Class MainWindowTests
         Return f
     End Function
 
-    ' Disposed without Close: under Mono, closing validates every box, and an empty one cancels it.
     Friend Shared Sub CloseMainWindow(ByVal f As frmApplication)
         bApplicationChangesMade = False
         f.Dispose()
@@ -107,6 +106,20 @@ Public Class MainWindowTests
             f.btnClearPressure.PerformClick()
             Assert.Equal("", f.txtPressureMin.Text & f.txtPressureNom.Text & f.txtPressureMax.Text)
             Assert.Equal("50", f.txtFlowRateNom.Text)
+        Finally
+            CloseMainWindow(f)
+        End Try
+    End Sub
+
+    ' In its start state, with empty process boxes: the close box asks to save, as Exit does, and ends the window.
+    <Fact>
+    Public Sub CloseAsksToSaveAndEndsTheWindow()
+        Dim f As frmApplication = NewMainWindow()
+        Try
+            f.txtFlowRateMin.Text = "10"
+            f.Close()
+            Assert.Equal({"Save Application"}, boxes.Titles)
+            Assert.True(f.IsDisposed)
         Finally
             CloseMainWindow(f)
         End Try
