@@ -609,7 +609,7 @@ Partial Public Class frmApplication
     Private Sub mnuDatabaseLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDatabaseLoad.Click
         LoadFromDatabase()
     End Sub
-    Private Sub frmApplication_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmApplication_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
         ' This keeps the splash screen above the main form for as long as the splash is visible.
         If fmSplash.Visible Then
             fmSplash.BringToFront()
