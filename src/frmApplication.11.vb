@@ -458,6 +458,10 @@ Partial Public Class frmApplication
         End If
 
     End Sub
+    ' Mono validates every box before a form closes, and an empty one cancels the close.
+    Public Overrides Function ValidateChildren() As Boolean
+        Return True
+    End Function
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The timer is disabled first so SetupSpecifyForm runs only once.
         Timer1.Enabled = False
@@ -611,7 +615,7 @@ Partial Public Class frmApplication
     Private Sub mnuDatabaseLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDatabaseLoad.Click
         LoadFromDatabase()
     End Sub
-    Private Sub frmApplication_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmApplication_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
         ' This keeps the splash screen above the main form for as long as the splash is visible.
         If fmSplash.Visible Then
             fmSplash.BringToFront()
