@@ -289,6 +289,9 @@ Partial Public Class frmSpecifyMeter
 		' directly, which holds only while grid rows and table rows share the same order.
 		newRow.Item("OrderCode") = CStr(cCurrentlySpecifiedMeter.AvailableAccessories.Tables(0).Rows(dgAvailableAccessories.CurrentRowIndex).Item("ordercode"))
 		newRow.Item("description") = CStr(cCurrentlySpecifiedMeter.AvailableAccessories.Tables(0).Rows(dgAvailableAccessories.CurrentRowIndex).Item("description"))
+		' Unbound first: Mono's grid, bound to this table while it was empty, stops following its
+		' current row once a row is added (it is bound again below).
+		dgSelectedAccessories.DataSource = Nothing
 		dsSelectedAccessories.Tables(0).Rows.Add(newRow)
 		dsSelectedAccessories.AcceptChanges()
 		' AcceptChanges after Delete removes the row outright. Without it the deleted row would

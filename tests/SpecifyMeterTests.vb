@@ -116,6 +116,22 @@ Public Class SpecifyMeterTests
                    End Sub)
     End Sub
 
+    ' A new meter's third accessory, chosen in the grid, is the one + counts and Remove takes out.
+    <Fact>
+    Public Sub ChosenAccessoryIsCountedAndRemoved()
+        Specify(2, Sub(s)
+                       s.TabControl1.SelectedTab = s.tpAccessories
+                       s.btnAdd.PerformClick() : s.btnAdd.PerformClick() : s.btnAdd.PerformClick()
+                       s.dgSelectedAccessories.CurrentRowIndex = 2
+                       s.btnIncrement.PerformClick()
+                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
+                       Assert.Equal("2", m.SelectedAccessories.Tables(0).Rows(2)("Qty"))
+                       s.btnRemoveItem.PerformClick()
+                       Assert.Equal(2, m.SelectedAccessories.Tables(0).Rows.Count)
+                       Assert.Empty(m.SelectedAccessories.Tables(0).Select("Qty = '2'"))
+                   End Sub)
+    End Sub
+
     <Fact>
     Public Sub StoredApplicationReadsBackWithMeterAndAccessories()
         Specify(2, Sub(s)
