@@ -84,10 +84,9 @@ Partial Public Class frmSpecifyMeter
     End Sub
 
     Public Sub AddToCollection()
-        ' The key is the 1-based position the meter will take. Collection.Add raises an error if
-        ' that key is already in use.
+        ' The 1-based position the meter will take; no key, as positions shift when one is deleted.
         iMeterIndex = colSpecifiedMeters.Count + 1
-        colSpecifiedMeters.Add(cCurrentlySpecifiedMeter, CStr(iMeterIndex))
+        colSpecifiedMeters.Add(cCurrentlySpecifiedMeter)
         bApplicationChangesMade = True
         btnDatabaseStore.Enabled = True
         ToolBar1.Buttons.Item(6).Enabled = True

@@ -132,6 +132,32 @@ Public Class SpecifyMeterTests
                    End Sub)
     End Sub
 
+    ' Specify Meter three times, the first meter deleted in the second window: the third is added.
+    <Fact>
+    Public Sub MeterSpecifiedAfterADeleteIsAdded()
+        Dim f As frmApplication = MainWindowTests.WaterApplication()
+        Dim bDeleted As Boolean = False
+        colSpecifiedMeters = Nothing
+        Try
+            Using New BoxAnswerer(actOther:=Sub(fm)
+                                                Dim s As frmSpecifyMeter = TryCast(fm, frmSpecifyMeter)
+                                                If s Is Nothing Then Exit Sub
+                                                If colSpecifiedMeters.Count = 2 And Not bDeleted Then s.btnPrevious.PerformClick() : s.btnDelete.PerformClick() : bDeleted = True
+                                                s.Close()
+                                            End Sub)
+                f.btnSizeMeters.PerformClick()
+                f.fgSizedMeters.Col = 2 : f.fgSizedMeters.ColSel = 2
+                For i As Integer = 1 To 3
+                    f.btnSpecifyMeter.Enabled = True
+                    f.btnSpecifyMeter.PerformClick()
+                Next
+            End Using
+            Assert.Equal(2, colSpecifiedMeters.Count)
+        Finally
+            MainWindowTests.CloseMainWindow(f)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub StoredApplicationReadsBackWithMeterAndAccessories()
         Specify(2, Sub(s)
