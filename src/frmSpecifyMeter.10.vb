@@ -190,7 +190,7 @@ Partial Public Class frmSpecifyMeter
     End Sub
 
     Private Sub cbDoNotPrintMeter_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbDoNotPrintMeter.CheckedChanged
-
+        cCurrentlySpecifiedMeter.PrintInfo = cbDoNotPrintMeter.Checked
     End Sub
 
     Private Sub mnuSaveToFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveToFile.Click

@@ -158,6 +158,18 @@ Public Class SpecifyMeterTests
         End Try
     End Sub
 
+    ' "Do not print this meter", ticked or cleared as the last change, reaches the meter.
+    <Fact>
+    Public Sub DoNotPrintReachesTheMeterAtOnce()
+        Specify(2, Sub(s)
+                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
+                       s.cbDoNotPrintMeter.Checked = True
+                       Assert.True(m.PrintInfo)
+                       s.cbDoNotPrintMeter.Checked = False
+                       Assert.False(m.PrintInfo)
+                   End Sub)
+    End Sub
+
     <Fact>
     Public Sub StoredApplicationReadsBackWithMeterAndAccessories()
         Specify(2, Sub(s)
