@@ -348,12 +348,15 @@ Partial Public Class frmSpecifyMeter
     End Sub
 
     ''' <summary>
-    ''' Hands the load on to the main window. True when another stored application was opened.
+    ''' Hands the load on to the main window. True when another stored application was opened;
+    ''' its meters, which btnDatabaseLoad_Click then clears, are put back as this window closes.
     ''' </summary>
     Private Function LoadApplicationFromDatabase() As Boolean
         Dim sApplicationIndex As String = cApplication.ApplicationIndex
 
         fmApplicationForm.LoadApplicationFromDatabase()
+        Dim colLoaded As Collection = colSpecifiedMeters
+        AddHandler Closing, Sub() colSpecifiedMeters = colLoaded
         Return cApplication.ApplicationIndex <> sApplicationIndex
     End Function
 

@@ -193,6 +193,24 @@ Public Class SpecifyMeterTests
                    End Sub)
     End Sub
 
+    ' Database Load from this window, after two stores: the first application arrives with its own meter.
+    <Fact>
+    Public Sub DatabaseLoadBringsTheApplicationsMeters()
+        Specify(2, Sub(s)
+                       cApplication.ApplicationIndex = "0"
+                       cCustomer.CustomerIndex = "0" : cCustomer.CompanyName = " "
+                       s.btnDatabaseStore.PerformClick()
+                       s.TabControl1.SelectedTab = s.tpAccessories
+                       s.btnAdd.PerformClick()
+                       s.btnDatabaseStore.PerformClick()
+                       Using New BoxAnswerer(actOther:=Sub(fm) If TypeOf fm Is frmDataBaseOpen Then CType(fm, frmDataBaseOpen).btnOpen.PerformClick())
+                           s.btnDatabaseLoad.PerformClick()
+                       End Using
+                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
+                       Assert.Equal(0, m.SelectedAccessories.Tables(0).Rows.Count)
+                   End Sub)
+    End Sub
+
     ' A second meter through the parent-model combo, Yes to its question; then Previous, Next and Delete.
     <Fact>
     Public Sub PreviousNextAndDeleteWalkTheSpecifiedMeters()
