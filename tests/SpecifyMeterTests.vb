@@ -116,6 +116,60 @@ Public Class SpecifyMeterTests
                    End Sub)
     End Sub
 
+    ' A new meter's third accessory, chosen in the grid, is the one + counts and Remove takes out.
+    <Fact>
+    Public Sub ChosenAccessoryIsCountedAndRemoved()
+        Specify(2, Sub(s)
+                       s.TabControl1.SelectedTab = s.tpAccessories
+                       s.btnAdd.PerformClick() : s.btnAdd.PerformClick() : s.btnAdd.PerformClick()
+                       s.dgSelectedAccessories.CurrentRowIndex = 2
+                       s.btnIncrement.PerformClick()
+                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
+                       Assert.Equal("2", m.SelectedAccessories.Tables(0).Rows(2)("Qty"))
+                       s.btnRemoveItem.PerformClick()
+                       Assert.Equal(2, m.SelectedAccessories.Tables(0).Rows.Count)
+                       Assert.Empty(m.SelectedAccessories.Tables(0).Select("Qty = '2'"))
+                   End Sub)
+    End Sub
+
+    ' Specify Meter three times, the first meter deleted in the second window: the third is added.
+    <Fact>
+    Public Sub MeterSpecifiedAfterADeleteIsAdded()
+        Dim f As frmApplication = MainWindowTests.WaterApplication()
+        Dim bDeleted As Boolean = False
+        colSpecifiedMeters = Nothing
+        Try
+            Using New BoxAnswerer(actOther:=Sub(fm)
+                                                Dim s As frmSpecifyMeter = TryCast(fm, frmSpecifyMeter)
+                                                If s Is Nothing Then Exit Sub
+                                                If colSpecifiedMeters.Count = 2 And Not bDeleted Then s.btnPrevious.PerformClick() : s.btnDelete.PerformClick() : bDeleted = True
+                                                s.Close()
+                                            End Sub)
+                f.btnSizeMeters.PerformClick()
+                f.fgSizedMeters.Col = 2 : f.fgSizedMeters.ColSel = 2
+                For i As Integer = 1 To 3
+                    f.btnSpecifyMeter.Enabled = True
+                    f.btnSpecifyMeter.PerformClick()
+                Next
+            End Using
+            Assert.Equal(2, colSpecifiedMeters.Count)
+        Finally
+            MainWindowTests.CloseMainWindow(f)
+        End Try
+    End Sub
+
+    ' "Do not print this meter", ticked or cleared as the last change, reaches the meter.
+    <Fact>
+    Public Sub DoNotPrintReachesTheMeterAtOnce()
+        Specify(2, Sub(s)
+                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
+                       s.cbDoNotPrintMeter.Checked = True
+                       Assert.True(m.PrintInfo)
+                       s.cbDoNotPrintMeter.Checked = False
+                       Assert.False(m.PrintInfo)
+                   End Sub)
+    End Sub
+
     <Fact>
     Public Sub StoredApplicationReadsBackWithMeterAndAccessories()
         Specify(2, Sub(s)
@@ -136,6 +190,24 @@ Public Class SpecifyMeterTests
                        Assert.Equal("1.5-inch", m.MeterSizeName)
                        Assert.Equal("F", m.ProcessConnection_Flange)
                        Assert.Equal("RD", CStr(m.SelectedAccessories.Tables("Accessories").Rows(0)("OrderCode")))
+                   End Sub)
+    End Sub
+
+    ' Database Load from this window, after two stores: the first application arrives with its own meter.
+    <Fact>
+    Public Sub DatabaseLoadBringsTheApplicationsMeters()
+        Specify(2, Sub(s)
+                       cApplication.ApplicationIndex = "0"
+                       cCustomer.CustomerIndex = "0" : cCustomer.CompanyName = " "
+                       s.btnDatabaseStore.PerformClick()
+                       s.TabControl1.SelectedTab = s.tpAccessories
+                       s.btnAdd.PerformClick()
+                       s.btnDatabaseStore.PerformClick()
+                       Using New BoxAnswerer(actOther:=Sub(fm) If TypeOf fm Is frmDataBaseOpen Then CType(fm, frmDataBaseOpen).btnOpen.PerformClick())
+                           s.btnDatabaseLoad.PerformClick()
+                       End Using
+                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
+                       Assert.Equal(0, m.SelectedAccessories.Tables(0).Rows.Count)
                    End Sub)
     End Sub
 
