@@ -109,6 +109,7 @@ Public Class SlipTests
         Dim f As frmApplication = MainWindowTests.WaterApplication()
         Try
             cApplication.ApplicationIndex = "0" : cCustomer.CustomerIndex = "0" : cCustomer.CompanyName = " "
+            colSpecifiedMeters = Nothing
             f.StoreToDatabase()
             colSpecifiedMeters = New Collection
             colSpecifiedMeters.Add(New clsSpecifiedMeter)
