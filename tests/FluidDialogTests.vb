@@ -77,8 +77,8 @@ Public Class FluidDialogTests
         Using New BoxAnswerer
             fGas.btnOK.PerformClick()
             fLiquid.btnOK.PerformClick()
-            fGas.Close()
-            fLiquid.Close()
+            fGas.Dispose()
+            fLiquid.Dispose()
         End Using
 
         Assert.NotEqual(DialogResult.OK, fGas.btnOK.DialogResult)

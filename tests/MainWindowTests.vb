@@ -78,6 +78,8 @@ Public Class MainWindowTests
         Assert.Equal(0, boxes.Titles.Count)
     End Sub
 
+    ' The insertion meter and three inline sizes, each column as wide as its widest text
+    ' (EnterGridData measures the texts with a label, ResizeGridCells hands the widest to FormatString).
     <Fact>
     Public Sub SizeMetersFillsTheSizedMetersGrid()
         Dim f As frmApplication = WaterApplication()
@@ -86,8 +88,17 @@ Public Class MainWindowTests
             Assert.Equal(0, boxes.Titles.Count)
             Assert.True(f.gbSizedMeters.Visible)
             Assert.Equal("Application", f.btnAddEditFluid.Text)
-            Assert.True(colSizedMeters.Count > 0)
             Assert.Equal(colSizedMeters.Count + 1, f.fgSizedMeters.Cols)
+            Dim sSizes As New List(Of String)
+            With f.fgSizedMeters
+                For c As Integer = 1 To .Cols - 1
+                    .Col = c : .Row = 1
+                    sSizes.Add(.Text)
+                    .Row = 4
+                    Assert.True(.ColWidth(c) \ 15 >= TextRenderer.MeasureText(.Text, .Font).Width, .Text)
+                Next
+            End With
+            Assert.Equal(New String() {"2", "1.5-inch", "2-inch", "3-inch"}, sSizes.ToArray)
         Finally
             CloseMainWindow(f)
         End Try

@@ -74,7 +74,7 @@ Public Class SlipTests
 
     ' Schedule 80 in a 2-inch pipe: 1.939 in, so 50 gal/min runs at 4.78 * (2.067 / 1.939)^2 ft/s.
     ' The Other pipe's first sizes, 28.5 in inside and a 0.5 in wall, make 29.5 in outside, as the
-    ' boxes' own checks make it.
+    ' boxes' own checks make it (the box is emptied first, and no error is shown).
     <Fact>
     Public Sub PipeChoicesShowTheirOwnSizes()
         Dim f As frmApplication = MainWindowTests.WaterApplication()
@@ -82,26 +82,15 @@ Public Class SlipTests
             f.cboPipeSchedule.Text = "80"
             Assert.Equal("1.939", f.txtInsideDiameter.Text)
             Assert.InRange(CDbl(f.lblPipeVelocityNom.Text), 5.42, 5.45)
+            f.txtOtherOutsideDia.Text = ""
             f.cboTypeOfPipe.Text = "Other"
             Assert.Equal("29.5", f.txtOtherOutsideDia.Text)
+            Assert.Empty(boxes.Titles)
         Finally
             MainWindowTests.CloseMainWindow(f)
         End Try
     End Sub
 
-    ' Moving the inline meter's input power away from loop power rebuilds its own output list.
-    <Fact>
-    Public Sub InlineInputPowerLeavesTheInsertionOutputCode()
-        SpecifyMeterTests.Specify(2, Sub(s)
-                                         SpecifyMeterTests.Pick(s.cboM22ProcessFluid, "Mass flow, temperature")
-                                         Dim sM23Code As String = s.txtM23OutputSignal.Text
-                                         SpecifyMeterTests.Pick(s.cboM22InputPower, "2-wire loop powered, 12 to 36 VDC")
-                                         Assert.Equal("V4LH", s.txtM22OutputSignal.Text)
-                                         SpecifyMeterTests.Pick(s.cboM22InputPower, "100 to 240 VAC, 50/60 Hz")
-                                         Assert.Equal(sM23Code, s.txtM23OutputSignal.Text)
-                                         Assert.Equal("V3H", s.txtM22OutputSignal.Text)
-                                     End Sub)
-    End Sub
     ' The tool bar's Database Load, as the Database Load button, starts the loaded application
     ' without the meters of the one before.
     <Fact>

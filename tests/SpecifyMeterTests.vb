@@ -2,10 +2,6 @@
 ' column chosen and Specify Meter clicked; the steps run while the window is up, then it closes.
 Public Class SpecifyMeterTests
 
-    Private Shared Function Ctl(ByVal f As Control, ByVal sName As String) As Object
-        Return f.Controls.Find(sName, True)(0)
-    End Function
-
     ' The description's order code in a feature table, as the window's combo handlers find it.
     Private Shared Function Code(ByVal ds As DataSet, ByVal sTable As String, ByVal cbo As ComboBox) As String
         Return CStr(ds.Tables(sTable).Select("description = '" & cbo.Text & "'")(0)("ordercode"))
@@ -55,11 +51,16 @@ Public Class SpecifyMeterTests
         If exFailed IsNot Nothing Then Throw New Exception("in the window", exFailed)
     End Sub
 
+    ' The input power rebuilds the inline meter's own output code, not the insertion meter's.
     <Fact>
     Public Sub InlineMeterCodeFollowsCombosAndSizeResizes()
         Specify(2, Sub(s)
                        Pick(s.cboM22ProcessFluid, "Mass flow, temperature")
+                       Dim sM23Code As String = s.txtM23OutputSignal.Text
+                       Pick(s.cboM22InputPower, "2-wire loop powered, 12 to 36 VDC")
+                       Assert.Equal("V4LH", s.txtM22OutputSignal.Text)
                        Pick(s.cboM22InputPower, "100 to 240 VAC, 50/60 Hz")
+                       Assert.Equal(sM23Code, s.txtM23OutputSignal.Text)
                        Pick(s.cboM22DisplayOption, "No display")
                        Pick(s.cboM22Size, "4-inch")
                        Pick(s.cboM22Flange, "ANSI 300# Flange")
@@ -93,42 +94,28 @@ Public Class SpecifyMeterTests
                    End Sub)
     End Sub
 
+    ' The accessory chosen in the grid, the third of a new meter's, is the one + and - count and
+    ' Remove takes out.
     <Fact>
     Public Sub AccessoriesAddCountAndRemove()
         Specify(2, Sub(s)
                        Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
                        Dim iAvailable As Integer = m.AvailableAccessories.Tables(0).Rows.Count
                        s.TabControl1.SelectedTab = s.tpAccessories
-                       s.btnAdd.PerformClick()
-                       s.btnAdd.PerformClick()
+                       s.btnAdd.PerformClick() : s.btnAdd.PerformClick() : s.btnAdd.PerformClick()
+                       s.dgSelectedAccessories.CurrentRowIndex = 2
                        s.btnIncrement.PerformClick()
                        s.btnIncrement.PerformClick()
                        s.btnDecrement.PerformClick()
                        Dim dt As DataTable = m.SelectedAccessories.Tables(0)
-                       Assert.Equal(2, dt.Rows.Count)
-                       Assert.Equal(iAvailable - 2, m.AvailableAccessories.Tables(0).Rows.Count)
-                       Assert.Equal("2", dt.Rows(s.dgSelectedAccessories.CurrentRowIndex)("Qty"))
+                       Assert.Equal(iAvailable - 3, m.AvailableAccessories.Tables(0).Rows.Count)
+                       Assert.Equal("2", dt.Rows(2)("Qty"))
                        s.btnRemoveItem.PerformClick()
-                       Assert.Equal(1, m.SelectedAccessories.Tables(0).Rows.Count)
+                       Assert.Equal(2, dt.Rows.Count)
+                       Assert.Empty(dt.Select("Qty = '2'"))
                        s.btnRemoveAll.PerformClick()
                        Assert.Equal(0, m.SelectedAccessories.Tables(0).Rows.Count)
                        Assert.Equal(iAvailable, m.AvailableAccessories.Tables(0).Rows.Count)
-                   End Sub)
-    End Sub
-
-    ' A new meter's third accessory, chosen in the grid, is the one + counts and Remove takes out.
-    <Fact>
-    Public Sub ChosenAccessoryIsCountedAndRemoved()
-        Specify(2, Sub(s)
-                       s.TabControl1.SelectedTab = s.tpAccessories
-                       s.btnAdd.PerformClick() : s.btnAdd.PerformClick() : s.btnAdd.PerformClick()
-                       s.dgSelectedAccessories.CurrentRowIndex = 2
-                       s.btnIncrement.PerformClick()
-                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
-                       Assert.Equal("2", m.SelectedAccessories.Tables(0).Rows(2)("Qty"))
-                       s.btnRemoveItem.PerformClick()
-                       Assert.Equal(2, m.SelectedAccessories.Tables(0).Rows.Count)
-                       Assert.Empty(m.SelectedAccessories.Tables(0).Select("Qty = '2'"))
                    End Sub)
     End Sub
 
@@ -170,6 +157,8 @@ Public Class SpecifyMeterTests
                    End Sub)
     End Sub
 
+    ' The database keeps no material for an inline meter: shown again, the meter keeps the
+    ' material code in front of its size code.
     <Fact>
     Public Sub StoredApplicationReadsBackWithMeterAndAccessories()
         Specify(2, Sub(s)
@@ -190,6 +179,12 @@ Public Class SpecifyMeterTests
                        Assert.Equal("1.5-inch", m.MeterSizeName)
                        Assert.Equal("F", m.ProcessConnection_Flange)
                        Assert.Equal("RD", CStr(m.SelectedAccessories.Tables("Accessories").Rows(0)("OrderCode")))
+                       Assert.Equal("S015", m.ProbeLength_MeterSize)
+                       ' As in a window opened by Database Load, no material is picked yet.
+                       s.cboM22Material.SelectedIndex = -1
+                       s.UpdateForm(m)
+                       Assert.Equal("S015", m.ProbeLength_MeterSize)
+                       Assert.Equal("316L Stainless Steel", s.cboM22Material.Text)
                    End Sub)
     End Sub
 
