@@ -204,20 +204,6 @@ Partial Public Class frmOptions
         bHasChanges = False
     End Sub
 
-    ' --- Lists one unit table of dsgDataSetUnits in keyorder, as SetupProcessUnits does, and shows sUnit
-    Private Sub FillUnitCombo(ByVal cboUnit As System.Windows.Forms.ComboBox, ByVal sTable As String, ByVal sUnit As String)
-        Dim myView As New DataView(dsgDataSetUnits.Tables(sTable))
-        Dim i As Integer
-
-        myView.Sort = "keyorder ASC"
-        cboUnit.Items.Clear()
-        For i = 0 To myView.Count - 1
-            cboUnit.Items.Add(myView.Item(i).Item("abbrv"))
-        Next
-        cboUnit.Text = sUnit
-        myView.Dispose()
-    End Sub
-
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
         ChangeDefaultValues()
         ' The defaults are stored now, so the caller refreshes its units even if Cancel follows.

@@ -11,15 +11,7 @@ Partial Public Class frmOtherGas
     End Sub
 
     Private Sub frmOtherGas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim myView As New DataView(dsgDataSetUnits.Tables("Viscosity"))
-        Dim i As Integer
-
-        myView.Sort = "keyorder ASC"
-        For i = 0 To myView.Count - 1
-            cboViscosityUnit.Items.Add(myView.Item(i).Item("abbrv"))
-        Next
-        cboViscosityUnit.Text = "cP"
-        myView.Dispose()
+        FillUnitCombo(cboViscosityUnit, "Viscosity", "cP")
     End Sub
 
     ''' <summary>
@@ -35,7 +27,7 @@ Partial Public Class frmOtherGas
             Exit Sub
         End If
         txtName.BackColor = System.Drawing.Color.White
-        If Not (IsValueOK(txtSpecificGravity) AndAlso IsValueOK(txtCompressibility) AndAlso IsValueOK(txtViscosity)) Then Exit Sub
+        If Not (IsValueOK(txtSpecificGravity, "Gas") AndAlso IsValueOK(txtCompressibility, "Gas") AndAlso IsValueOK(txtViscosity, "Gas")) Then Exit Sub
 
         cViscosity.ViscosityValue = CDbl(txtViscosity.Text)
         cViscosity.ViscosityUnit = cboViscosityUnit.Text
@@ -66,21 +58,7 @@ Partial Public Class frmOtherGas
 
     Private Sub Values_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSpecificGravity.Validating, _
             txtCompressibility.Validating, txtViscosity.Validating
-        e.Cancel = Not IsValueOK(CType(sender, System.Windows.Forms.TextBox))
+        e.Cancel = Not IsValueOK(CType(sender, System.Windows.Forms.TextBox), "Gas")
     End Sub
-
-    ' --- A property that is not a number is refused and its box turns yellow
-    Private Function IsValueOK(ByVal txtValue As System.Windows.Forms.TextBox) As Boolean
-        Dim dNum As Double
-        Try
-            dNum = CDbl(txtValue.Text)
-            txtValue.BackColor = System.Drawing.Color.White
-            Return True
-        Catch ex As Exception
-            MsgBox("Gas Property Value Error", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, "Value Error")
-            txtValue.BackColor = System.Drawing.Color.Yellow
-            Return False
-        End Try
-    End Function
 
 End Class

@@ -15,19 +15,6 @@ Partial Public Class frmOtherLiquid
         FillUnitCombo(cboViscosityUnit, "Viscosity")
     End Sub
 
-    ' --- Lists one unit table of dsgDataSetUnits in keyorder; the first unit is the default
-    Private Sub FillUnitCombo(ByVal cboUnit As System.Windows.Forms.ComboBox, ByVal sTable As String)
-        Dim myView As New DataView(dsgDataSetUnits.Tables(sTable))
-        Dim i As Integer
-
-        myView.Sort = "keyorder ASC"
-        For i = 0 To myView.Count - 1
-            cboUnit.Items.Add(myView.Item(i).Item("abbrv"))
-        Next
-        If cboUnit.Items.Count > 0 Then cboUnit.SelectedIndex = 0
-        myView.Dispose()
-    End Sub
-
     ''' <summary>
     ''' The liquid goes, with its units as chosen, into the table of OleDbInsertCommand1 that the
     ''' fluid list reads (otherliquid; liquifiedgas for frmLiquifiedGas).
@@ -39,7 +26,7 @@ Partial Public Class frmOtherLiquid
             Exit Sub
         End If
         txtName.BackColor = System.Drawing.Color.White
-        If Not (IsValueOK(txtDensity) AndAlso IsValueOK(txtViscosity)) Then Exit Sub
+        If Not (IsValueOK(txtDensity, "Liquid") AndAlso IsValueOK(txtViscosity, "Liquid")) Then Exit Sub
 
         Try
             OleDbInsertCommand1.Parameters(0).Value = txtName.Text
@@ -68,21 +55,7 @@ Partial Public Class frmOtherLiquid
 
     Private Sub Values_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtDensity.Validating, _
             txtViscosity.Validating
-        e.Cancel = Not IsValueOK(CType(sender, System.Windows.Forms.TextBox))
+        e.Cancel = Not IsValueOK(CType(sender, System.Windows.Forms.TextBox), "Liquid")
     End Sub
-
-    ' --- A property that is not a number is refused and its box turns yellow
-    Private Function IsValueOK(ByVal txtValue As System.Windows.Forms.TextBox) As Boolean
-        Dim dNum As Double
-        Try
-            dNum = CDbl(txtValue.Text)
-            txtValue.BackColor = System.Drawing.Color.White
-            Return True
-        Catch ex As Exception
-            MsgBox("Liquid Property Value Error", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, "Value Error")
-            txtValue.BackColor = System.Drawing.Color.Yellow
-            Return False
-        End Try
-    End Function
 
 End Class

@@ -110,4 +110,37 @@ Module modGlobals
     Public dsDataSetM23Features As New DataSet
     Public bApplicationChangesMade As Boolean
 
+    ' --- Lists one unit table of dsgDataSetUnits in keyorder, as SetupProcessUnits does, and shows
+    ' sUnit, or the first unit where none is given
+    Public Sub FillUnitCombo(ByVal cboUnit As System.Windows.Forms.ComboBox, ByVal sTable As String, Optional ByVal sUnit As String = "")
+        Dim myView As New DataView(dsgDataSetUnits.Tables(sTable))
+        Dim i As Integer
+
+        myView.Sort = "keyorder ASC"
+        cboUnit.Items.Clear()
+        For i = 0 To myView.Count - 1
+            cboUnit.Items.Add(myView.Item(i).Item("abbrv"))
+        Next
+        If sUnit <> "" Then
+            cboUnit.Text = sUnit
+        ElseIf cboUnit.Items.Count > 0 Then
+            cboUnit.SelectedIndex = 0
+        End If
+        myView.Dispose()
+    End Sub
+
+    ' --- A fluid property that is not a number is refused and its box turns yellow
+    Public Function IsValueOK(ByVal txtValue As System.Windows.Forms.TextBox, ByVal sFluid As String) As Boolean
+        Dim dNum As Double
+        Try
+            dNum = CDbl(txtValue.Text)
+            txtValue.BackColor = System.Drawing.Color.White
+            Return True
+        Catch ex As Exception
+            MsgBox(sFluid & " Property Value Error", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, "Value Error")
+            txtValue.BackColor = System.Drawing.Color.Yellow
+            Return False
+        End Try
+    End Function
+
 End Module
