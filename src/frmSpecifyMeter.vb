@@ -349,13 +349,19 @@ Partial Public Class frmSpecifyMeter
 
     ''' <summary>
     ''' Hands the load on to the main window. True when another stored application was opened;
-    ''' its meters, which btnDatabaseLoad_Click then clears, are put back as this window closes.
+    ''' its meters, which btnDatabaseLoad_Click then clears, are put back as this window closes,
+    ''' each with its own available accessories as SetupSpecifyForm gives them.
     ''' </summary>
     Private Function LoadApplicationFromDatabase() As Boolean
         Dim sApplicationIndex As String = cApplication.ApplicationIndex
 
         fmApplicationForm.LoadApplicationFromDatabase()
         Dim colLoaded As Collection = colSpecifiedMeters
+        If Not colLoaded Is Nothing Then
+            For Each cMeter As clsSpecifiedMeter In colLoaded
+                RemoveAvailableAccessories(cMeter)
+            Next
+        End If
         AddHandler Closing, Sub() colSpecifiedMeters = colLoaded
         Return cApplication.ApplicationIndex <> sApplicationIndex
     End Function

@@ -18,8 +18,9 @@ Public Class PrintTests
         Meter.PrintInfo = bDoNotPrint
     End Function
 
+    Private Shared ReadOnly sFile As String = Path.Combine(Path.GetTempPath(), "PrintTests.ps")
+
     Private Shared Function PrintedText(ByVal fPrint As frmPrint) As String
-        Dim sFile As String = Path.Combine(Path.GetTempPath(), "PrintTests.ps")
         File.Delete(sFile)
         fPrint.docApplication.PrinterSettings.PrintToFile = True
         fPrint.docApplication.PrinterSettings.PrintFileName = sFile
@@ -86,14 +87,11 @@ Public Class PrintTests
 
         Dim fPrint As New frmPrint
         fPrint.PrintCustomerData(colMeters)
-        Dim controller As New System.Drawing.Printing.PreviewPrintController
-        fPrint.docApplication.PrintController = controller
-        fPrint.docApplication.Print()
-        Dim iPages As Integer = controller.GetPreviewPageInfo().Length
-        Assert.True(iPages > 1)
-        fPrint.docApplication.PrintController = New System.Drawing.Printing.StandardPrintController
         Dim sText As String = PrintedText(fPrint)
+        ' The pages of this same print, as its PostScript states them.
+        Dim iPages As Integer = CInt(Regex.Match(File.ReadAllText(sFile), "%%Pages: (\d+)").Groups(1).Value)
 
+        Assert.True(iPages > 1)
         Assert.Contains("No Data", sText)
         Assert.Contains("FT-501", sText)
         Assert.Contains("FT-520", sText)

@@ -188,7 +188,8 @@ Public Class SpecifyMeterTests
                    End Sub)
     End Sub
 
-    ' Database Load from this window, after two stores: the first application arrives with its own meter.
+    ' Database Load from this window, after two stores: the first application arrives with its own
+    ' meter, which offers the inline accessories again.
     <Fact>
     Public Sub DatabaseLoadBringsTheApplicationsMeters()
         Specify(2, Sub(s)
@@ -203,6 +204,7 @@ Public Class SpecifyMeterTests
                        End Using
                        Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
                        Assert.Equal(0, m.SelectedAccessories.Tables(0).Rows.Count)
+                       Assert.Single(m.AvailableAccessories.Tables(0).Select("OrderCode = 'CC'"))
                    End Sub)
     End Sub
 
