@@ -350,10 +350,12 @@ Partial Public Class frmSpecifyMeter
     ''' <summary>
     ''' Hands the load on to the main window. True when another stored application was opened;
     ''' its meters, which btnDatabaseLoad_Click then clears, are put back as this window closes,
-    ''' each with its own available accessories as SetupSpecifyForm gives them.
+    ''' each with its own available accessories as SetupSpecifyForm gives them. The list that this
+    ''' window shows, which RemoveAvailableAccessories replaces, is kept for a window that stays open.
     ''' </summary>
     Private Function LoadApplicationFromDatabase() As Boolean
         Dim sApplicationIndex As String = cApplication.ApplicationIndex
+        Dim dsShown As DataSet = dsAvailableAccessories
 
         fmApplicationForm.LoadApplicationFromDatabase()
         Dim colLoaded As Collection = colSpecifiedMeters
@@ -362,6 +364,7 @@ Partial Public Class frmSpecifyMeter
                 RemoveAvailableAccessories(cMeter)
             Next
         End If
+        dsAvailableAccessories = dsShown
         AddHandler Closing, Sub() colSpecifiedMeters = colLoaded
         Return cApplication.ApplicationIndex <> sApplicationIndex
     End Function

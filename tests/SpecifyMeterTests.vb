@@ -208,6 +208,20 @@ Public Class SpecifyMeterTests
                    End Sub)
     End Sub
 
+    ' A cancelled Database Load leaves the window as it was: with every accessory taken, Add adds nothing.
+    <Fact>
+    Public Sub CancelledDatabaseLoadKeepsTheShownAccessories()
+        Specify(2, Sub(s)
+                       s.TabControl1.SelectedTab = s.tpAccessories
+                       s.btnAdd.PerformClick() : s.btnAdd.PerformClick() : s.btnAdd.PerformClick()
+                       Using New BoxAnswerer(DialogResult.No, Sub(fm) If TypeOf fm Is frmDataBaseOpen Then CType(fm, frmDataBaseOpen).btnCancel.PerformClick())
+                           s.btnDatabaseLoad.PerformClick()
+                       End Using
+                       s.btnAdd.PerformClick()
+                       Assert.Equal(3, CType(colSpecifiedMeters(1), clsSpecifiedMeter).SelectedAccessories.Tables(0).Rows.Count)
+                   End Sub)
+    End Sub
+
     ' A second meter through the parent-model combo, Yes to its question; then Previous, Next and Delete.
     <Fact>
     Public Sub PreviousNextAndDeleteWalkTheSpecifiedMeters()
