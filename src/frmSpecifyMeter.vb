@@ -465,4 +465,15 @@ Partial Public Class frmSpecifyMeter
         mnuStoreToDatabase.Enabled = True
     End Sub
 
+    ' Mono's DataGrid edits its current cell when it takes the focus, read-only or not; with no
+    ' rows it edits row 0 and throws, unless the bound table offers no new row. Its Tab, arrow and
+    ' End keys move to a row -1 there and throw too, so an empty grid keeps its keys to itself.
+    Private Sub dgAccessories_DataSourceChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgSelectedAccessories.DataSourceChanged, dgAvailableAccessories.DataSourceChanged
+        If TypeOf sender.DataSource Is DataTable Then sender.DataSource.DefaultView.AllowNew = False
+    End Sub
+
+    Private Sub dgAccessories_PreviewKeyDown(ByVal sender As Object, ByVal e As PreviewKeyDownEventArgs) Handles dgSelectedAccessories.PreviewKeyDown, dgAvailableAccessories.PreviewKeyDown
+        e.IsInputKey = TypeOf sender.DataSource Is DataTable AndAlso sender.DataSource.Rows.Count = 0
+    End Sub
+
 End Class

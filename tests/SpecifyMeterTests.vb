@@ -119,6 +119,22 @@ Public Class SpecifyMeterTests
                    End Sub)
     End Sub
 
+    ' An accessory list with no rows takes the focus, as a click gives it, and then the Tab key, and
+    ' the window stays up: the new meter's Selected list, then the Available list once its three
+    ' accessories are added.
+    <Fact>
+    Public Sub EmptyAccessoryListTakesTheFocus()
+        Specify(2, Sub(s)
+                       s.TabControl1.SelectedTab = s.tpAccessories
+                       s.dgSelectedAccessories.Select()
+                       s.btnAdd.PerformClick() : s.btnAdd.PerformClick() : s.btnAdd.PerformClick()
+                       s.dgAvailableAccessories.Select()
+                       Dim msgTab As Message = Message.Create(s.dgAvailableAccessories.Handle, &H100, New IntPtr(Keys.Tab), IntPtr.Zero)
+                       s.dgAvailableAccessories.PreProcessControlMessage(msgTab)
+                       Assert.True(s.dgAvailableAccessories.Focused)
+                   End Sub)
+    End Sub
+
     ' Specify Meter three times, the first meter deleted in the second window: the third is added.
     <Fact>
     Public Sub MeterSpecifiedAfterADeleteIsAdded()
