@@ -60,7 +60,7 @@ Module modCalcRealGas
 		dblNewZ = 1
 
 		' Fixed-point iteration on Z, starting from 1. It stops once two successive values differ
-		' by less than 0.001. If intCount reaches 25, Z is set to 1.0.
+		' by less than 0.001. If it has not converged in 25 passes, Z is set to 1.0.
 		Do While blAcceptableValue = False And intCount < 25
 			intCount = intCount + 1
 
@@ -74,7 +74,7 @@ Module modCalcRealGas
 			End If
 		Loop
 
-		If intCount >= 25 Then
+		If intCount >= 25 And Not blAcceptableValue Then
 			GasZ = 1.0#
 		End If
 

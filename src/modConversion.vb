@@ -384,8 +384,8 @@ Module modConversion
 							dblDensityConversionFactor = ConvertDensityTo("lb/ft^3", ProcessCondition) / ConvertDensityTo("lb/ft^3", Application.cStandardConditions)
 						Case 1
 							dblDensityConversionFactor = ConvertDensityTo("lb/ft^3", Application.cStandardConditions)
-						Case 2
-							dblDensityConversionFactor = ConvertDensityTo("lb/ft^3", ProcessCondition) / ConvertDensityTo("lb/ft^3", Application.cNormalConditions)
+						Case 3
+							dblDensityConversionFactor = ConvertDensityTo("lb/ft^3", Application.cNormalConditions) / ConvertDensityTo("lb/ft^3", Application.cStandardConditions)
 					End Select
 
 				Case 3
@@ -396,7 +396,7 @@ Module modConversion
 							dblDensityConversionFactor = ConvertDensityTo("lb/ft^3", Application.cNormalConditions)
 
 						Case 2
-							dblDensityConversionFactor = ConvertDensityTo("lb/ft^3", ProcessCondition) / ConvertDensityTo("lb/ft^3", Application.cStandardConditions)
+							dblDensityConversionFactor = ConvertDensityTo("lb/ft^3", Application.cStandardConditions) / ConvertDensityTo("lb/ft^3", Application.cNormalConditions)
 					End Select
 			End Select
 		End If

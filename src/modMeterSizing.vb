@@ -802,7 +802,7 @@ Module modMeterSizing
         dvApplication.Table = dsgDataSetUnits.Tables("mass")
         dvApplication.Sort = "abbrv ASC"
         iIndex = dvApplication.Find(cApplication.cProcessCondMin.FlowRateUnit)
-        If iIndex = 0 Then
+        If iIndex = -1 Then
             fgSizedMeters.Text = Format(cMeter.MeterMinimumFlow, cDefaults.VolumeDisplayDigitsFormat.ToString) & " " & cMeter.MeterMinimumFlowUnit
         Else
             fgSizedMeters.Text = Format(cMeter.MeterMinimumFlow, cDefaults.MassDisplayDigitsFormat.ToString) & " " & cMeter.MeterMinimumFlowUnit
@@ -819,7 +819,7 @@ Module modMeterSizing
         dvApplication.Table = dsgDataSetUnits.Tables("mass")
         dvApplication.Sort = "abbrv ASC"
         iIndex = dvApplication.Find(cApplication.cProcessCondMin.FlowRateUnit)
-        If iIndex = 0 Then
+        If iIndex = -1 Then
             fgSizedMeters.Text = Format(cMeter.MeterMaximumFlow, cDefaults.VolumeDisplayDigitsFormat.ToString) & " " & cMeter.MeterMaximumFlowUnit
         Else
             fgSizedMeters.Text = Format(cMeter.MeterMaximumFlow, cDefaults.MassDisplayDigitsFormat.ToString) & " " & cMeter.MeterMaximumFlowUnit

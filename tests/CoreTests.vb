@@ -28,6 +28,14 @@ Public Class CoreTests
         Assert.Equal(50.8, ConvertPipeID_To("mm", pipe), 6)
         pipe.PipeVelocityValue = 1 : pipe.PipeVelocityUnit = "m/sec"
         Assert.Equal(3.28084, ConvertVelocityTo("ft/sec", pipe), 4)
+        ' Standard and normal flows convert by the ratio of their densities, either way.
+        cApplication = New clsApplicationInfo
+        cApplication.cStandardConditions.DensityValue = 0.0763 : cApplication.cStandardConditions.DensityUnit = "lb/ft^3"
+        cApplication.cNormalConditions.DensityValue = 0.0807 : cApplication.cNormalConditions.DensityUnit = "lb/ft^3"
+        c.FlowRateValue = 1 : c.FlowRateUnit = "Nm^3" : c.FlowRateTime = "min"
+        Assert.Equal(35.3146667 * 0.0807 / 0.0763, ConvertFlowRateTo("SCF/min", c, cApplication), 6)
+        c.FlowRateValue = 100 : c.FlowRateUnit = "SCF"
+        Assert.Equal(100 / 35.3146667 * 0.0763 / 0.0807, ConvertFlowRateTo("Nm^3/min", c, cApplication), 6)
     End Sub
 
     <Fact>
