@@ -76,6 +76,8 @@ Partial Public Class frmOptions
 
     Private Sub btnOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOK.Click
 
+        ' A reference condition that is not a number keeps the form open, its box marked.
+        If Not ValidateChildren() Then Exit Sub
         ' ChangeDefaultValues runs only when an edit has set the flag.
         If bHasChanges Then ChangeDefaultValues()
 
@@ -205,6 +207,7 @@ Partial Public Class frmOptions
     End Sub
 
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
+        If Not ValidateChildren() Then Exit Sub
         ChangeDefaultValues()
         ' The defaults are stored now, so the caller refreshes its units even if Cancel follows.
         btnOK.DialogResult = System.Windows.Forms.DialogResult.OK

@@ -461,6 +461,7 @@ Partial Public Class frmSpecifyMeter
     Private Sub mnuChangeUnits_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuChangeUnits.Click
         Dim frmChangeUnitsLocal As frmChangeUnits = New frmChangeUnits
         frmChangeUnitsLocal.ShowDialog()
+        frmChangeUnitsLocal.Dispose()
 
     End Sub
 

@@ -553,7 +553,7 @@ Partial Public Class frmSpecifyMeter
 		Else
 			If iMeterIndex > 1 Then
 				btnPrevious.Enabled = True
-				btnNext.Enabled = False
+				btnNext.Enabled = iMeterIndex < colSpecifiedMeters.Count
 			Else
 				btnPrevious.Enabled = False
 				btnNext.Enabled = True

@@ -64,6 +64,7 @@ Public Class OptionsTests
         f.Close()
     End Sub
 
+    ' A reference value that is not a number, or none, is refused: OK and Apply keep the form open.
     <Fact>
     Public Sub NonNumericReferenceValueIsRefused()
         Dim f As frmOptions = OpenOptions()
@@ -71,6 +72,12 @@ Public Class OptionsTests
         Using New BoxAnswerer
             Assert.False(f.ValidateChildren())
             Assert.Equal(Drawing.Color.Yellow, f.txtAveragePressure.BackColor)
+            f.txtAveragePressure.Text = "1"
+            f.txtStandardTemperature.Text = ""
+            f.btnApply.PerformClick()
+            f.btnOK.PerformClick()
+            Assert.True(f.Visible)
+            Assert.Equal(Drawing.Color.Yellow, f.txtStandardTemperature.BackColor)
             f.Close()
         End Using
     End Sub
