@@ -202,26 +202,34 @@ Public Class clsCustomer
 
         Dim iFirstAddressRow As Integer
         iFirstAddressRow = oAddressDataView.Find(iWhichCustomer)
-
+        ' A customer with no customer or address row reads those fields as a new customer has them.
+        If iFirstCustomerRow = -1 Then
+            oCustomerDataView.AddNew()
+            iFirstCustomerRow = oCustomerDataView.Count - 1
+        End If
+        If iFirstAddressRow = -1 Then
+            oAddressDataView.AddNew().Item("PrintFlag") = True
+            iFirstAddressRow = oAddressDataView.Count - 1
+        End If
 
         sCustomerIndex = iWhichCustomer
-        sCompanyName = oCustomerDataView.Item(iFirstCustomerRow).Item("companyname")
-        sIndustry = oCustomerDataView.Item(iFirstCustomerRow).Item("IndustryCode")
+        sCompanyName = oCustomerDataView.Item(iFirstCustomerRow).Item("companyname").ToString
+        sIndustry = oCustomerDataView.Item(iFirstCustomerRow).Item("IndustryCode").ToString
 
-        sContactType = oAddressDataView.Item(iFirstAddressRow).Item("contacttype")
-        sFirstName = oAddressDataView.Item(iFirstAddressRow).Item("ContactFirstName")
-        sLastName = oAddressDataView.Item(iFirstAddressRow).Item("ContactLastName")
-        sEmail = oAddressDataView.Item(iFirstAddressRow).Item("EmailAddress")
-        sAddress0 = oAddressDataView.Item(iFirstAddressRow).Item("Address")
-        sAddress1 = oAddressDataView.Item(iFirstAddressRow).Item("Address1")
-        sCity = oAddressDataView.Item(iFirstAddressRow).Item("city")
-        sState = oAddressDataView.Item(iFirstAddressRow).Item("StateOrProvince")
-        sPostalCode = oAddressDataView.Item(iFirstAddressRow).Item("PostalCode")
-        sCountry = oAddressDataView.Item(iFirstAddressRow).Item("country")
-        sTitle = oAddressDataView.Item(iFirstAddressRow).Item("ContactTitle")
-        sPhone = oAddressDataView.Item(iFirstAddressRow).Item("PhoneNumber")
-        sExtension = oAddressDataView.Item(iFirstAddressRow).Item("Extension")
-        sFAX = oAddressDataView.Item(iFirstAddressRow).Item("FaxNumber")
+        sContactType = oAddressDataView.Item(iFirstAddressRow).Item("contacttype").ToString
+        sFirstName = oAddressDataView.Item(iFirstAddressRow).Item("ContactFirstName").ToString
+        sLastName = oAddressDataView.Item(iFirstAddressRow).Item("ContactLastName").ToString
+        sEmail = oAddressDataView.Item(iFirstAddressRow).Item("EmailAddress").ToString
+        sAddress0 = oAddressDataView.Item(iFirstAddressRow).Item("Address").ToString
+        sAddress1 = oAddressDataView.Item(iFirstAddressRow).Item("Address1").ToString
+        sCity = oAddressDataView.Item(iFirstAddressRow).Item("city").ToString
+        sState = oAddressDataView.Item(iFirstAddressRow).Item("StateOrProvince").ToString
+        sPostalCode = oAddressDataView.Item(iFirstAddressRow).Item("PostalCode").ToString
+        sCountry = oAddressDataView.Item(iFirstAddressRow).Item("country").ToString
+        sTitle = oAddressDataView.Item(iFirstAddressRow).Item("ContactTitle").ToString
+        sPhone = oAddressDataView.Item(iFirstAddressRow).Item("PhoneNumber").ToString
+        sExtension = oAddressDataView.Item(iFirstAddressRow).Item("Extension").ToString
+        sFAX = oAddressDataView.Item(iFirstAddressRow).Item("FaxNumber").ToString
         bPrintAddress = oAddressDataView.Item(iFirstAddressRow).Item("PrintFlag")
 
         oCustomerDataView.Dispose()

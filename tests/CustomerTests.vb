@@ -74,6 +74,28 @@ Public Class CustomerTests
         Assert.Equal("Acme Ltd", cCustomer.CompanyName)
     End Sub
 
+    ' A customer stored with empty fields, without its address row, or gone from the customer
+    ' table reads with those fields empty.
+    <Fact>
+    Public Sub CustomerWithEmptyOrMissingRowsIsRead()
+        FreshStores()
+        Execute("INSERT INTO Customer ([Index], CompanyName, IndustryCode) VALUES (7, 'Plain', 'Oil')")
+        Execute("INSERT INTO Address ([Index], City) VALUES (7, 'Lyon')")
+        Execute("INSERT INTO Customer ([Index], CompanyName, IndustryCode) VALUES (8, 'Bare', 'Oil')")
+        Using f As New frmCustomer("7")
+            Assert.Equal("Lyon", f.txtCity.Text)
+            Assert.Equal("", f.txtFAX.Text)
+        End Using
+        Using f As New frmCustomer("8")
+            Assert.Equal("Bare", f.txtCompanyName.Text)
+            Assert.Equal("", f.txtCity.Text)
+            Assert.True(f.chkPrintAddress.Checked)
+        End Using
+        Using f As New frmCustomer("9")
+            Assert.Equal("", f.txtCompanyName.Text)
+        End Using
+    End Sub
+
     ' Browsing goes in Index order and starts again after the last; the application stored with a
     ' deleted customer is left with none, and the current customer's link is cleared.
     <Fact>
