@@ -140,6 +140,8 @@ Partial Public Class frmApplication
         End If
 
         UpdateApplicationTable(OleDbConNewAppUpdate, OleDbDaApplication)
+        ' A failed insert leaves the application with no Index: nothing more is stored.
+        If cApplication.ApplicationIndex = "" Then Exit Sub
         UpdatePipeTable(OleDbConNewAppUpdate, OleDbDaAppPipes)
         UpdateProcessParametersFlowRate(OleDbConNewAppUpdate, OleDbDaProcessParams)
         UpdateProcessParametersTemperature(OleDbConNewAppUpdate, OleDbDaProcessParams)

@@ -78,7 +78,7 @@ Module modDatabaseAccess
     ''' The adapter's SelectCommand must already read the application table; this method does not
     ''' set it. The whole table is filled to get the schema for the new row. On return,
     ''' cApplication.ApplicationIndex holds the new record's Index, which the pipe, process and
-    ''' fluid saves use.
+    ''' fluid saves use, or "" when the insert failed.
     ''' </summary>
     Public Sub UpdateApplicationTable(ByRef oledbConnection As OleDbConnection, _
         ByRef oledbDataAdapter As OleDbDataAdapter)
@@ -129,6 +129,10 @@ Module modDatabaseAccess
         Catch excpt As Exception
             MsgBox("Could not update data table." & Chr(13) & excpt.ToString, _
                 MsgBoxStyle.Critical, "Table Update Error")
+            ' The application is left with no Index, and the caller stores nothing linked to it.
+            cApplication.ApplicationIndex = ""
+            oledbConnection.Close()
+            Exit Sub
         End Try
         ' Clear the table and update the dataview to get the index number
         ' of the current entry.
@@ -142,8 +146,7 @@ Module modDatabaseAccess
         nRecordCount = dsData.Tables(0).Rows.Count
         nRecordCount = nRecordCount - 1
         ' The new record's Index is taken from the last row of the view sorted by Index ascending,
-        ' so the insert must get the highest Index in the table. If the insert failed and the
-        ' table is empty, the row position is -1 and this line throws.
+        ' so the insert must get the highest Index in the table.
         cApplication.ApplicationIndex = dvDataView(nRecordCount)("Index")
 
         dsData.Dispose()
@@ -564,12 +567,11 @@ Module modDatabaseAccess
             oledbConnection.Open()
             oledbDataAdapter.Fill(dsData)
             nRowCount = dsData.Tables(0).Rows.Count
-            ' Fill is unsorted here, unlike UpdateApplicationTable, so the last row read back is
-            ' taken as the one just inserted. nRowCount is reused to hold that row's Index.
-            nRowCount = dsData.Tables(0).Rows.Item(nRowCount - 1).Item("Index")
+            ' Fill is unsorted here, so the rows are sorted by Index, and the last one is taken as
+            ' the one just inserted. nRowCount is reused to hold that row's Index.
+            If NewRow.RowState = DataRowState.Unchanged Then nRowCount = dsData.Tables(0).Select("", "Index ASC")(nRowCount - 1).Item("Index") Else nRowCount = 0
             ' SaveSpecifiedAccessories links accessory rows through MeterIndex, so this method
-            ' must run first. If the Update failed, the last row read back is an older meter and
-            ' its Index is stored here.
+            ' must run first. If the Update failed, the meter gets Index 0, which no meter row has.
             meter.MeterIndex = nRowCount
 
             NewRow = Nothing
@@ -678,7 +680,7 @@ Module modDatabaseAccess
         ' Place meter data from the dataset into the appropriate collection.
         If dsData.Tables(0).Rows.Count > 0 Then
             ' Both branches end with a fresh, empty collection, so meters from an earlier
-            ' application never mix with these.
+            ' application never mix with these. An application with no meters gets an empty one.
             If colSpecifiedMeters Is Nothing Then
                 colSpecifiedMeters = New Collection
             Else
@@ -732,6 +734,8 @@ Module modDatabaseAccess
                 oledbConnection.Close()
             Next
 
+        Else
+            colSpecifiedMeters = New Collection
         End If
 
         ' Clean up.

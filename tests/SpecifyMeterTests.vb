@@ -201,6 +201,51 @@ Public Class SpecifyMeterTests
                        s.UpdateForm(m)
                        Assert.Equal("S015", m.ProbeLength_MeterSize)
                        Assert.Equal("316L Stainless Steel", s.cboM22Material.Text)
+                       ' An application with no stored meters brings none.
+                       cApplication.ApplicationIndex = "0"
+                       GetSpecifiedMeterInformation(s.OleDbConNewApps, s.OleDbDaSpecMeters, s.OleDbDaAccessories)
+                       Assert.Equal(0, colSpecifiedMeters.Count)
+                   End Sub)
+    End Sub
+
+    ' The window's database, as the store writes it.
+    Private Shared Function Query(ByVal s As frmSpecifyMeter, ByVal sSql As String) As Object
+        s.OleDbConNewApps.Open()
+        Dim cmd As Object = s.OleDbConNewApps.CreateCommand()
+        cmd.CommandText = sSql
+        Query = cmd.ExecuteScalar()
+        s.OleDbConNewApps.Close()
+    End Function
+
+    ' Rows the database refuses: the meter's accessories go under no stored meter, and with the
+    ' application's row refused, nothing is stored under another application.
+    <Fact>
+    Public Sub RefusedRowsAreStoredUnderNoOtherRow()
+        Specify(2, Sub(s)
+                       cApplication.ApplicationIndex = "0"
+                       cCustomer.CustomerIndex = "0" : cCustomer.CompanyName = " "
+                       s.btnDatabaseStore.PerformClick()
+                       Dim m As clsSpecifiedMeter = colSpecifiedMeters(1)
+                       Dim iStored As Integer = m.MeterIndex
+                       s.TabControl1.SelectedTab = s.tpAccessories
+                       s.btnAdd.PerformClick()
+                       Query(s, "CREATE TRIGGER refuse BEFORE INSERT ON SpecMeters BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                       Using t As New BoxAnswerer
+                           s.btnDatabaseStore.PerformClick()
+                           Assert.Equal({"Table Update Error"}, t.Titles)
+                       End Using
+                       Assert.NotEqual(iStored, m.MeterIndex)
+                       Assert.Equal(0L, Query(s, "SELECT COUNT(*) FROM Accessories WHERE MeterIndex = " & iStored))
+
+                       Dim sApplication As String = cApplication.ApplicationIndex
+                       Query(s, "CREATE TRIGGER refuseapp BEFORE INSERT ON Application BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                       bApplicationChangesMade = True : s.btnDatabaseStore.Enabled = True
+                       Using t As New BoxAnswerer
+                           s.btnDatabaseStore.PerformClick()
+                           Assert.Equal({"Table Update Error"}, t.Titles)
+                       End Using
+                       Assert.Equal(1L, Query(s, "SELECT COUNT(*) FROM Pipe WHERE AppIndex = " & sApplication))
+                       Assert.True(s.btnDatabaseStore.Enabled)
                    End Sub)
     End Sub
 
