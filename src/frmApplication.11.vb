@@ -419,6 +419,7 @@ Partial Public Class frmApplication
                     SendEmail(emailBody, _
                           fEmailMessage.txtSenderEmail.Text.ToString, _
                           fEmailMessage.txtEmailTo.Text.ToString)
+                    fEmailMessage.Dispose()
                     Exit Sub
                 End If
             Next cSpecifiedMeter

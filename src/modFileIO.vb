@@ -113,7 +113,7 @@ Module modFileIO
                 MsgBox("The file is in the wrong format.", MsgBoxStyle.Critical, "Wrong Format")
                 ' The culture must be restored here too, because this path leaves the method
                 ' before the common reset at the end.
-                Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo(sCultureInfo, False)
+                Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo(sCultureInfo, True)
                 fr.Close()
                 Exit Sub
             End If
@@ -254,13 +254,15 @@ Module modFileIO
                 nMtr.ProbeLength_MeterSize = cEncription.DecriptString(fr.ReadLine)
                 nMtr.SerialNumber = cEncription.DecriptString(fr.ReadLine)
                 ' Special notes can span several lines. Each one read is appended followed by
-                ' vbNewLine until the end marker arrives.
+                ' vbNewLine until the end marker arrives; the last vbNewLine, which the saver did
+                ' not write, is then dropped.
                 smsg = cEncription.DecriptString(fr.ReadLine)
                 Do Until smsg = "/************ Special Notes End **********/"
                     nMtr.SpecialNotes &= smsg
                     nMtr.SpecialNotes &= vbNewLine
                     smsg = cEncription.DecriptString(fr.ReadLine)
                 Loop
+                If nMtr.SpecialNotes.EndsWith(vbNewLine) Then nMtr.SpecialNotes = nMtr.SpecialNotes.Substring(0, nMtr.SpecialNotes.Length - vbNewLine.Length)
                 smsg = cEncription.DecriptString(fr.ReadLine)
 
                 ' Inverse of the saver: "TRUE" on disk means PrintInfo False.
@@ -318,7 +320,7 @@ Module modFileIO
         End Try
 
         ' reset back to this pc user format
-        cUSFormat = New System.Globalization.CultureInfo(sCultureInfo, False)
+        cUSFormat = New System.Globalization.CultureInfo(sCultureInfo, True)
         System.Threading.Thread.CurrentThread.CurrentCulture = cUSFormat
         fr.Close()
         cEncription = Nothing
@@ -591,6 +593,7 @@ Module modFileIO
                     sMsg = Quote.txtEmailMessage.Text.ToString
                     SendEmail(sMsg, Quote.txtSenderEmail.Text.ToString, Quote.txtEmailTo.Text.ToString)
                     mtr = Nothing
+                    Quote.Dispose()
                     Exit Sub
                 End If
             Next

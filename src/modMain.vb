@@ -15,7 +15,7 @@ Module modMain
         Try
             ' The first argument is the .vta file to open. GetCommandLineArgs splits the command
             ' line by Windows' quoting rules, so a quoted path may hold spaces. With no argument
-            ' the index is out of range and the Catch ends the sub.
+            ' the index is out of range and the Catch ends the sub; a file that fails is named.
             ctemp = Environment.GetCommandLineArgs(1)
 
             LoadApplicationData(ctemp.ToString)
@@ -26,7 +26,8 @@ Module modMain
             myform.btnDatabaseStore.Enabled = False
             myform.ToolBar1.Buttons(6).Enabled = False
             myform.Timer1.Enabled = True
-        Catch
+        Catch ex As Exception
+            If ctemp <> "" Then MsgBox("The file " & ctemp & " could not be opened." & Chr(13) & ex.Message, MsgBoxStyle.Critical, "File Error")
             Exit Sub
         End Try
 
