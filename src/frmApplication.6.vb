@@ -321,7 +321,8 @@ Partial Public Class frmApplication
                     OleDbConFluid.Open()
                     OleDbDaFluids.Fill(ds)
 
-                    ' In this branch the fluid list is not cleared before the new gas is added.
+                    ' The list may still hold other fluids, so it is cleared before the new gas is added.
+                    cboFluid.Items.Clear()
                     cboFluid.Items.Add(CStr(ds.Tables(0).Rows(0).Item("name")))
                     cboFluid.Text = CStr(cboFluid.Items.Item(0))
                 Else
@@ -371,6 +372,7 @@ Partial Public Class frmApplication
                     OleDbConFluid.Open()
 
                     OleDbDaFluids.Fill(ds)
+                    cboFluid.Items.Clear()
                     cboFluid.Items.Add(CStr(ds.Tables(0).Rows(0).Item("name")))
                     cboFluid.Text = CStr(cboFluid.Items.Item(0))
 
@@ -418,6 +420,7 @@ Partial Public Class frmApplication
                     OleDbConFluid.Open()
 
                     OleDbDaFluids.Fill(ds)
+                    cboFluid.Items.Clear()
                     cboFluid.Items.Add(CStr(ds.Tables(0).Rows(0).Item("name")))
                     cboFluid.Text = CStr(cboFluid.Items.Item(0))
                 Else

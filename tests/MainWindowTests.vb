@@ -218,6 +218,38 @@ Public Class MainWindowTests
         End Try
     End Sub
 
+    ' With Other Gas chosen and its table emptied meanwhile (by another copy of the program),
+    ' Add/Edit Fluid cancelled asks for a first gas: that gas alone is listed and chosen.
+    <Fact>
+    Public Sub FirstGasAddedToAnEmptyTableIsChosen()
+        Dim f As frmApplication = WaterApplication()
+        Dim fCancelled As Form = Nothing
+        Try
+            f.cboFluidType.Text = "Other Gas"
+            f.OleDbConFluid.Open()
+            Dim cmd As Object = f.OleDbConFluid.CreateCommand()
+            cmd.CommandText = "DELETE FROM othergas"
+            cmd.ExecuteNonQuery()
+            f.OleDbConFluid.Close()
+            Using New BoxAnswerer(actOther:=Sub(fm)
+                                                If Not TypeOf fm Is frmOtherGas OrElse fm Is fCancelled Then Return
+                                                If fCancelled Is Nothing Then
+                                                    fCancelled = fm : CType(fm, frmOtherGas).btnCancel.PerformClick()
+                                                Else
+                                                    CType(fm, frmOtherGas).txtName.Text = "First Gas" : CType(fm, frmOtherGas).txtSpecificGravity.Text = "2"
+                                                    CType(fm, frmOtherGas).txtCompressibility.Text = "1" : CType(fm, frmOtherGas).txtViscosity.Text = "0.02"
+                                                    CType(fm, frmOtherGas).btnOK.PerformClick()
+                                                End If
+                                            End Sub)
+                f.btnAddEditFluid.PerformClick()
+            End Using
+            Assert.Equal({"First Gas"}, f.cboFluid.Items.Cast(Of Object).Select(Function(o) o.ToString).ToArray)
+            Assert.Equal("First Gas", f.cboFluid.Text)
+        Finally
+            CloseMainWindow(f)
+        End Try
+    End Sub
+
     ' Deleting gases while Other Liquid is chosen leaves the liquids listed.
     <Fact>
     Public Sub DeleteGasLeavesTheLiquidList()
