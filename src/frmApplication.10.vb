@@ -136,6 +136,7 @@ Partial Public Class frmApplication
                         lCustomerEntry = cCustomer.GetCustomerIndex(OleDbConNewApps, OleDbDaNewApps, fCustomerWindow.DataGrid1.CurrentRowIndex)
                         cCustomer.ReadCustomerInformation(OleDbConNewApps, OleDbDaNewApps, lCustomerEntry)
                 End Select
+                fCustomerWindow.Dispose()
             End If
         End If
 

@@ -187,6 +187,7 @@ Partial Public Class frmApplication
 
         'fill the dataset
         OleDbDaPipes.Fill(pipeSet)
+        oledbConnPipes.Close()
 
         dView.Table = pipeSet.Tables(0)
         ' Only the first matching row is used. If no row matches the OD and schedule, indexing row
@@ -419,6 +420,7 @@ Partial Public Class frmApplication
                     SendEmail(emailBody, _
                           fEmailMessage.txtSenderEmail.Text.ToString, _
                           fEmailMessage.txtEmailTo.Text.ToString)
+                    fEmailMessage.Dispose()
                     Exit Sub
                 End If
             Next cSpecifiedMeter
@@ -631,7 +633,7 @@ Partial Public Class frmApplication
     Private Sub mnuChangeUnits_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuChangeUnits.Click
         Dim formEngineeringUnits As New frmChangeUnits
         formEngineeringUnits.ShowDialog()
-
+        formEngineeringUnits.Dispose()
     End Sub
 
     ''' <summary>

@@ -59,8 +59,9 @@ Partial Public Class frmApplication
                 ToolBar1.Buttons(6).Enabled = False
                 Call SetupSpecifyForm()
             Catch
-                ' Any failure while loading or refreshing leaves a blank new application and
-                ' restores the normal cursor.
+                ' Any failure while loading or refreshing is shown, and leaves a blank new
+                ' application and restores the normal cursor.
+                MsgBox("The file could not be opened.", MsgBoxStyle.Critical, "Open Error")
                 Call ResetForNewApplication()
                 Me.Cursor = Cursors.Arrow
             End Try
@@ -346,7 +347,7 @@ Partial Public Class frmApplication
         Dim frmAbout1 As frmAbout
         frmAbout1 = New frmAbout
         frmAbout1.ShowDialog()
-
+        frmAbout1.Dispose()
     End Sub
 
     Private Sub cboTypeOfPipe_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTypeOfPipe.SelectedIndexChanged
@@ -370,6 +371,7 @@ Partial Public Class frmApplication
                 cboPipeUnit.Enabled = False
 
                 lblPipeOD.Text = "Pipe O.D."
+                lblSchedule.Text = "Schedule"
                 lblInsideDiameter.Text = "Inside Diam."
                 PopulateANSI_Information()
                 ' This is set after PopulateANSI_Information has refilled the unit combo through
@@ -483,8 +485,8 @@ Partial Public Class frmApplication
 
         Try
 
-            'A wall thickness of zero raises an error
-            If CDbl(txtOtherWallThickness.Text) = 0 Then Err.Raise(1001)
+            'A wall thickness of zero or less raises an error
+            If CDbl(txtOtherWallThickness.Text) <= 0 Then Err.Raise(1001)
 
             'If we are here we have a valid number
             sngDia = CSng(txtOtherInsideDiameter.Text)

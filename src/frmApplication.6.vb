@@ -481,6 +481,7 @@ Partial Public Class frmApplication
                 UpdateCalculatedData()
             End If
         End With
+        fOptions.Dispose()
     End Sub
 
 #End Region
