@@ -144,21 +144,21 @@ Partial Public Class frmApplication
                         frmGas = New frmOtherGas
                         frmGas.ShowDialog()
                         Call SetupIdealGas()
-                        ' The name is read after the dialog closes and before Dispose. Whatever
-                        ' the box holds, including empty text, becomes the fluid name.
-                        cboFluid.Text = frmGas.txtName.Text()
+                        ' The name is read after the dialog closes and before Dispose. The name
+                        ' of a gas stored through OK becomes the fluid name.
+                        If frmGas.btnOK.DialogResult = DialogResult.OK Then cboFluid.Text = frmGas.txtName.Text()
                         frmGas.Dispose()
                     Case "Other Liquid"
                         frmLiquid = New frmOtherLiquid
                         frmLiquid.ShowDialog()
                         Call SetupOtherLiquid()
-                        cboFluid.Text = frmLiquid.txtName.Text
+                        If frmLiquid.btnOK.DialogResult = DialogResult.OK Then cboFluid.Text = frmLiquid.txtName.Text
                         frmLiquid.Dispose()
                     Case "Liquified Gas"
                         frmLiqGas = New frmLiquifiedGas
                         frmLiqGas.ShowDialog()
                         Call SetupLiquifiedGas()
-                        cboFluid.Text = frmLiqGas.txtName.Text()
+                        If frmLiqGas.btnOK.DialogResult = DialogResult.OK Then cboFluid.Text = frmLiqGas.txtName.Text()
                         frmLiqGas.Dispose()
                 End Select
 

@@ -462,8 +462,8 @@ Partial Public Class frmApplication
     End Sub
 
     ''' <summary>
-    ''' The unit labels and calculated values change only when the dialog closes through OK. On
-    ''' cancel, the display stays as it was.
+    ''' The unit labels and calculated values change when the dialog closes through OK, or after
+    ''' Apply has stored the units. On a plain cancel, the display stays as it was.
     ''' </summary>
     Public Sub UpdateUserUnits()
         'This sub calls for the options display form.

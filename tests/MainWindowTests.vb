@@ -218,6 +218,24 @@ Public Class MainWindowTests
         End Try
     End Sub
 
+    ' The tool bar's gas dialog cancelled, with another listed gas's name typed in it, keeps the gas chosen.
+    <Fact>
+    Public Sub CancelledToolBarFluidKeepsTheChosenFluid()
+        Dim f As frmApplication = WaterApplication()
+        Try
+            f.cboFluidType.Text = "Other Gas"
+            Assert.Equal("Ammonia", f.cboFluid.Text)
+            Using New BoxAnswerer(actOther:=Sub(fm)
+                                                If TypeOf fm Is frmOtherGas Then CType(fm, frmOtherGas).txtName.Text = "Propane" : CType(fm, frmOtherGas).btnCancel.PerformClick()
+                                            End Sub)
+                ClickToolBar(f, f.tbAddFluid)
+            End Using
+            Assert.Equal("Ammonia", f.cboFluid.Text)
+        Finally
+            CloseMainWindow(f)
+        End Try
+    End Sub
+
     ' With Other Gas chosen and its table emptied meanwhile (by another copy of the program),
     ' Add/Edit Fluid cancelled asks for a first gas: that gas alone is listed and chosen.
     <Fact>
