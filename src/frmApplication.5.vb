@@ -59,8 +59,9 @@ Partial Public Class frmApplication
                 ToolBar1.Buttons(6).Enabled = False
                 Call SetupSpecifyForm()
             Catch
-                ' Any failure while loading or refreshing leaves a blank new application and
-                ' restores the normal cursor.
+                ' Any failure while loading or refreshing is shown, and leaves a blank new
+                ' application and restores the normal cursor.
+                MsgBox("The file could not be opened.", MsgBoxStyle.Critical, "Open Error")
                 Call ResetForNewApplication()
                 Me.Cursor = Cursors.Arrow
             End Try
@@ -143,21 +144,21 @@ Partial Public Class frmApplication
                         frmGas = New frmOtherGas
                         frmGas.ShowDialog()
                         Call SetupIdealGas()
-                        ' The name is read after the dialog closes and before Dispose. Whatever
-                        ' the box holds, including empty text, becomes the fluid name.
-                        cboFluid.Text = frmGas.txtName.Text()
+                        ' The name is read after the dialog closes and before Dispose. The name
+                        ' of a gas stored through OK becomes the fluid name.
+                        If frmGas.btnOK.DialogResult = DialogResult.OK Then cboFluid.Text = frmGas.txtName.Text()
                         frmGas.Dispose()
                     Case "Other Liquid"
                         frmLiquid = New frmOtherLiquid
                         frmLiquid.ShowDialog()
                         Call SetupOtherLiquid()
-                        cboFluid.Text = frmLiquid.txtName.Text
+                        If frmLiquid.btnOK.DialogResult = DialogResult.OK Then cboFluid.Text = frmLiquid.txtName.Text
                         frmLiquid.Dispose()
                     Case "Liquified Gas"
                         frmLiqGas = New frmLiquifiedGas
                         frmLiqGas.ShowDialog()
                         Call SetupLiquifiedGas()
-                        cboFluid.Text = frmLiqGas.txtName.Text()
+                        If frmLiqGas.btnOK.DialogResult = DialogResult.OK Then cboFluid.Text = frmLiqGas.txtName.Text()
                         frmLiqGas.Dispose()
                 End Select
 
@@ -346,7 +347,7 @@ Partial Public Class frmApplication
         Dim frmAbout1 As frmAbout
         frmAbout1 = New frmAbout
         frmAbout1.ShowDialog()
-
+        frmAbout1.Dispose()
     End Sub
 
     Private Sub cboTypeOfPipe_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTypeOfPipe.SelectedIndexChanged
@@ -370,6 +371,7 @@ Partial Public Class frmApplication
                 cboPipeUnit.Enabled = False
 
                 lblPipeOD.Text = "Pipe O.D."
+                lblSchedule.Text = "Schedule"
                 lblInsideDiameter.Text = "Inside Diam."
                 PopulateANSI_Information()
                 ' This is set after PopulateANSI_Information has refilled the unit combo through
@@ -483,8 +485,8 @@ Partial Public Class frmApplication
 
         Try
 
-            'A wall thickness of zero raises an error
-            If CDbl(txtOtherWallThickness.Text) = 0 Then Err.Raise(1001)
+            'A wall thickness of zero or less raises an error
+            If CDbl(txtOtherWallThickness.Text) <= 0 Then Err.Raise(1001)
 
             'If we are here we have a valid number
             sngDia = CSng(txtOtherInsideDiameter.Text)

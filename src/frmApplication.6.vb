@@ -321,7 +321,8 @@ Partial Public Class frmApplication
                     OleDbConFluid.Open()
                     OleDbDaFluids.Fill(ds)
 
-                    ' In this branch the fluid list is not cleared before the new gas is added.
+                    ' The list may still hold other fluids, so it is cleared before the new gas is added.
+                    cboFluid.Items.Clear()
                     cboFluid.Items.Add(CStr(ds.Tables(0).Rows(0).Item("name")))
                     cboFluid.Text = CStr(cboFluid.Items.Item(0))
                 Else
@@ -371,6 +372,7 @@ Partial Public Class frmApplication
                     OleDbConFluid.Open()
 
                     OleDbDaFluids.Fill(ds)
+                    cboFluid.Items.Clear()
                     cboFluid.Items.Add(CStr(ds.Tables(0).Rows(0).Item("name")))
                     cboFluid.Text = CStr(cboFluid.Items.Item(0))
 
@@ -418,6 +420,7 @@ Partial Public Class frmApplication
                     OleDbConFluid.Open()
 
                     OleDbDaFluids.Fill(ds)
+                    cboFluid.Items.Clear()
                     cboFluid.Items.Add(CStr(ds.Tables(0).Rows(0).Item("name")))
                     cboFluid.Text = CStr(cboFluid.Items.Item(0))
                 Else
@@ -459,8 +462,8 @@ Partial Public Class frmApplication
     End Sub
 
     ''' <summary>
-    ''' The unit labels and calculated values change only when the dialog closes through OK. On
-    ''' cancel, the display stays as it was.
+    ''' The unit labels and calculated values change when the dialog closes through OK, or after
+    ''' Apply has stored the units. On a plain cancel, the display stays as it was.
     ''' </summary>
     Public Sub UpdateUserUnits()
         'This sub calls for the options display form.
@@ -478,6 +481,7 @@ Partial Public Class frmApplication
                 UpdateCalculatedData()
             End If
         End With
+        fOptions.Dispose()
     End Sub
 
 #End Region
