@@ -101,19 +101,19 @@ Partial Public Class frmOptions
         If cboDigitsFormat.Text.Length <> 0 Then
 
             ' The format goes to whichever type is selected at the moment of the edit.
-            Select Case cboDigitsType.Text.ToString
-                Case "Flow Rate" : cDefaults.FlowRateDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Length" : cDefaults.LengthDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Mass" : cDefaults.MassDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Pressure" : cDefaults.PressureDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Temperature" : cDefaults.TemperatureDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Volume" : cDefaults.VolumeDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Area" : cDefaults.AreaDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Density" : cDefaults.DensityDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Velocity" : cDefaults.VelocityDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Viscosity" : cDefaults.ViscosityDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Unitless" : cDefaults.UnitlessDisplayDigitsFormat = cboDigitsFormat.Text.ToString
-                Case "Percentage" : cDefaults.PercentageDisplayDigitsFormat = cboDigitsFormat.Text.ToString
+            Select Case cboDigitsType.Text
+                Case "Flow Rate" : cDefaults.FlowRateDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Length" : cDefaults.LengthDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Mass" : cDefaults.MassDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Pressure" : cDefaults.PressureDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Temperature" : cDefaults.TemperatureDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Volume" : cDefaults.VolumeDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Area" : cDefaults.AreaDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Density" : cDefaults.DensityDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Velocity" : cDefaults.VelocityDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Viscosity" : cDefaults.ViscosityDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Unitless" : cDefaults.UnitlessDisplayDigitsFormat = cboDigitsFormat.Text
+                Case "Percentage" : cDefaults.PercentageDisplayDigitsFormat = cboDigitsFormat.Text
             End Select
 
             bHasChanges = True
