@@ -34,7 +34,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Function MinimumFlow(ByRef cMeters As clsSizedMeters) As Double
-        ' calculate minimum and maximum flows from velocity.6350
+        ' calculate minimum and maximum flows from velocity
         Dim pipedata As New clsPipeData
         ' The meter minimum flow is the minimum measurable velocity times the bore area, first in
         ' ft^3/sec and then in the unit entered for minimum flow. For example, 1 ft/sec through
@@ -69,7 +69,7 @@ Module modMeterSizing
 
         ' Reynolds Number  = (Velocity * Diameter) / absolute Viscosity
         ' This number is dimensionless except for the viscosity which is (lb)/(ft.sec)
-        ' The defined viscosity are converted to this value units.6400
+        ' The defined viscosity are converted to this value units
         ProcessConditions.FlowRateValue = pipedata.PipeVelocityValue * ConvertAreaTo("ft", pipedata)
         ProcessConditions.FlowRateUnit = "ft^3"
         ProcessConditions.FlowRateTime = "sec"
@@ -118,7 +118,7 @@ Module modMeterSizing
             End If
 
             ' minimum measured velocity for commercial pipe sizes is assumed
-            ' corresponding to Re = 5000.6550
+            ' corresponding to Re = 5000
             If cMeters.MeterType = "MODEL_M22" Then
                 ' M22 uses its own bore in inches, while the other path always uses a 1.095 in
                 ' diameter whatever the meter size.
@@ -127,7 +127,7 @@ Module modMeterSizing
                 MinimumMeasuredVel = CalcVelocityFromRe(MinimumMeasuredVel, 1.095, cApplication.cProcessCondMin)
             End If
             ' In the past, the minimum measured velocity criterion for
-            '  commercial pipe size (0.5 ft/s) was too high.6600
+            '  commercial pipe size (0.5 ft/s) was too high
             If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
                 ' For liquids, the Reynolds-based velocity is floored at 1 ft/sec. Fluid type
                 ' strings must match exactly, and any other value takes the gas branch.
@@ -155,7 +155,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub MaximumFlow(ByRef cMeters As clsSizedMeters)
-        ' calculate minimum and maximum flows from velocity.6650
+        ' calculate minimum and maximum flows from velocity
 
         Dim pipedata As New clsPipeData
         Dim ProcessConditions As New clsProcessCondition
@@ -173,7 +173,7 @@ Module modMeterSizing
         End If
 
         ' get pipe data
-        ' liquid max flow velocity must not exceed 30ft/s.6800
+        ' liquid max flow velocity must not exceed 30ft/s
         ' for gases max flow velocity depends on pipe diameter
         If cMeters.MeterType = "MODEL_M22" Then
 
@@ -215,7 +215,7 @@ Module modMeterSizing
 
         ' Reynolds Number  = (Velocity * Diameter) / absolute Viscosity
         ' This number is dimensionless except for the viscosity which is (lb)/(ft.sec)
-        ' The defined viscosity are converted to this value units.6910
+        ' The defined viscosity are converted to this value units
         ProcessConditions.FlowRateValue = MaxFlowVelocity * ConvertAreaTo("ft", pipedata)
         ' For example, 30 ft/sec through 0.05 ft^2 gives 1.5 ft^3/sec before conversion.
         ProcessConditions.FlowRateUnit = "ft^3"
@@ -246,7 +246,7 @@ Module modMeterSizing
         '       Rho = Density of water at 68 F
         '       Q = .5 * d^2 //calculating it at .5*area.... velocity
         ' Sub to calculate the pressure drop at maximum velocity flow
-        ' Pressure drop, V^2 relation, CI/CF design < 0.2 < 0.2800.7050
+        ' Pressure drop, V^2 relation, CI/CF design < 0.2 < 0.2800
         ' default length units for pipe area is "in"
         ' We added Case statement, so entered units need not be in inches now.
         'Check is for meterM23 size area <= 25
@@ -290,7 +290,7 @@ Module modMeterSizing
             ' stored below.
             dblMaxArea = 0.0
         Else
-            'limit velocity at maximum flow = default maximum velocity.7100
+            'limit velocity at maximum flow = default maximum velocity
             'not exceed TOP recommendation
 
 
@@ -306,7 +306,7 @@ Module modMeterSizing
             MaximumVelocity.PipeVelocityUnit = "ft/sec"
             CheckVelocity(MaximumVelocity, cMeters)
             '  Returns the value of the pressure in MAXVELOCITY and, given the correlated velocity and process rate
-            '  of the pipe and returns the value of the delta P.7150
+            '  of the pipe and returns the value of the delta P
             dblMaxArea = 0.00024 * ConvertDensityTo("lb/ft^3", cApplication.cProcessCondMax) * ((pipedata.PipeVelocityValue) ^ 2)
 
         End If
@@ -335,7 +335,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub ReynoldsMin(ByRef cMeters As clsSizedMeters)
-        ' calculate Reynolds number at minimum flow.7250
+        ' calculate Reynolds number at minimum flow
         Dim pipedata As New clsPipeData
         ' Velocity is worked out from the meter bore held in pipedata, while the Reynolds number
         ' uses NewPipeData. That is the same object for M22, and a fixed 1.095 in diameter
@@ -360,7 +360,7 @@ Module modMeterSizing
 
         ' Reynolds Number  = (Velocity * Diameter) / absolute Viscosity
         ' This number is dimensionless except for the viscosity which is (lb)/(ft.sec)
-        ' The defined viscosities are converted to this value units.7400
+        ' The defined viscosities are converted to this value units
         Dim dblMinimumReynolds As Double
         dblMinimumReynolds = CalculateReynoldsNumber(NewPipeData, cApplication.cProcessCondMin)
 
@@ -407,7 +407,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub ReynoldsMax(ByRef cMeters As clsSizedMeters)
-        ' calculate Reynolds number at maximum flow.7500
+        ' calculate Reynolds number at maximum flow
         Dim pipedata As New clsPipeData
         Dim NewPipeData As New clsPipeData
 
@@ -434,7 +434,7 @@ Module modMeterSizing
 
         ' Reynolds Number  = (Velocity * Diameter) / absolute Viscosity
         ' This number is dimensionless except for the viscosity which is (lb)/(ft.sec)
-        ' The defined viscosities are converted to this value units.7600
+        ' The defined viscosities are converted to this value units
 
         Dim dblMaximumReynolds As Double
         ' Stored only; no rating or warning is derived from the maximum Reynolds number.
@@ -448,7 +448,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub VelocityMin(ByRef cMeters As clsSizedMeters, ByRef ProcessConditions As clsProcessCondition)
-        ' calculate minimum velocity for calculations.7700
+        ' calculate minimum velocity for calculations
         Dim pipedata As New clsPipeData
         ' The ProcessConditions argument picks the flow point. VelocityNom and VelocityMax repeat
         ' these steps for their own points and fields.
@@ -492,7 +492,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub VelocityNom(ByRef cMeters As clsSizedMeters, ByRef ProcessConditions As clsProcessCondition)
-        ' calculate minimum velocity for calculations.7800
+        ' calculate minimum velocity for calculations
         Dim pipedata As New clsPipeData
         Dim NewPipeData As New clsPipeData
 
@@ -529,7 +529,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub VelocityMax(ByRef cMeters As clsSizedMeters, ByRef ProcessConditions As clsProcessCondition)
-        ' calculate minimum velocity for calculations.7900
+        ' calculate minimum velocity for calculations
         Dim pipedata As New clsPipeData
         Dim NewPipeData As New clsPipeData
 
@@ -566,7 +566,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub VelocityRange(ByRef cMeters As clsSizedMeters)
-        ' calculate velocity range.8000
+        ' calculate velocity range
         Dim pipedata As New clsPipeData
         ' Velocity range is a percent of the usable span: (max velocity - min velocity) /
         ' (velocity limit - meter minimum velocity) * 100, all in ft/sec. For example, 5 to 20
@@ -606,7 +606,7 @@ Module modMeterSizing
         maximumVelocity.PipeVelocityUnit = "ft/sec"
 
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
-            ' for liquid velocity = 30 ft/s.8100
+            ' for liquid velocity = 30 ft/s
             dblMaxVelocity = 30
 
         Else
