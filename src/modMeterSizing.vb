@@ -8,7 +8,6 @@ Module modMeterSizing
         Dim cMeters As clsSizedMeters
 
         For Each cMeters In colSizedMeters
-            '=====================================================================
             ' minimum and maximum flow values
             MinimumFlow(cMeters)
             MaximumFlow(cMeters)
@@ -25,7 +24,6 @@ Module modMeterSizing
             VelocityNom(cMeters, cApplication.cProcessCondNom)
             VelocityMax(cMeters, cApplication.cProcessCondMax)
 
-            '============================
             ApplicationGoodness(cMeters)
         Next
         cMeters = Nothing
@@ -228,14 +226,13 @@ Module modMeterSizing
         ' Set only when the meter maximum is below the entered maximum; there is no Else that
         ' clears an earlier warning.
         If ProcessConditions.FlowRateValue < cApplication.cProcessCondMax.FlowRateValue Then cMeters.MaxFlowWarning = "Entered maximum greater than meter maximum"
-        '================
 
         pipedata = Nothing
         ProcessConditions = Nothing
 
     End Sub
 
-    'Sub to calculate the delta pressure for clsMeterSizes class ==================================
+    'Sub to calculate the delta pressure for clsSizedMeters class
 
     '#######################################################################################
     Public Sub DeltaPressure(ByRef cMeters As clsSizedMeters)
