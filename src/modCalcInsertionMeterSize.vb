@@ -86,7 +86,7 @@ Module modCalcInsertionMeterSize
 			oSizedMeters.cMeterM23.MeterSchedule = dvView.Item(lCount)("schedule")
 			
 			' Area is pi times (ID/2)^2. A 4.0 in ID gives about 12.566.
-			oSizedMeters.cMeterM23.MeterInsideArea = 3.141592502593994 * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
+			oSizedMeters.cMeterM23.MeterInsideArea = CONST_PI * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
 			oSizedMeters.cMeterM23.MeterInsideAreaUnit = "in"
 			
 			' Meters are appended, and nothing here clears earlier entries.
@@ -155,7 +155,7 @@ Module modCalcInsertionMeterSize
 			oSizedMeters.cMeterM23.MeterInsideDiameter = dvView.Item(lCount)("InsideDia")
 			oSizedMeters.cMeterM23.MeterInsideDiameterUnit = "mm"
 			
-			oSizedMeters.cMeterM23.MeterInsideArea = 3.141592502593994 * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
+			oSizedMeters.cMeterM23.MeterInsideArea = CONST_PI * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
 			oSizedMeters.cMeterM23.MeterInsideAreaUnit = "mm"
 			
 			colSizedMeters.Add(oSizedMeters)
@@ -182,7 +182,7 @@ Module modCalcInsertionMeterSize
 		' the formatted ID followed by the unit text.
 		oSizedMeters.cMeterM23.MeterInsideDiameter = cApplication.cPipeData.PipeInsideDiameter
 		oSizedMeters.cMeterM23.MeterInsideDiameterUnit = cApplication.cPipeData.ApplicationPipeUnits
-		oSizedMeters.cMeterM23.MeterInsideArea = 3.141592502593994 * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
+		oSizedMeters.cMeterM23.MeterInsideArea = CONST_PI * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
 		oSizedMeters.cMeterM23.MeterInsideAreaUnit = cApplication.cPipeData.ApplicationPipeUnits
 		
 		'add the new meter to the collection of sized meters

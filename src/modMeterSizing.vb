@@ -53,7 +53,7 @@ Module modMeterSizing
         MinMeasuredVelocity(pipedata, cMeters)
 
         ' calculate pipe area
-        pipedata.PipeAreaValue = 3.1415925F * (pipedata.PipeInsideDiameter / 2) ^ 2
+        pipedata.PipeAreaValue = CONST_PI * (pipedata.PipeInsideDiameter / 2) ^ 2
         pipedata.PipeAreaUnits = cApplication.cPipeData.ApplicationPipeUnits
 
         ' fill in properties of calculated process condition (same as those for chosen process condition)
@@ -204,7 +204,7 @@ Module modMeterSizing
         End If
 
         ' calculate pipe area
-        pipedata.PipeAreaValue = 3.1415925F * (pipedata.PipeInsideDiameter / 2) ^ 2
+        pipedata.PipeAreaValue = CONST_PI * (pipedata.PipeInsideDiameter / 2) ^ 2
         pipedata.PipeAreaUnits = cApplication.cPipeData.ApplicationPipeUnits
 
         ' fill in properties of calculated process condition (same as those for chosen process condition)
@@ -275,7 +275,7 @@ Module modMeterSizing
         End If
 
         'Pipe area value for the pipe diameter
-        pipedata.PipeAreaValue = 3.1415925F * ((ConvertPipeID_To("in", pipedata)) / 2) ^ 2
+        pipedata.PipeAreaValue = CONST_PI * ((ConvertPipeID_To("in", pipedata)) / 2) ^ 2
         ' The area here always comes from the ID converted to inches, so the 25 limit below is in
         ' square inches. For example, a 4 in bore gives 3.1415925 * 2^2 = 12.57 in^2, and 25 in^2
         ' is reached at a bore of about 5.64 in.
