@@ -122,7 +122,7 @@ Module modMeterSizing
                 ' diameter whatever the meter size.
                 MinimumMeasuredVel = CalcVelocityFromRe(MinimumMeasuredVel, ConvertPipeID_To("in", cData), cApplication.cProcessCondMin)
             Else
-                MinimumMeasuredVel = CalcVelocityFromRe(MinimumMeasuredVel, 1.095, cApplication.cProcessCondMin)
+                MinimumMeasuredVel = CalcVelocityFromRe(MinimumMeasuredVel, INSERTION_ID, cApplication.cProcessCondMin)
             End If
             ' In the past, the minimum measured velocity criterion for
             '  commercial pipe size (0.5 ft/s) was too high
@@ -179,7 +179,7 @@ Module modMeterSizing
             ' every threshold below, so that path keeps 300.
             MaximumInsideDiameter = pipedata.PipeInsideDiameter
         Else
-            MaximumInsideDiameter = 1.095
+            MaximumInsideDiameter = INSERTION_ID
         End If
 
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
@@ -269,7 +269,7 @@ Module modMeterSizing
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
 
-            MaximumVelocity.PipeInsideDiameter = 1.095
+            MaximumVelocity.PipeInsideDiameter = INSERTION_ID
             MaximumVelocity.ApplicationPipeUnits = "in"
 
         End If
@@ -345,7 +345,7 @@ Module modMeterSizing
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
         End If
         ' get pipe data
@@ -417,7 +417,7 @@ Module modMeterSizing
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
 
         End If
@@ -460,7 +460,7 @@ Module modMeterSizing
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
         End If
 
@@ -502,7 +502,7 @@ Module modMeterSizing
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
         End If
 
@@ -539,7 +539,7 @@ Module modMeterSizing
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
         End If
 
@@ -585,7 +585,7 @@ Module modMeterSizing
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
         End If
 
