@@ -185,21 +185,21 @@ Module modMeterSizing
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
             ' MaxFlowVelocity starts at 15000000, above both caps, so liquids always end at 30
             ' ft/sec.
-            If MaxFlowVelocity > 30 Or cMeters.MeterType.ToString = "MODEL_M23" Then MaxFlowVelocity = 30
+            If MaxFlowVelocity > MAX_LIQUID_VEL Or cMeters.MeterType.ToString = "MODEL_M23" Then MaxFlowVelocity = MAX_LIQUID_VEL
 
         Else
             ' gas velocity criteria according to ISO
             ' Meter Limits for Velocity are 300 for M22 size > 10 inch,275 for M22 size 6-10, 250 for M22 size 1.5-6,
             '                               175 for M22 size < 1.5
             '                               300 for m23
-            If MaxFlowVelocity > 300 Or cMeters.MeterType = "MODEL_M23" Then MaxFlowVelocity = 300
+            If MaxFlowVelocity > MAX_GAS_VEL Or cMeters.MeterType = "MODEL_M23" Then MaxFlowVelocity = MAX_GAS_VEL
             ' The checks run from largest to smallest diameter, so the last true one wins and
             ' reordering them changes the result. For example, a diameter of 0.5 passes all three
             ' and ends at 175, while 0.8 ends at 250. The diameter is compared in the meter's own
             ' unit, as stored.
-            If MaximumInsideDiameter <= 0.958 Then MaxFlowVelocity = 250
-            If MaximumInsideDiameter <= 0.743 Then MaxFlowVelocity = 250
-            If MaximumInsideDiameter <= 0.547 Then MaxFlowVelocity = 175
+            If MaximumInsideDiameter <= 0.958 Then MaxFlowVelocity = MAX_1_GAS_VEL
+            If MaximumInsideDiameter <= 0.743 Then MaxFlowVelocity = MAX_3_4_GAS_VEL
+            If MaximumInsideDiameter <= 0.547 Then MaxFlowVelocity = MAX_1_2_GAS_VEL
 
         End If
 
@@ -604,20 +604,20 @@ Module modMeterSizing
 
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
             ' for liquid velocity = 30 ft/s
-            dblMaxVelocity = 30
+            dblMaxVelocity = MAX_LIQUID_VEL
 
         Else
             ' for gases liquid velocity is a function of flow area.
             ' Inside diameter   6 inches, max flow velocity = 275 ft/s
             ' Inside diameter 1.5 inches, max flow velocity = 175 ft/s
             ' linearly interpolated in between
-            dblMaxVelocity = 300
+            dblMaxVelocity = MAX_GAS_VEL
             ' Thresholds are applied largest first and the last true one wins. The 1.095 diameter
             ' used for the non-M22 path lands on 275.
-            If ConvertPipeID_To("in", NewPipeData) <= 1.51 Then dblMaxVelocity = 275
-            If ConvertPipeID_To("in", NewPipeData) <= 0.958 Then dblMaxVelocity = 250
-            If ConvertPipeID_To("in", NewPipeData) <= 0.743 Then dblMaxVelocity = 250
-            If ConvertPipeID_To("in", NewPipeData) <= 0.547 Then dblMaxVelocity = 175
+            If ConvertPipeID_To("in", NewPipeData) <= 1.51 Then dblMaxVelocity = MAX_1_5_GAS_VEL
+            If ConvertPipeID_To("in", NewPipeData) <= 0.958 Then dblMaxVelocity = MAX_1_GAS_VEL
+            If ConvertPipeID_To("in", NewPipeData) <= 0.743 Then dblMaxVelocity = MAX_3_4_GAS_VEL
+            If ConvertPipeID_To("in", NewPipeData) <= 0.547 Then dblMaxVelocity = MAX_1_2_GAS_VEL
 
         End If
         ' This overwrites the velocity in NewPipeData with the meter minimum in ft/sec; for M22,
