@@ -129,7 +129,7 @@ Module modCalcInsertionMeterSize
 		'Add clause to do not include entries which are in the meter range of tolerance (ex. +/-10%)
 		sSQLSecondPart = sSQLSecondPart & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("0000.0###", ch) & ") AND "
 		'Add clause to do not include entries which are the smallest inline (inline DN50 = 51)
-		sSQLSecondPart = sSQLSecondPart & "(insidedia > " & (51.0).ToString("0000.0###", ch) & ")"
+		sSQLSecondPart = sSQLSecondPart & "(insidedia > " & METRIC_TWO_INCH.ToString("0000.0###", ch) & ")"
 		
 		oledbDataAdapter.SelectCommand.CommandText = sSQLSecondPart
 		
