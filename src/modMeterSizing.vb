@@ -247,7 +247,7 @@ Module modMeterSizing
         ' default length units for pipe area is "in"
         ' We added Case statement, so entered units need not be in inches now.
         'Check is for meterM23 size area <= 25
-        Dim dblMaxArea As Double
+        Dim dblPressureDrop As Double
         ' Pressure drop at maximum flow is 0.00024 * rho (lb/ft^3) * v^2 (ft/sec), taken as psi.
         ' For example, water near 62.3 lb/ft^3 at 10 ft/sec gives 0.00024 * 62.3 * 100, which is
         ' about 1.50 psi.
@@ -285,7 +285,7 @@ Module modMeterSizing
         If cMeters.MeterType = "MODEL_M23" And pipedata.PipeAreaValue > 25 Then
             ' M23 bores above 25 in^2 report a pressure drop of 0, which is still converted and
             ' stored below.
-            dblMaxArea = 0.0
+            dblPressureDrop = 0.0
         Else
             'limit velocity at maximum flow = default maximum velocity
             'not exceed TOP recommendation
@@ -304,24 +304,24 @@ Module modMeterSizing
             CheckVelocity(MaximumVelocity, cMeters)
             '  Returns the value of the pressure in MAXVELOCITY and, given the correlated velocity and process rate
             '  of the pipe and returns the value of the delta P
-            dblMaxArea = 0.00024 * ConvertDensityTo("lb/ft^3", cApplication.cProcessCondMax) * ((pipedata.PipeVelocityValue) ^ 2)
+            dblPressureDrop = 0.00024 * ConvertDensityTo("lb/ft^3", cApplication.cProcessCondMax) * ((pipedata.PipeVelocityValue) ^ 2)
 
         End If
 
         'PressureValue NOV 99
         'Maximum Velocity / Square * area in inches * 0.000024 gives Maximum Pressure Drop
 
-        ProcessConditions.PressureValue = dblMaxArea
+        ProcessConditions.PressureValue = dblPressureDrop
         ProcessConditions.PressureUnit = "psi"
         ' The result is tagged absolute so that the "-A" target unit converts it, and the stored
         ' unit string carries the same suffix.
         ProcessConditions.PressureGuageAbsolute = "A"
-        ' Process condition dblMaxArea in Psi_A
+        ' Process condition dblPressureDrop in Psi_A
 
-        dblMaxArea = ConvertPressureTo(cDefaults.OutputPressureDrop & "-A", ProcessConditions)
+        dblPressureDrop = ConvertPressureTo(cDefaults.OutputPressureDrop & "-A", ProcessConditions)
 
         'Return the output value from process condition function back to meter class.
-        cMeters.PressureDrop = dblMaxArea
+        cMeters.PressureDrop = dblPressureDrop
         cMeters.PressureDropUnits = cDefaults.OutputPressureDrop & "-A"
 
         pipedata = Nothing
