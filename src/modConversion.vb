@@ -450,7 +450,7 @@ Module modConversion
 	'-----------------------------------------------------------------------------------------------------
 	' Converts the Area from current value to new value
 	'-----------------------------------------------------------------------------------------------------
-	Public Function ConvertAreaTo(ByVal sUnitFrom As String, ByRef PipeData As clsPipeData) As Double
+	Public Function ConvertAreaTo(ByVal sUnitTo As String, ByRef PipeData As clsPipeData) As Double
 
 		Dim dblNewFactor As Double
 		Dim dblOldFactor As Double
@@ -461,17 +461,17 @@ Module modConversion
 		dvData.Table = dsgDataSetUnits.Tables("Length")
 		dvData.Sort = "abbrv ASC"
 		iRowIndex = dvData.Find(PipeData.ApplicationPipeUnits)
-		dblNewFactor = CDbl(dvData(iRowIndex).Item("factor"))
-
-		iRowIndex = dvData.Find(sUnitFrom)
 		dblOldFactor = CDbl(dvData(iRowIndex).Item("factor"))
 
+		iRowIndex = dvData.Find(sUnitTo)
+		dblNewFactor = CDbl(dvData(iRowIndex).Item("factor"))
+
 		'- change units of area (square of length)
-		dblOldFactor = dblOldFactor ^ 2
 		dblNewFactor = dblNewFactor ^ 2
+		dblOldFactor = dblOldFactor ^ 2
 
 		'- get value from units
-		ConvertAreaTo = PipeData.PipeAreaValue * dblNewFactor / dblOldFactor
+		ConvertAreaTo = PipeData.PipeAreaValue * dblOldFactor / dblNewFactor
 
 		dvData.Dispose()
 
