@@ -290,8 +290,8 @@ Module modConversion
 	Public Function ConvertFlowRateTo(ByVal sUnit As String, ByRef ProcessCondition As clsProcessCondition, ByRef Application As clsApplicationInfo) As Double
 
 		Dim dblDensityConversionFactor As Double
-		Dim dblFlowRateNewFactor As Double
-		Dim dblFlowRateOldFactor As Double
+		Dim dblTimeBaseFactor As Double
+		Dim dblFlowUnitFactor As Double
 		Dim dblFlowRateValue As Double
 		Dim dblNewFactor As Double
 		Dim dblOldFactor As Double
@@ -328,7 +328,7 @@ Module modConversion
 
 		' The flow ratio is old over new. The offsets read here are the category codes described
 		' for GetFlowRateType.
-		dblFlowRateOldFactor = dblOldFactor / dblNewFactor
+		dblFlowUnitFactor = dblOldFactor / dblNewFactor
 
 		'- change units of time
 		dvData.Table = dsgDataSetUnits.Tables("TimeBase")
@@ -345,7 +345,7 @@ Module modConversion
 		' The time ratio is new over old, the inverse of the flow ratio, because the timebase
 		' divides the rate. Example: flow factors 1 and 1 with time factors 60 (old) and 1 (new)
 		' scale 120 by 1/60 to 2.
-		dblFlowRateNewFactor = dblNewFactor / dblOldFactor
+		dblTimeBaseFactor = dblNewFactor / dblOldFactor
 
 		dblDensityConversionFactor = 1
 
@@ -402,7 +402,7 @@ Module modConversion
 		End If
 		' Example: 100 with a density factor of 0.5, a flow ratio of 2 and a time ratio of 1 gives
 		' 100 * 0.5 * 2 * 1 = 100.
-		dblFlowRateValue = ProcessCondition.FlowRateValue * dblDensityConversionFactor * dblFlowRateOldFactor * dblFlowRateNewFactor
+		dblFlowRateValue = ProcessCondition.FlowRateValue * dblDensityConversionFactor * dblFlowUnitFactor * dblTimeBaseFactor
 
 		ConvertFlowRateTo = dblFlowRateValue
 
