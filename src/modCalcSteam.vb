@@ -75,25 +75,25 @@ Module modCalcSteam
 	Private Sub CalculateSteamDensity(ByVal dblTemperatureK As Double, ByVal dblPressure As Double, ByRef ProcessConditions As clsProcessCondition)
 
 		Dim dblBvalue As Double
-		Dim dblVelocity As Double
+		Dim dblInverseTemperature As Double
 		Dim dblDvalue As Double
 		Dim dblVvalue As Double
 		Dim dblCValue As Double
-		Dim dblDensity As Double
+		Dim dblSpecificVolume As Double
 
-		' dblVelocity holds 1/T in 1/K, and the fit below is written in that reciprocal.
-		dblVelocity = 1 / dblTemperatureK
+		' dblInverseTemperature holds 1/T in 1/K, and the fit below is written in that reciprocal.
+		dblInverseTemperature = 1 / dblTemperatureK
 
-		dblCValue = 82.546 * dblVelocity - 162460 * dblVelocity ^ 2
-		dblDvalue = 0.21828 - 126970 * dblVelocity ^ 2
-		dblBvalue = 1.89 - 2641.62 * dblVelocity * 10 ^ (80870 * dblVelocity * dblVelocity)
+		dblCValue = 82.546 * dblInverseTemperature - 162460 * dblInverseTemperature ^ 2
+		dblDvalue = 0.21828 - 126970 * dblInverseTemperature ^ 2
+		dblBvalue = 1.89 - 2641.62 * dblInverseTemperature * 10 ^ (80870 * dblInverseTemperature * dblInverseTemperature)
 
-		dblVvalue = dblBvalue + dblBvalue ^ 2 * dblCValue * dblVelocity * dblPressure + dblBvalue ^ 4 * dblDvalue * dblVelocity ^ 3 * dblPressure ^ 3
+		dblVvalue = dblBvalue + dblBvalue ^ 2 * dblCValue * dblInverseTemperature * dblPressure + dblBvalue ^ 4 * dblDvalue * dblInverseTemperature ^ 3 * dblPressure ^ 3
 
 		' The result is a reciprocal quantity; the next line inverts it into lb/ft^3.
-		dblDensity = 4.55504 * dblTemperatureK / dblPressure + dblVvalue
+		dblSpecificVolume = 4.55504 * dblTemperatureK / dblPressure + dblVvalue
 
-		ProcessConditions.DensityValue = 1 / (dblDensity / 62.428)
+		ProcessConditions.DensityValue = 1 / (dblSpecificVolume / 62.428)
 		ProcessConditions.DensityUnit = "lb/ft^3"
 
 	End Sub

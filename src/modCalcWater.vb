@@ -7,7 +7,7 @@ Module modCalcWater
 
 	Public Sub WaterCalculation_Density(ByRef ProcessConditions As clsProcessCondition)
 
-		Dim dblDensity As Double
+		Dim dblSpecificVolume As Double
 		Dim dblD As Double
 		Dim dblTemperature As Double
 
@@ -18,9 +18,9 @@ Module modCalcWater
 
 		' dblD is the distance below 374.11 deg C. Above that temperature dblD is negative and its
 		' cube root is NaN, so the density becomes NaN.
-		dblDensity = (3.1975 - 0.3151548 * (dblD ^ (1 / 3)) - 0.001203375 * dblD + 0.000000000000748908 * (dblD ^ 4)) / (1 + 0.1342489 * (dblD ^ (1 / 3)) - 0.003946263 * dblD)
+		dblSpecificVolume = (3.1975 - 0.3151548 * (dblD ^ (1 / 3)) - 0.001203375 * dblD + 0.000000000000748908 * (dblD ^ 4)) / (1 + 0.1342489 * (dblD ^ (1 / 3)) - 0.003946263 * dblD)
 
-		ProcessConditions.DensityValue = (1 / dblDensity) * 62.4279514
+		ProcessConditions.DensityValue = (1 / dblSpecificVolume) * 62.4279514
 		ProcessConditions.DensityUnit = "lb/ft^3"
 
 	End Sub
