@@ -39,7 +39,7 @@ Module modCalcRealGas
 	Private Function GasZ(ByRef ProcessConditions As clsProcessCondition) As Double
 
 		Dim dblNewZ As Double
-		Dim dblOldZ As Double
+		Dim dblH As Double
 		Dim dblPr As Double
 		Dim dblTempR As Double
 		Dim dblPressure As Double
@@ -64,8 +64,8 @@ Module modCalcRealGas
 		Do While blAcceptableValue = False And intCount < 25
 			intCount = intCount + 1
 
-			dblOldZ = 0.0867 * dblPr / (dblNewZ * dblTempR)
-			GasZ = 1 / (1 - dblOldZ) - 4.934 / dblTempR ^ 1.5 * (dblOldZ / (1 + dblOldZ))
+			dblH = 0.0867 * dblPr / (dblNewZ * dblTempR)
+			GasZ = 1 / (1 - dblH) - 4.934 / dblTempR ^ 1.5 * (dblH / (1 + dblH))
 
 			If Math.Abs(GasZ - dblNewZ) < 0.001 Then
 				blAcceptableValue = True
