@@ -96,7 +96,7 @@ Module modMeterSizing
         ' turned into a velocity using the minimum process condition.
         With cMeters
             Dim MinimumMeasuredVel As Double
-            Dim MinimumMeasuredVel1 As Double
+            Dim GasMinimumVel As Double
             Dim strMeterSizeName As String
 
             If .MeterType = "MODEL_M22" Then
@@ -133,12 +133,12 @@ Module modMeterSizing
 
             Else
                 ' for gas the below criterion is better than Re = 5000.
-                MinimumMeasuredVel1 = Math.Sqrt(25 / (ConvertDensityTo("lb/ft^3", cApplication.cProcessCondMin)))
+                GasMinimumVel = Math.Sqrt(25 / (ConvertDensityTo("lb/ft^3", cApplication.cProcessCondMin)))
 
                 ' The gas criterion is rho * v^2 of at least 25, with rho in lb/ft^3. For example,
                 ' 0.25 lb/ft^3 gives sqrt(25 / 0.25) = 10 ft/sec. The larger of this and the
                 ' Reynolds-based velocity is kept.
-                If MinimumMeasuredVel1 > MinimumMeasuredVel Then MinimumMeasuredVel = MinimumMeasuredVel1
+                If GasMinimumVel > MinimumMeasuredVel Then MinimumMeasuredVel = GasMinimumVel
 
             End If
 
