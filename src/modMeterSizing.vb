@@ -40,7 +40,7 @@ Module modMeterSizing
         Dim ProcessConditions As New clsProcessCondition
 
         'Check if MeterType is M22 or M23
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             ' Any MeterType other than exactly "MODEL_M22" takes the M23 path.
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
@@ -162,7 +162,7 @@ Module modMeterSizing
         'Check if MeterType is M22 or M23
         MaxFlowVelocity = 15000000
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
         Else
@@ -185,7 +185,7 @@ Module modMeterSizing
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
             ' MaxFlowVelocity starts at 15000000, above both caps, so liquids always end at 30
             ' ft/sec.
-            If MaxFlowVelocity > MAX_LIQUID_VEL Or cMeters.MeterType.ToString = "MODEL_M23" Then MaxFlowVelocity = MAX_LIQUID_VEL
+            If MaxFlowVelocity > MAX_LIQUID_VEL Or cMeters.MeterType = "MODEL_M23" Then MaxFlowVelocity = MAX_LIQUID_VEL
 
         Else
             ' gas velocity criteria according to ISO
@@ -257,7 +257,7 @@ Module modMeterSizing
         Dim MaximumVelocity As New clsPipeData
 
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
 
@@ -338,7 +338,7 @@ Module modMeterSizing
         ' uses NewPipeData. That is the same object for M22, and a fixed 1.095 in diameter
         ' otherwise.
         Dim NewPipeData As New clsPipeData
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
@@ -408,7 +408,7 @@ Module modMeterSizing
         Dim pipedata As New clsPipeData
         Dim NewPipeData As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
@@ -451,7 +451,7 @@ Module modMeterSizing
         ' these steps for their own points and fields.
         Dim NewPipeData As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
@@ -493,7 +493,7 @@ Module modMeterSizing
         Dim pipedata As New clsPipeData
         Dim NewPipeData As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
@@ -530,7 +530,7 @@ Module modMeterSizing
         Dim pipedata As New clsPipeData
         Dim NewPipeData As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
@@ -578,7 +578,7 @@ Module modMeterSizing
         Dim dblMaxVelocity As Double
         Dim dblVelocityRange As Double
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
