@@ -28,7 +28,7 @@ Module modCalcInsertionMeterSize
 		
 		Dim lCount As Integer
 		Dim lRecCount As Integer
-		Dim sSQLSecondPart As String
+		Dim sSQL As String
 		Dim ch As System.Globalization.NumberFormatInfo
 		
 		dsDataSet = New System.Data.DataSet
@@ -39,19 +39,19 @@ Module modCalcInsertionMeterSize
 		dblApplicationPipeID = ConvertPipeID_To("in", cApplication.cPipeData)
 		
 		'    Obtain the information from the pipeschedule table
-		sSQLSecondPart = "SELECT pipeschedule.* FROM pipeschedule WHERE "
+		sSQL = "SELECT pipeschedule.* FROM pipeschedule WHERE "
 		' Candidates lie between 0.5x and 1.25x the pipe ID and above 1.939 in. For a 4.026 in ID
 		' the query becomes diameter < 00005.0325 and diameter > 00002.013. The en-US format keeps
 		' a point as the decimal separator whatever the user's culture is.
-		sSQLSecondPart = sSQLSecondPart & "(diameter < " & (dblApplicationPipeID * 1.25).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(diameter < " & (dblApplicationPipeID * 1.25).ToString("00000.0###", ch) & ") AND "
 		'Add clause to do not include entries which are in the meter range of tolerance (ex. +/-10%)
-		sSQLSecondPart = sSQLSecondPart & "(diameter > " & (dblApplicationPipeID * 0.5).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(diameter > " & (dblApplicationPipeID * 0.5).ToString("00000.0###", ch) & ") AND "
 		'Add clause to do not include entries which are the smallest inline (inline 150A = 1.939; For 2" they are larger)
-		sSQLSecondPart = sSQLSecondPart & "(diameter > " & (1.939).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(diameter > " & (1.939).ToString("00000.0###", ch) & ") AND "
 		'Add clause to find just the correct schedule
-		sSQLSecondPart = sSQLSecondPart & "schedule = ?"
+		sSQL = sSQL & "schedule = ?"
 		
-		oledbDataAdapter.SelectCommand.CommandText = sSQLSecondPart
+		oledbDataAdapter.SelectCommand.CommandText = sSQL
 		oledbDataAdapter.SelectCommand.Parameters.Clear()
 		' OLE DB binds "?" by position, so the name "@schedule" is not matched. A schedule of
 		' Nothing is sent as an empty string and then matches no rows unless the table holds empty
@@ -111,7 +111,7 @@ Module modCalcInsertionMeterSize
 		
 		Dim lCount As Integer
 		Dim lRecCount As Integer
-		Dim sSQLSecondPart As String
+		Dim sSQL As String
 		Dim ch As System.Globalization.NumberFormatInfo
 		
 		dsDataSet = New System.Data.DataSet
@@ -124,14 +124,14 @@ Module modCalcInsertionMeterSize
 		dblApplicationPipeID = ConvertPipeID_To("mm", cApplication.cPipeData)
 		
 		'    Obtain the information from the pipesdin table
-		sSQLSecondPart = "SELECT pipesdin.* FROM pipesdin WHERE "
-		sSQLSecondPart = sSQLSecondPart & "(insidedia < " & (dblApplicationPipeID * 1.25).ToString("0000.0###", ch) & ") AND "
+		sSQL = "SELECT pipesdin.* FROM pipesdin WHERE "
+		sSQL = sSQL & "(insidedia < " & (dblApplicationPipeID * 1.25).ToString("0000.0###", ch) & ") AND "
 		'Add clause to do not include entries which are in the meter range of tolerance (ex. +/-10%)
-		sSQLSecondPart = sSQLSecondPart & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("0000.0###", ch) & ") AND "
+		sSQL = sSQL & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("0000.0###", ch) & ") AND "
 		'Add clause to do not include entries which are the smallest inline (inline DN50 = 51)
-		sSQLSecondPart = sSQLSecondPart & "(insidedia > " & METRIC_TWO_INCH.ToString("0000.0###", ch) & ")"
+		sSQL = sSQL & "(insidedia > " & METRIC_TWO_INCH.ToString("0000.0###", ch) & ")"
 		
-		oledbDataAdapter.SelectCommand.CommandText = sSQLSecondPart
+		oledbDataAdapter.SelectCommand.CommandText = sSQL
 		
 		If oledbConnection.State = ConnectionState.Closed Then
 			oledbConnection.Open()

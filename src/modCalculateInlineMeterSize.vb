@@ -10,7 +10,7 @@ Module modCalculateInlineMeterSize
 		
 		Dim lCount As Integer
 		Dim lRecCount As Integer
-		Dim sSQLSecondPart As String
+		Dim sSQL As String
 		
 		Dim ch As System.Globalization.NumberFormatInfo
 		
@@ -22,15 +22,15 @@ Module modCalculateInlineMeterSize
 		dblApplicationPipeID = ConvertPipeID_To("in", cApplication.cPipeData)
 		
 		'    Obtain the information from the inline table
-		sSQLSecondPart = "SELECT inline.* FROM inline WHERE "
+		sSQL = "SELECT inline.* FROM inline WHERE "
 		'Add clause to do not include entries which are in the meter range of tolerance (ex. +/-10%)
-		sSQLSecondPart = sSQLSecondPart & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("00000.0###", ch) & ") AND "
 		' Inline candidates span 0.5x to 1.75x the pipe ID in inches, which is wider above than
 		' the insertion range. A 4.026 in ID gives 2.013 to 7.0455.
-		sSQLSecondPart = sSQLSecondPart & "(insidedia < " & (dblApplicationPipeID * 1.75).ToString("00000.0###", ch) & ")"
+		sSQL = sSQL & "(insidedia < " & (dblApplicationPipeID * 1.75).ToString("00000.0###", ch) & ")"
 		
 		' This query has no placeholders, so it needs no parameters on the shared command.
-		oledbDataAdapter.SelectCommand.CommandText = sSQLSecondPart
+		oledbDataAdapter.SelectCommand.CommandText = sSQL
 		
 		If oledbConnection.State = ConnectionState.Closed Then
 			oledbConnection.Open()
