@@ -29,12 +29,12 @@ Module modCalcInsertionMeterSize
 		Dim lCount As Integer
 		Dim lRecCount As Integer
 		Dim sSQL As String
-		Dim ch As System.Globalization.NumberFormatInfo
+		Dim enUsNumbers As System.Globalization.NumberFormatInfo
 		
 		dsDataSet = New System.Data.DataSet
 		dvView = New System.Data.DataView
 		
-		ch = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+		enUsNumbers = New System.Globalization.CultureInfo("en-US", False).NumberFormat
 		
 		dblApplicationPipeID = ConvertPipeID_To("in", cApplication.cPipeData)
 		
@@ -43,11 +43,11 @@ Module modCalcInsertionMeterSize
 		' Candidates lie between 0.5x and 1.25x the pipe ID and above 1.939 in. For a 4.026 in ID
 		' the query becomes diameter < 00005.0325 and diameter > 00002.013. The en-US format keeps
 		' a point as the decimal separator whatever the user's culture is.
-		sSQL = sSQL & "(diameter < " & (dblApplicationPipeID * 1.25).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(diameter < " & (dblApplicationPipeID * 1.25).ToString("00000.0###", enUsNumbers) & ") AND "
 		'Add clause to do not include entries which are in the meter range of tolerance (ex. +/-10%)
-		sSQL = sSQL & "(diameter > " & (dblApplicationPipeID * 0.5).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(diameter > " & (dblApplicationPipeID * 0.5).ToString("00000.0###", enUsNumbers) & ") AND "
 		'Add clause to do not include entries which are the smallest inline (inline 150A = 1.939; For 2" they are larger)
-		sSQL = sSQL & "(diameter > " & (1.939).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(diameter > " & (1.939).ToString("00000.0###", enUsNumbers) & ") AND "
 		'Add clause to find just the correct schedule
 		sSQL = sSQL & "schedule = ?"
 		
@@ -112,12 +112,12 @@ Module modCalcInsertionMeterSize
 		Dim lCount As Integer
 		Dim lRecCount As Integer
 		Dim sSQL As String
-		Dim ch As System.Globalization.NumberFormatInfo
+		Dim enUsNumbers As System.Globalization.NumberFormatInfo
 		
 		dsDataSet = New System.Data.DataSet
 		dvView = New System.Data.DataView
 		
-		ch = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+		enUsNumbers = New System.Globalization.CultureInfo("en-US", False).NumberFormat
 		
 		' DIN works in mm, so the bounds are mm and the smallest inline cutoff is 51 mm. There is
 		' no schedule filter.
@@ -125,11 +125,11 @@ Module modCalcInsertionMeterSize
 		
 		'    Obtain the information from the pipesdin table
 		sSQL = "SELECT pipesdin.* FROM pipesdin WHERE "
-		sSQL = sSQL & "(insidedia < " & (dblApplicationPipeID * 1.25).ToString("0000.0###", ch) & ") AND "
+		sSQL = sSQL & "(insidedia < " & (dblApplicationPipeID * 1.25).ToString("0000.0###", enUsNumbers) & ") AND "
 		'Add clause to do not include entries which are in the meter range of tolerance (ex. +/-10%)
-		sSQL = sSQL & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("0000.0###", ch) & ") AND "
+		sSQL = sSQL & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("0000.0###", enUsNumbers) & ") AND "
 		'Add clause to do not include entries which are the smallest inline (inline DN50 = 51)
-		sSQL = sSQL & "(insidedia > " & METRIC_TWO_INCH.ToString("0000.0###", ch) & ")"
+		sSQL = sSQL & "(insidedia > " & METRIC_TWO_INCH.ToString("0000.0###", enUsNumbers) & ")"
 		
 		oledbDataAdapter.SelectCommand.CommandText = sSQL
 		

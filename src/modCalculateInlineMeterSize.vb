@@ -12,22 +12,22 @@ Module modCalculateInlineMeterSize
 		Dim lRecCount As Integer
 		Dim sSQL As String
 		
-		Dim ch As System.Globalization.NumberFormatInfo
+		Dim enUsNumbers As System.Globalization.NumberFormatInfo
 		
 		dsDataSet = New System.Data.DataSet
 		dvView = New System.Data.DataView
 		
-		ch = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+		enUsNumbers = New System.Globalization.CultureInfo("en-US", False).NumberFormat
 		
 		dblApplicationPipeID = ConvertPipeID_To("in", cApplication.cPipeData)
 		
 		'    Obtain the information from the inline table
 		sSQL = "SELECT inline.* FROM inline WHERE "
 		'Add clause to do not include entries which are in the meter range of tolerance (ex. +/-10%)
-		sSQL = sSQL & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("00000.0###", enUsNumbers) & ") AND "
 		' Inline candidates span 0.5x to 1.75x the pipe ID in inches, which is wider above than
 		' the insertion range. A 4.026 in ID gives 2.013 to 7.0455.
-		sSQL = sSQL & "(insidedia < " & (dblApplicationPipeID * 1.75).ToString("00000.0###", ch) & ")"
+		sSQL = sSQL & "(insidedia < " & (dblApplicationPipeID * 1.75).ToString("00000.0###", enUsNumbers) & ")"
 		
 		' This query has no placeholders, so it needs no parameters on the shared command.
 		oledbDataAdapter.SelectCommand.CommandText = sSQL
