@@ -28,30 +28,30 @@ Module modCalcInsertionMeterSize
 		
 		Dim lCount As Integer
 		Dim lRecCount As Integer
-		Dim sSQLSecondPart As String
-		Dim ch As System.Globalization.NumberFormatInfo
+		Dim sSQL As String
+		Dim enUsNumbers As System.Globalization.NumberFormatInfo
 		
 		dsDataSet = New System.Data.DataSet
 		dvView = New System.Data.DataView
 		
-		ch = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+		enUsNumbers = New System.Globalization.CultureInfo("en-US", False).NumberFormat
 		
 		dblApplicationPipeID = ConvertPipeID_To("in", cApplication.cPipeData)
 		
 		'    Obtain the information from the pipeschedule table
-		sSQLSecondPart = "SELECT pipeschedule.* FROM pipeschedule WHERE "
+		sSQL = "SELECT pipeschedule.* FROM pipeschedule WHERE "
 		' Candidates lie between 0.5x and 1.25x the pipe ID and above 1.939 in. For a 4.026 in ID
 		' the query becomes diameter < 00005.0325 and diameter > 00002.013. The en-US format keeps
 		' a point as the decimal separator whatever the user's culture is.
-		sSQLSecondPart = sSQLSecondPart & "(diameter < " & (dblApplicationPipeID * 1.25).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(diameter < " & (dblApplicationPipeID * 1.25).ToString("00000.0###", enUsNumbers) & ") AND "
 		'Add clause to do not include entries which are in the meter range of tolerance (ex. +/-10%)
-		sSQLSecondPart = sSQLSecondPart & "(diameter > " & (dblApplicationPipeID * 0.5).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(diameter > " & (dblApplicationPipeID * 0.5).ToString("00000.0###", enUsNumbers) & ") AND "
 		'Add clause to do not include entries which are the smallest inline (inline 150A = 1.939; For 2" they are larger)
-		sSQLSecondPart = sSQLSecondPart & "(diameter > " & (1.939).ToString("00000.0###", ch) & ") AND "
+		sSQL = sSQL & "(diameter > " & (1.939).ToString("00000.0###", enUsNumbers) & ") AND "
 		'Add clause to find just the correct schedule
-		sSQLSecondPart = sSQLSecondPart & "schedule = ?"
+		sSQL = sSQL & "schedule = ?"
 		
-		oledbDataAdapter.SelectCommand.CommandText = sSQLSecondPart
+		oledbDataAdapter.SelectCommand.CommandText = sSQL
 		oledbDataAdapter.SelectCommand.Parameters.Clear()
 		' OLE DB binds "?" by position, so the name "@schedule" is not matched. A schedule of
 		' Nothing is sent as an empty string and then matches no rows unless the table holds empty
@@ -86,7 +86,7 @@ Module modCalcInsertionMeterSize
 			oSizedMeters.cMeterM23.MeterSchedule = dvView.Item(lCount)("schedule")
 			
 			' Area is pi times (ID/2)^2. A 4.0 in ID gives about 12.566.
-			oSizedMeters.cMeterM23.MeterInsideArea = 3.141592502593994 * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
+			oSizedMeters.cMeterM23.MeterInsideArea = CONST_PI * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
 			oSizedMeters.cMeterM23.MeterInsideAreaUnit = "in"
 			
 			' Meters are appended, and nothing here clears earlier entries.
@@ -111,27 +111,27 @@ Module modCalcInsertionMeterSize
 		
 		Dim lCount As Integer
 		Dim lRecCount As Integer
-		Dim sSQLSecondPart As String
-		Dim ch As System.Globalization.NumberFormatInfo
+		Dim sSQL As String
+		Dim enUsNumbers As System.Globalization.NumberFormatInfo
 		
 		dsDataSet = New System.Data.DataSet
 		dvView = New System.Data.DataView
 		
-		ch = New System.Globalization.CultureInfo("en-US", False).NumberFormat
+		enUsNumbers = New System.Globalization.CultureInfo("en-US", False).NumberFormat
 		
 		' DIN works in mm, so the bounds are mm and the smallest inline cutoff is 51 mm. There is
 		' no schedule filter.
 		dblApplicationPipeID = ConvertPipeID_To("mm", cApplication.cPipeData)
 		
 		'    Obtain the information from the pipesdin table
-		sSQLSecondPart = "SELECT pipesdin.* FROM pipesdin WHERE "
-		sSQLSecondPart = sSQLSecondPart & "(insidedia < " & (dblApplicationPipeID * 1.25).ToString("0000.0###", ch) & ") AND "
+		sSQL = "SELECT pipesdin.* FROM pipesdin WHERE "
+		sSQL = sSQL & "(insidedia < " & (dblApplicationPipeID * 1.25).ToString("0000.0###", enUsNumbers) & ") AND "
 		'Add clause to do not include entries which are in the meter range of tolerance (ex. +/-10%)
-		sSQLSecondPart = sSQLSecondPart & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("0000.0###", ch) & ") AND "
+		sSQL = sSQL & "(insidedia > " & (dblApplicationPipeID * 0.5).ToString("0000.0###", enUsNumbers) & ") AND "
 		'Add clause to do not include entries which are the smallest inline (inline DN50 = 51)
-		sSQLSecondPart = sSQLSecondPart & "(insidedia > " & (51.0).ToString("0000.0###", ch) & ")"
+		sSQL = sSQL & "(insidedia > " & METRIC_TWO_INCH.ToString("0000.0###", enUsNumbers) & ")"
 		
-		oledbDataAdapter.SelectCommand.CommandText = sSQLSecondPart
+		oledbDataAdapter.SelectCommand.CommandText = sSQL
 		
 		If oledbConnection.State = ConnectionState.Closed Then
 			oledbConnection.Open()
@@ -155,7 +155,7 @@ Module modCalcInsertionMeterSize
 			oSizedMeters.cMeterM23.MeterInsideDiameter = dvView.Item(lCount)("InsideDia")
 			oSizedMeters.cMeterM23.MeterInsideDiameterUnit = "mm"
 			
-			oSizedMeters.cMeterM23.MeterInsideArea = 3.141592502593994 * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
+			oSizedMeters.cMeterM23.MeterInsideArea = CONST_PI * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
 			oSizedMeters.cMeterM23.MeterInsideAreaUnit = "mm"
 			
 			colSizedMeters.Add(oSizedMeters)
@@ -182,7 +182,7 @@ Module modCalcInsertionMeterSize
 		' the formatted ID followed by the unit text.
 		oSizedMeters.cMeterM23.MeterInsideDiameter = cApplication.cPipeData.PipeInsideDiameter
 		oSizedMeters.cMeterM23.MeterInsideDiameterUnit = cApplication.cPipeData.ApplicationPipeUnits
-		oSizedMeters.cMeterM23.MeterInsideArea = 3.141592502593994 * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
+		oSizedMeters.cMeterM23.MeterInsideArea = CONST_PI * ((oSizedMeters.cMeterM23.MeterInsideDiameter / 2) ^ 2)
 		oSizedMeters.cMeterM23.MeterInsideAreaUnit = cApplication.cPipeData.ApplicationPipeUnits
 		
 		'add the new meter to the collection of sized meters

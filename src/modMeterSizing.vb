@@ -8,7 +8,6 @@ Module modMeterSizing
         Dim cMeters As clsSizedMeters
 
         For Each cMeters In colSizedMeters
-            '=====================================================================
             ' minimum and maximum flow values
             MinimumFlow(cMeters)
             MaximumFlow(cMeters)
@@ -25,7 +24,6 @@ Module modMeterSizing
             VelocityNom(cMeters, cApplication.cProcessCondNom)
             VelocityMax(cMeters, cApplication.cProcessCondMax)
 
-            '============================
             ApplicationGoodness(cMeters)
         Next
         cMeters = Nothing
@@ -34,7 +32,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Function MinimumFlow(ByRef cMeters As clsSizedMeters) As Double
-        ' calculate minimum and maximum flows from velocity.6350
+        ' calculate minimum and maximum flows from velocity
         Dim pipedata As New clsPipeData
         ' The meter minimum flow is the minimum measurable velocity times the bore area, first in
         ' ft^3/sec and then in the unit entered for minimum flow. For example, 1 ft/sec through
@@ -42,7 +40,7 @@ Module modMeterSizing
         Dim ProcessConditions As New clsProcessCondition
 
         'Check if MeterType is M22 or M23
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             ' Any MeterType other than exactly "MODEL_M22" takes the M23 path.
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
@@ -55,7 +53,7 @@ Module modMeterSizing
         MinMeasuredVelocity(pipedata, cMeters)
 
         ' calculate pipe area
-        pipedata.PipeAreaValue = 3.1415925F * (pipedata.PipeInsideDiameter / 2) ^ 2
+        pipedata.PipeAreaValue = CONST_PI * (pipedata.PipeInsideDiameter / 2) ^ 2
         pipedata.PipeAreaUnits = cApplication.cPipeData.ApplicationPipeUnits
 
         ' fill in properties of calculated process condition (same as those for chosen process condition)
@@ -69,7 +67,7 @@ Module modMeterSizing
 
         ' Reynolds Number  = (Velocity * Diameter) / absolute Viscosity
         ' This number is dimensionless except for the viscosity which is (lb)/(ft.sec)
-        ' The defined viscosity are converted to this value units.6400
+        ' The defined viscosity are converted to this value units
         ProcessConditions.FlowRateValue = pipedata.PipeVelocityValue * ConvertAreaTo("ft", pipedata)
         ProcessConditions.FlowRateUnit = "ft^3"
         ProcessConditions.FlowRateTime = "sec"
@@ -98,7 +96,7 @@ Module modMeterSizing
         ' turned into a velocity using the minimum process condition.
         With cMeters
             Dim MinimumMeasuredVel As Double
-            Dim MinimumMeasuredVel1 As Double
+            Dim GasMinimumVel As Double
             Dim strMeterSizeName As String
 
             If .MeterType = "MODEL_M22" Then
@@ -118,16 +116,16 @@ Module modMeterSizing
             End If
 
             ' minimum measured velocity for commercial pipe sizes is assumed
-            ' corresponding to Re = 5000.6550
+            ' corresponding to Re = 5000
             If cMeters.MeterType = "MODEL_M22" Then
                 ' M22 uses its own bore in inches, while the other path always uses a 1.095 in
                 ' diameter whatever the meter size.
                 MinimumMeasuredVel = CalcVelocityFromRe(MinimumMeasuredVel, ConvertPipeID_To("in", cData), cApplication.cProcessCondMin)
             Else
-                MinimumMeasuredVel = CalcVelocityFromRe(MinimumMeasuredVel, 1.095, cApplication.cProcessCondMin)
+                MinimumMeasuredVel = CalcVelocityFromRe(MinimumMeasuredVel, INSERTION_ID, cApplication.cProcessCondMin)
             End If
             ' In the past, the minimum measured velocity criterion for
-            '  commercial pipe size (0.5 ft/s) was too high.6600
+            '  commercial pipe size (0.5 ft/s) was too high
             If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
                 ' For liquids, the Reynolds-based velocity is floored at 1 ft/sec. Fluid type
                 ' strings must match exactly, and any other value takes the gas branch.
@@ -135,12 +133,12 @@ Module modMeterSizing
 
             Else
                 ' for gas the below criterion is better than Re = 5000.
-                MinimumMeasuredVel1 = Math.Sqrt(25 / (ConvertDensityTo("lb/ft^3", cApplication.cProcessCondMin)))
+                GasMinimumVel = Math.Sqrt(25 / (ConvertDensityTo("lb/ft^3", cApplication.cProcessCondMin)))
 
                 ' The gas criterion is rho * v^2 of at least 25, with rho in lb/ft^3. For example,
                 ' 0.25 lb/ft^3 gives sqrt(25 / 0.25) = 10 ft/sec. The larger of this and the
                 ' Reynolds-based velocity is kept.
-                If MinimumMeasuredVel1 > MinimumMeasuredVel Then MinimumMeasuredVel = MinimumMeasuredVel1
+                If GasMinimumVel > MinimumMeasuredVel Then MinimumMeasuredVel = GasMinimumVel
 
             End If
 
@@ -155,7 +153,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub MaximumFlow(ByRef cMeters As clsSizedMeters)
-        ' calculate minimum and maximum flows from velocity.6650
+        ' calculate minimum and maximum flows from velocity
 
         Dim pipedata As New clsPipeData
         Dim ProcessConditions As New clsProcessCondition
@@ -164,7 +162,7 @@ Module modMeterSizing
         'Check if MeterType is M22 or M23
         MaxFlowVelocity = 15000000
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
         Else
@@ -173,7 +171,7 @@ Module modMeterSizing
         End If
 
         ' get pipe data
-        ' liquid max flow velocity must not exceed 30ft/s.6800
+        ' liquid max flow velocity must not exceed 30ft/s
         ' for gases max flow velocity depends on pipe diameter
         If cMeters.MeterType = "MODEL_M22" Then
 
@@ -181,32 +179,32 @@ Module modMeterSizing
             ' every threshold below, so that path keeps 300.
             MaximumInsideDiameter = pipedata.PipeInsideDiameter
         Else
-            MaximumInsideDiameter = 1.095
+            MaximumInsideDiameter = INSERTION_ID
         End If
 
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
             ' MaxFlowVelocity starts at 15000000, above both caps, so liquids always end at 30
             ' ft/sec.
-            If MaxFlowVelocity > 30 Or cMeters.MeterType.ToString = "MODEL_M23" Then MaxFlowVelocity = 30
+            If MaxFlowVelocity > MAX_LIQUID_VEL Or cMeters.MeterType = "MODEL_M23" Then MaxFlowVelocity = MAX_LIQUID_VEL
 
         Else
             ' gas velocity criteria according to ISO
             ' Meter Limits for Velocity are 300 for M22 size > 10 inch,275 for M22 size 6-10, 250 for M22 size 1.5-6,
             '                               175 for M22 size < 1.5
             '                               300 for m23
-            If MaxFlowVelocity > 300 Or cMeters.MeterType = "MODEL_M23" Then MaxFlowVelocity = 300
+            If MaxFlowVelocity > MAX_GAS_VEL Or cMeters.MeterType = "MODEL_M23" Then MaxFlowVelocity = MAX_GAS_VEL
             ' The checks run from largest to smallest diameter, so the last true one wins and
             ' reordering them changes the result. For example, a diameter of 0.5 passes all three
             ' and ends at 175, while 0.8 ends at 250. The diameter is compared in the meter's own
             ' unit, as stored.
-            If MaximumInsideDiameter <= 0.958 Then MaxFlowVelocity = 250
-            If MaximumInsideDiameter <= 0.743 Then MaxFlowVelocity = 250
-            If MaximumInsideDiameter <= 0.547 Then MaxFlowVelocity = 175
+            If MaximumInsideDiameter <= 0.958 Then MaxFlowVelocity = MAX_1_GAS_VEL
+            If MaximumInsideDiameter <= 0.743 Then MaxFlowVelocity = MAX_3_4_GAS_VEL
+            If MaximumInsideDiameter <= 0.547 Then MaxFlowVelocity = MAX_1_2_GAS_VEL
 
         End If
 
         ' calculate pipe area
-        pipedata.PipeAreaValue = 3.1415925F * (pipedata.PipeInsideDiameter / 2) ^ 2
+        pipedata.PipeAreaValue = CONST_PI * (pipedata.PipeInsideDiameter / 2) ^ 2
         pipedata.PipeAreaUnits = cApplication.cPipeData.ApplicationPipeUnits
 
         ' fill in properties of calculated process condition (same as those for chosen process condition)
@@ -215,7 +213,7 @@ Module modMeterSizing
 
         ' Reynolds Number  = (Velocity * Diameter) / absolute Viscosity
         ' This number is dimensionless except for the viscosity which is (lb)/(ft.sec)
-        ' The defined viscosity are converted to this value units.6910
+        ' The defined viscosity are converted to this value units
         ProcessConditions.FlowRateValue = MaxFlowVelocity * ConvertAreaTo("ft", pipedata)
         ' For example, 30 ft/sec through 0.05 ft^2 gives 1.5 ft^3/sec before conversion.
         ProcessConditions.FlowRateUnit = "ft^3"
@@ -228,14 +226,13 @@ Module modMeterSizing
         ' Set only when the meter maximum is below the entered maximum; there is no Else that
         ' clears an earlier warning.
         If ProcessConditions.FlowRateValue < cApplication.cProcessCondMax.FlowRateValue Then cMeters.MaxFlowWarning = "Entered maximum greater than meter maximum"
-        '================
 
         pipedata = Nothing
         ProcessConditions = Nothing
 
     End Sub
 
-    'Sub to calculate the delta pressure for clsMeterSizes class ==================================
+    'Sub to calculate the delta pressure for clsSizedMeters class
 
     '#######################################################################################
     Public Sub DeltaPressure(ByRef cMeters As clsSizedMeters)
@@ -246,11 +243,11 @@ Module modMeterSizing
         '       Rho = Density of water at 68 F
         '       Q = .5 * d^2 //calculating it at .5*area.... velocity
         ' Sub to calculate the pressure drop at maximum velocity flow
-        ' Pressure drop, V^2 relation, CI/CF design < 0.2 < 0.2800.7050
+        ' Pressure drop, V^2 relation, CI/CF design < 0.2 < 0.2800
         ' default length units for pipe area is "in"
         ' We added Case statement, so entered units need not be in inches now.
         'Check is for meterM23 size area <= 25
-        Dim dblMaxArea As Double
+        Dim dblPressureDrop As Double
         ' Pressure drop at maximum flow is 0.00024 * rho (lb/ft^3) * v^2 (ft/sec), taken as psi.
         ' For example, water near 62.3 lb/ft^3 at 10 ft/sec gives 0.00024 * 62.3 * 100, which is
         ' about 1.50 psi.
@@ -260,7 +257,7 @@ Module modMeterSizing
         Dim MaximumVelocity As New clsPipeData
 
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
 
@@ -272,13 +269,13 @@ Module modMeterSizing
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
 
-            MaximumVelocity.PipeInsideDiameter = 1.095
+            MaximumVelocity.PipeInsideDiameter = INSERTION_ID
             MaximumVelocity.ApplicationPipeUnits = "in"
 
         End If
 
         'Pipe area value for the pipe diameter
-        pipedata.PipeAreaValue = 3.1415925F * ((ConvertPipeID_To("in", pipedata)) / 2) ^ 2
+        pipedata.PipeAreaValue = CONST_PI * ((ConvertPipeID_To("in", pipedata)) / 2) ^ 2
         ' The area here always comes from the ID converted to inches, so the 25 limit below is in
         ' square inches. For example, a 4 in bore gives 3.1415925 * 2^2 = 12.57 in^2, and 25 in^2
         ' is reached at a bore of about 5.64 in.
@@ -288,9 +285,9 @@ Module modMeterSizing
         If cMeters.MeterType = "MODEL_M23" And pipedata.PipeAreaValue > 25 Then
             ' M23 bores above 25 in^2 report a pressure drop of 0, which is still converted and
             ' stored below.
-            dblMaxArea = 0.0
+            dblPressureDrop = 0.0
         Else
-            'limit velocity at maximum flow = default maximum velocity.7100
+            'limit velocity at maximum flow = default maximum velocity
             'not exceed TOP recommendation
 
 
@@ -306,25 +303,25 @@ Module modMeterSizing
             MaximumVelocity.PipeVelocityUnit = "ft/sec"
             CheckVelocity(MaximumVelocity, cMeters)
             '  Returns the value of the pressure in MAXVELOCITY and, given the correlated velocity and process rate
-            '  of the pipe and returns the value of the delta P.7150
-            dblMaxArea = 0.00024 * ConvertDensityTo("lb/ft^3", cApplication.cProcessCondMax) * ((pipedata.PipeVelocityValue) ^ 2)
+            '  of the pipe and returns the value of the delta P
+            dblPressureDrop = 0.00024 * ConvertDensityTo("lb/ft^3", cApplication.cProcessCondMax) * ((pipedata.PipeVelocityValue) ^ 2)
 
         End If
 
         'PressureValue NOV 99
         'Maximum Velocity / Square * area in inches * 0.000024 gives Maximum Pressure Drop
 
-        ProcessConditions.PressureValue = dblMaxArea
+        ProcessConditions.PressureValue = dblPressureDrop
         ProcessConditions.PressureUnit = "psi"
         ' The result is tagged absolute so that the "-A" target unit converts it, and the stored
         ' unit string carries the same suffix.
         ProcessConditions.PressureGuageAbsolute = "A"
-        ' Process condition dblMaxArea in Psi_A
+        ' Process condition dblPressureDrop in Psi_A
 
-        dblMaxArea = ConvertPressureTo(cDefaults.OutputPressureDrop & "-A", ProcessConditions)
+        dblPressureDrop = ConvertPressureTo(cDefaults.OutputPressureDrop & "-A", ProcessConditions)
 
         'Return the output value from process condition function back to meter class.
-        cMeters.PressureDrop = dblMaxArea
+        cMeters.PressureDrop = dblPressureDrop
         cMeters.PressureDropUnits = cDefaults.OutputPressureDrop & "-A"
 
         pipedata = Nothing
@@ -335,20 +332,20 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub ReynoldsMin(ByRef cMeters As clsSizedMeters)
-        ' calculate Reynolds number at minimum flow.7250
+        ' calculate Reynolds number at minimum flow
         Dim pipedata As New clsPipeData
         ' Velocity is worked out from the meter bore held in pipedata, while the Reynolds number
         ' uses NewPipeData. That is the same object for M22, and a fixed 1.095 in diameter
         ' otherwise.
         Dim NewPipeData As New clsPipeData
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
         End If
         ' get pipe data
@@ -360,7 +357,7 @@ Module modMeterSizing
 
         ' Reynolds Number  = (Velocity * Diameter) / absolute Viscosity
         ' This number is dimensionless except for the viscosity which is (lb)/(ft.sec)
-        ' The defined viscosities are converted to this value units.7400
+        ' The defined viscosities are converted to this value units
         Dim dblMinimumReynolds As Double
         dblMinimumReynolds = CalculateReynoldsNumber(NewPipeData, cApplication.cProcessCondMin)
 
@@ -407,11 +404,11 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub ReynoldsMax(ByRef cMeters As clsSizedMeters)
-        ' calculate Reynolds number at maximum flow.7500
+        ' calculate Reynolds number at maximum flow
         Dim pipedata As New clsPipeData
         Dim NewPipeData As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
@@ -420,7 +417,7 @@ Module modMeterSizing
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
 
         End If
@@ -434,7 +431,7 @@ Module modMeterSizing
 
         ' Reynolds Number  = (Velocity * Diameter) / absolute Viscosity
         ' This number is dimensionless except for the viscosity which is (lb)/(ft.sec)
-        ' The defined viscosities are converted to this value units.7600
+        ' The defined viscosities are converted to this value units
 
         Dim dblMaximumReynolds As Double
         ' Stored only; no rating or warning is derived from the maximum Reynolds number.
@@ -448,13 +445,13 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub VelocityMin(ByRef cMeters As clsSizedMeters, ByRef ProcessConditions As clsProcessCondition)
-        ' calculate minimum velocity for calculations.7700
+        ' calculate minimum velocity for calculations
         Dim pipedata As New clsPipeData
         ' The ProcessConditions argument picks the flow point. VelocityNom and VelocityMax repeat
         ' these steps for their own points and fields.
         Dim NewPipeData As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
@@ -463,7 +460,7 @@ Module modMeterSizing
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
         End If
 
@@ -492,11 +489,11 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub VelocityNom(ByRef cMeters As clsSizedMeters, ByRef ProcessConditions As clsProcessCondition)
-        ' calculate minimum velocity for calculations.7800
+        ' calculate minimum velocity for calculations
         Dim pipedata As New clsPipeData
         Dim NewPipeData As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
@@ -505,7 +502,7 @@ Module modMeterSizing
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
         End If
 
@@ -529,11 +526,11 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub VelocityMax(ByRef cMeters As clsSizedMeters, ByRef ProcessConditions As clsProcessCondition)
-        ' calculate minimum velocity for calculations.7900
+        ' calculate minimum velocity for calculations
         Dim pipedata As New clsPipeData
         Dim NewPipeData As New clsPipeData
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
@@ -542,7 +539,7 @@ Module modMeterSizing
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
         End If
 
@@ -566,7 +563,7 @@ Module modMeterSizing
 
     '#######################################################################################
     Public Sub VelocityRange(ByRef cMeters As clsSizedMeters)
-        ' calculate velocity range.8000
+        ' calculate velocity range
         Dim pipedata As New clsPipeData
         ' Velocity range is a percent of the usable span: (max velocity - min velocity) /
         ' (velocity limit - meter minimum velocity) * 100, all in ft/sec. For example, 5 to 20
@@ -581,14 +578,14 @@ Module modMeterSizing
         Dim dblMaxVelocity As Double
         Dim dblVelocityRange As Double
 
-        If cMeters.MeterType.ToString = "MODEL_M22" Then
+        If cMeters.MeterType = "MODEL_M22" Then
             pipedata.PipeInsideDiameter = cMeters.cMeterM22.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM22.MeterInsideDiameterUnit
             NewPipeData = pipedata
         Else
             pipedata.PipeInsideDiameter = cMeters.cMeterM23.MeterInsideDiameter
             pipedata.ApplicationPipeUnits = cMeters.cMeterM23.MeterInsideDiameterUnit
-            NewPipeData.PipeInsideDiameter = 1.095
+            NewPipeData.PipeInsideDiameter = INSERTION_ID
             NewPipeData.ApplicationPipeUnits = "in"
         End If
 
@@ -606,21 +603,21 @@ Module modMeterSizing
         maximumVelocity.PipeVelocityUnit = "ft/sec"
 
         If cApplication.ApplicationFluidType = "Liquid" Or cApplication.ApplicationFluidType = "Water" Or cApplication.ApplicationFluidType = "Other Liquid" Then
-            ' for liquid velocity = 30 ft/s.8100
-            dblMaxVelocity = 30
+            ' for liquid velocity = 30 ft/s
+            dblMaxVelocity = MAX_LIQUID_VEL
 
         Else
             ' for gases liquid velocity is a function of flow area.
             ' Inside diameter   6 inches, max flow velocity = 275 ft/s
             ' Inside diameter 1.5 inches, max flow velocity = 175 ft/s
             ' linearly interpolated in between
-            dblMaxVelocity = 300
+            dblMaxVelocity = MAX_GAS_VEL
             ' Thresholds are applied largest first and the last true one wins. The 1.095 diameter
             ' used for the non-M22 path lands on 275.
-            If ConvertPipeID_To("in", NewPipeData) <= 1.51 Then dblMaxVelocity = 275
-            If ConvertPipeID_To("in", NewPipeData) <= 0.958 Then dblMaxVelocity = 250
-            If ConvertPipeID_To("in", NewPipeData) <= 0.743 Then dblMaxVelocity = 250
-            If ConvertPipeID_To("in", NewPipeData) <= 0.547 Then dblMaxVelocity = 175
+            If ConvertPipeID_To("in", NewPipeData) <= 1.51 Then dblMaxVelocity = MAX_1_5_GAS_VEL
+            If ConvertPipeID_To("in", NewPipeData) <= 0.958 Then dblMaxVelocity = MAX_1_GAS_VEL
+            If ConvertPipeID_To("in", NewPipeData) <= 0.743 Then dblMaxVelocity = MAX_3_4_GAS_VEL
+            If ConvertPipeID_To("in", NewPipeData) <= 0.547 Then dblMaxVelocity = MAX_1_2_GAS_VEL
 
         End If
         ' This overwrites the velocity in NewPipeData with the meter minimum in ft/sec; for M22,
