@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On 
 Imports System
-Imports Microsoft.VisualBasic.Compatibility
 Imports System.Data
 Public Class clsCustomer
     Private sCustomerIndex As String

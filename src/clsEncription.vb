@@ -1,7 +1,6 @@
 Option Compare Text
 Option Strict Off
 Option Explicit On
-Imports Microsoft.VisualBasic.Compatibility
 Public Class clsEncription
     Private sEncriptionKey As String
     Private iUnicodeEncriptionKeyArray() As Integer

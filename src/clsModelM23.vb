@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Imports System
-Imports Microsoft.VisualBasic.Compatibility
 Public Class clsModelM23
     Private sMeterSizeName As String
     Private dblMeterInsideDiameter As Double
