@@ -243,9 +243,9 @@ Module modDatabaseAccess
 
         ' Fill in the appropriate column values.
         newRow.Item("AppIndex") = CLng(cApplication.ApplicationIndex)
-        newRow.Item("minimum") = CDbl(cApplication.cProcessCondMin.FlowRateValue)
-        newRow.Item("nominal") = CDbl(cApplication.cProcessCondNom.FlowRateValue)
-        newRow.Item("maximum") = CDbl(cApplication.cProcessCondMax.FlowRateValue)
+        newRow.Item("minimum") = cApplication.cProcessCondMin.FlowRateValue
+        newRow.Item("nominal") = cApplication.cProcessCondNom.FlowRateValue
+        newRow.Item("maximum") = cApplication.cProcessCondMax.FlowRateValue
         ' Units are taken from the maximum condition only, so the minimum and nominal values are
         ' stored as if they used the same units.
         newRow.Item("unit0") = cApplication.cProcessCondMax.FlowRateUnit.ToString
@@ -287,9 +287,9 @@ Module modDatabaseAccess
 
         ' Fill in the appropriate column values.
         newRow.Item("AppIndex") = CLng(cApplication.ApplicationIndex)
-        newRow.Item("minimum") = CDbl(cApplication.cProcessCondMin.TemperatureValue)
-        newRow.Item("nominal") = CDbl(cApplication.cProcessCondNom.TemperatureValue)
-        newRow.Item("maximum") = CDbl(cApplication.cProcessCondMax.TemperatureValue)
+        newRow.Item("minimum") = cApplication.cProcessCondMin.TemperatureValue
+        newRow.Item("nominal") = cApplication.cProcessCondNom.TemperatureValue
+        newRow.Item("maximum") = cApplication.cProcessCondMax.TemperatureValue
         ' As with flow rate, the maximum condition's unit stands for all three values.
         newRow.Item("unit0") = cApplication.cProcessCondMax.TemperatureUnit.ToString
 
@@ -329,9 +329,9 @@ Module modDatabaseAccess
 
         ' Fill in the appropriate column values.
         newRow.Item("AppIndex") = CLng(cApplication.ApplicationIndex)
-        newRow.Item("minimum") = CDbl(cApplication.cProcessCondMin.PressureValue)
-        newRow.Item("nominal") = CDbl(cApplication.cProcessCondNom.PressureValue)
-        newRow.Item("maximum") = CDbl(cApplication.cProcessCondMax.PressureValue)
+        newRow.Item("minimum") = cApplication.cProcessCondMin.PressureValue
+        newRow.Item("nominal") = cApplication.cProcessCondNom.PressureValue
+        newRow.Item("maximum") = cApplication.cProcessCondMax.PressureValue
         newRow.Item("unit0") = cApplication.cProcessCondMax.PressureUnit.ToString
         ' The gauge or absolute setting is also taken from the maximum condition only.
         newRow.Item("unit1") = cApplication.cProcessCondMax.PressureGuageAbsolute.ToString
@@ -531,7 +531,7 @@ Module modDatabaseAccess
             NewRow.Item("appIndex") = CLng(cApplication.ApplicationIndex)
             NewRow.Item("tag") = meter.TagNumber.ToString
             NewRow.Item("metersize") = meter.MeterSizeName.ToString
-            NewRow.Item("InsideDiameter") = CDbl(meter.InsideDiameter)
+            NewRow.Item("InsideDiameter") = meter.InsideDiameter
             NewRow.Item("diameterunits") = meter.InsidiameterUnit.ToString
             NewRow.Item("parentnumber") = meter.ParentNumber.ToString
             NewRow.Item("processfluid") = meter.ProcessFluid.ToString
