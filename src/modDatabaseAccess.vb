@@ -409,7 +409,6 @@ Module modDatabaseAccess
         Dim dsData As New DataSet
         Dim dvDataView As New DataView
         Dim NewRow As DataRow
-        Dim nRecordCount As Integer
 
         If oledbConnection.State = ConnectionState.Closed Then
             oledbConnection.Open()
@@ -458,7 +457,6 @@ Module modDatabaseAccess
         Dim dsData As New DataSet
         Dim dvDataView As New DataView
         Dim NewRow As DataRow
-        Dim nRecordCount As Integer
 
         If oledbConnection.State = ConnectionState.Closed Then
             oledbConnection.Open()
