@@ -90,7 +90,7 @@ Public Class clsApplicationInfo
     ''' Overwrites the adapter's SelectCommand text, and leaves the connection closed even if it was
     ''' open on entry.
     ''' </summary>
-    Public Sub GetApplicationInformation(ByRef oledbConnection As System.Data.OleDb.OleDbConnection, ByRef oledbDataAdapter As System.Data.OleDb.OleDbDataAdapter, ByVal iCustomerNumber As Integer)
+    Public Sub GetApplicationInformation(ByRef oledbConnection As System.Data.OleDb.OleDbConnection, ByRef oledbDataAdapter As System.Data.OleDb.OleDbDataAdapter, ByVal iApplicationRow As Integer)
         Dim oRecordset As New DataSet
         Dim oView As New DataView
 
@@ -106,20 +106,20 @@ Public Class clsApplicationInfo
         oledbDataAdapter.Fill(oRecordset)
 
         oView.Table = oRecordset.Tables(0)
-        ' The sort makes iCustomerNumber a zero-based position in ascending Index order, not an
+        ' The sort makes iApplicationRow a zero-based position in ascending Index order, not an
         ' Index value; a position outside the row count throws.
         oView.Sort = "Index ASC"
 
         ' With Option Strict Off each field is converted to String implicitly; a DBNull column
         ' makes the conversion throw.
-        sApplicationIndex = oView.Item(iCustomerNumber).Item("Index")
-        sApplicationName = oView.Item(iCustomerNumber).Item("title")
-        sApplicationFluidType = oView.Item(iCustomerNumber).Item("fluidtype")
-        sApplicationFluid = oView.Item(iCustomerNumber).Item("fluid")
+        sApplicationIndex = oView.Item(iApplicationRow).Item("Index")
+        sApplicationName = oView.Item(iApplicationRow).Item("title")
+        sApplicationFluidType = oView.Item(iApplicationRow).Item("fluidtype")
+        sApplicationFluid = oView.Item(iApplicationRow).Item("fluid")
 
         'Update Customer Level Information
-        cCustomer.CustomerIndex = oView.Item(iCustomerNumber).Item("CustomerId")
-        cCustomer.CompanyName = oView.Item(iCustomerNumber).Item("customername")
+        cCustomer.CustomerIndex = oView.Item(iApplicationRow).Item("CustomerId")
+        cCustomer.CompanyName = oView.Item(iApplicationRow).Item("customername")
 
 
         oRecordset.Dispose()
