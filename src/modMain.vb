@@ -10,15 +10,15 @@ Module modMain
 
     End Sub
     Public Sub CheckStartup(ByRef myform As frmApplication)
-        Dim ctemp As String
+        Dim sFileName As String
 
         Try
             ' The first argument is the .vta file to open. GetCommandLineArgs splits the command
             ' line by Windows' quoting rules, so a quoted path may hold spaces. With no argument
             ' the index is out of range and the Catch ends the sub; a file that fails is named.
-            ctemp = Environment.GetCommandLineArgs(1)
+            sFileName = Environment.GetCommandLineArgs(1)
 
-            LoadApplicationData(ctemp.ToString)
+            LoadApplicationData(sFileName)
             myform.UpdateFormWithApp()
             myform.UpdateCalculatedData()
             ' Cleared after the refresh so freshly loaded data counts as unchanged.
@@ -27,7 +27,7 @@ Module modMain
             myform.ToolBar1.Buttons(6).Enabled = False
             myform.Timer1.Enabled = True
         Catch ex As Exception
-            If ctemp <> "" Then MsgBox("The file " & ctemp & " could not be opened." & Chr(13) & ex.Message, MsgBoxStyle.Critical, "File Error")
+            If sFileName <> "" Then MsgBox("The file " & sFileName & " could not be opened." & Chr(13) & ex.Message, MsgBoxStyle.Critical, "File Error")
             Exit Sub
         End Try
 
