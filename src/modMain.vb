@@ -5,6 +5,9 @@ Module modMain
     Sub Main()
         'Display Main Form
         Dim myFrmApplication As New frmApplication
+        ' Under Mono a tick before the window exists hangs a box that CheckStartup shows; Load
+        ' starts the splash timer again.
+        myFrmApplication.tmrSplash.Enabled = False
         CheckStartup(myFrmApplication)
         Application.Run(myFrmApplication)
 

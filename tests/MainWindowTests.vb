@@ -150,7 +150,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StartOpensTheVtaNamedOnTheCommandLine()
         Dim sFile As String = Path.Combine(Path.GetTempPath(), "start " & Guid.NewGuid.ToString & ".vta")
-        Dim specifyWindows As Func(Of Integer) = Function() Regex.Matches(Process.Start(New ProcessStartInfo("xwininfo", "-root -children") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd(), """Specify").Count
+        Dim specifyWindows As Func(Of Integer) = Function() Regex.Matches(DisplayWindows(), """Specify").Count
         SpecifyMeterTests.Specify(2, Sub(s) StoreApplicationData(sFile))
         Dim nBefore As Integer = specifyWindows()
         Dim program As Process = Process.Start("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VortexSizer.exe") & """ """ & sFile & """")
@@ -165,6 +165,36 @@ Public Class MainWindowTests
             File.Delete(sFile)
         End Try
     End Sub
+
+    ' A .vta named on the command line that is not in the file's format: its box, answered after
+    ' the splash timer's first tick, gives way to the main window (under Mono the tick hung the box).
+    <Fact>
+    Public Sub StartAnswersTheWrongFormatBoxAfterTheSplashTick()
+        Dim sFile As String = Path.GetTempFileName()
+        File.WriteAllText(sFile, "not an application")
+        Dim program As Process = Process.Start("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VortexSizer.exe") & """ """ & sFile & """")
+        Try
+            For i As Integer = 1 To 60
+                Threading.Thread.Sleep(500)
+                If DisplayWindows().Contains("""Wrong Format""") Then Exit For
+            Next
+            Threading.Thread.Sleep(4000)
+            Process.Start("sh", "-c ""xdotool windowfocus $(xdotool search --name 'Wrong Format') key Return""").WaitForExit()
+            For i As Integer = 1 To 20
+                Threading.Thread.Sleep(500)
+                If DisplayWindows().Contains("""Vortex Meter Application""") Then Exit For
+            Next
+            Assert.Contains("""Vortex Meter Application""", DisplayWindows())
+        Finally
+            program.Kill()
+            File.Delete(sFile)
+        End Try
+    End Sub
+
+    ' The names of the windows on the display.
+    Private Shared Function DisplayWindows() As String
+        Return Process.Start(New ProcessStartInfo("xwininfo", "-root -children") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+    End Function
 
     ' A DIN and an Other pipe are saved to a .vta, and open back with their own pipe.
     <Fact>
