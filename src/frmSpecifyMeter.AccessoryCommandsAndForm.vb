@@ -18,7 +18,11 @@ Partial Public Class frmSpecifyMeter
 
 #Region " Windows Form Designer generated code "
 
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart5()
+    ''' <summary>
+    ''' Designer code, continued: the rest of the Accessories commands, the LiquifiedGas commands,
+    ''' then the form's own properties and the end of the layout.
+    ''' </summary>
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeAccessoryCommandsAndForm()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmSpecifyMeter))
         '
         'OleDbDeleteCommand9

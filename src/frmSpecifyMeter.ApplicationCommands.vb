@@ -10,7 +10,7 @@ Partial Public Class frmSpecifyMeter
 	'NOTE: The following procedure is required by the Windows Form Designer
 	'It can be modified using the Windows Form Designer.
 	'Do not modify it using the code editor.
-	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart4()
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeApplicationCommands()
 		'
 		'OleDbDeleteCommand10
 		'

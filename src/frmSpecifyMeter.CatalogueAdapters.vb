@@ -12,7 +12,7 @@ Partial Public Class frmSpecifyMeter
     ''' so its adapters get a select text alone; the application, pipe, process and user liquid
     ''' adapters get none, as this window hands storing and loading to the main window.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeCatalogueAdapters()
         '
         'OleDbConMeters
         '

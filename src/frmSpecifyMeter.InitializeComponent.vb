@@ -955,9 +955,9 @@ Partial Public Class frmSpecifyMeter
         Me.gbModelM23.Controls.Add(Me.txtM23ProbeLength)
         Me.gbModelM23.Controls.Add(Me.cboM23ProbeLength)
         Me.gbModelM23.Controls.Add(Me.lblM23ProbeLength)
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
+        InitializeModelM23GroupAndPages()
+        InitializeCatalogueAdapters()
+        InitializeApplicationCommands()
+        InitializeAccessoryCommandsAndForm()
         End Sub
 End Class

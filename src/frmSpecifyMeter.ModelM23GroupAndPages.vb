@@ -8,7 +8,7 @@ Partial Public Class frmSpecifyMeter
     ''' Designer code, continued from InitializeComponent: the rest of gbModelM23, the Accessories,
     ''' Sizing, Warnings and Notes pages, the form's buttons and its status bar.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart2()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeModelM23GroupAndPages()
         Me.gbModelM23.Controls.Add(Me.txtM23ProcessFluid)
         Me.gbModelM23.Controls.Add(Me.cboM23ProcessFluid)
         Me.gbModelM23.Controls.Add(Me.lblM23ProcessFluid)
