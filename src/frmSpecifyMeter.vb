@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports Microsoft.VisualBasic.Compatibility
 Partial Public Class frmSpecifyMeter
     Inherits System.Windows.Forms.Form
 
