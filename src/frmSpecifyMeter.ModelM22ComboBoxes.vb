@@ -126,7 +126,6 @@ Partial Public Class frmSpecifyMeter
 
         dvDataView.Dispose()
         UpdateModelCode()
-        Dim sTemp As String
 	End Sub
     Private Sub cboM22Material_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboM22Material.SelectedIndexChanged
 		UpdateMaterialSize()
@@ -461,14 +460,11 @@ Partial Public Class frmSpecifyMeter
 	''' previous warnings stay.
 	''' </summary>
 	Public Sub UpdateModelCode()
-		Dim lblModelCode As System.Windows.Forms.Label
-		
 		If CollectSpecifiedMeterData(cCurrentlySpecifiedMeter) = True Then
 			cCurrentlySpecifiedMeter.SpecifiedMeterWarnings = ValidateAll(cCurrentlySpecifiedMeter)
 			txtSpecifiedMeterWarnings.Text = cCurrentlySpecifiedMeter.SpecifiedMeterWarnings
 		End If
 		
-		lblModelCode = Me.lblModelCode
 		lblModelCode.Text = "Model Code: "
 		' Parts are joined with "-", but flange and meter size are joined with nothing. An inline
 		' code reads "Model Code: 240-fluid-flangesize-mounting-...".
@@ -495,7 +491,6 @@ Partial Public Class frmSpecifyMeter
 			lblModelCode.Text = lblModelCode.Text & Me.txtM23PressureTransducer.Text & "-"
 			lblModelCode.Text = lblModelCode.Text & Me.txtM23ProcessConnection.Text
 		End If
-		lblModelCode = Nothing
 	End Sub
 	
 	''' <summary>
