@@ -197,7 +197,7 @@ Partial Public Class frmSpecifyMeter
         SaveFileDialog1.Filter = "Sizing Files (*.vta)|*.vta"
         ' Cancelling the dialog writes nothing.
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            StoreApplicationData(SaveFileDialog1.FileName.ToString)
+            StoreApplicationData(SaveFileDialog1.FileName)
         End If
 
     End Sub
@@ -235,7 +235,7 @@ Partial Public Class frmSpecifyMeter
     Private Sub txtM23ElectronicsMounting_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtM23ElectronicsMounting.Enter
         ' Entering the box clears anything but "E2", so an existing "E4(n)" value must be typed
         ' again.
-        If txtM23ElectronicsMounting.Text.ToString <> "E2" Then
+        If txtM23ElectronicsMounting.Text <> "E2" Then
             txtM23ElectronicsMounting.Clear()
             MsgBox("Enter the remote cable length in feet.", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "Remote Cable Length")
             txtM23ElectronicsMounting.Clear()
@@ -250,7 +250,7 @@ Partial Public Class frmSpecifyMeter
         End If
 
         Try
-            Dim cLength As Double = CDbl(txtM23ElectronicsMounting.Text.ToString)
+            Dim cLength As Double = CDbl(txtM23ElectronicsMounting.Text)
             If cLength > 50 Then
                 ' The clamped 50 is written with the display format and read back by CInt below,
                 ' so that format must give text CInt can parse. If it does not, the Catch resets
@@ -260,13 +260,13 @@ Partial Public Class frmSpecifyMeter
                     "The value has been placed at the maximum of 50.0 feet.", _
                     MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Cable Length Error")
             End If
-            Dim sLength As String = txtM23ElectronicsMounting.Text.ToString
+            Dim sLength As String = txtM23ElectronicsMounting.Text
             ' CInt rounds to the nearest whole foot, with halves going to the even number, and the
             ' "##" format prints nothing for zero. So "37.6" gives "E4(38)", "12.5" gives "E4(12)"
             ' and "0" gives "E4()".
-            txtM23ElectronicsMounting.Text = "E4(" & Format(CInt(sLength.ToString), "##") & ")"
+            txtM23ElectronicsMounting.Text = "E4(" & Format(CInt(sLength), "##") & ")"
 
-            cCurrentlySpecifiedMeter.ElectronicsMounting = txtM23ElectronicsMounting.Text.ToString
+            cCurrentlySpecifiedMeter.ElectronicsMounting = txtM23ElectronicsMounting.Text
             bApplicationChangesMade = True
             txtM23DisplayOption.Focus()
 
@@ -275,8 +275,8 @@ Partial Public Class frmSpecifyMeter
             ' Text already in code form, such as "E4(20)" or "E2", fails CDbl and is kept as it
             ' stands without touching the meter. Any other text that cannot be parsed is reported
             ' and reset to "E4()".
-            If Strings.Left(txtM23ElectronicsMounting.Text.ToString, 2) = "E4" Or _
-                Strings.Left(txtM23ElectronicsMounting.Text.ToString, 2) = "E2" Then
+            If Strings.Left(txtM23ElectronicsMounting.Text, 2) = "E4" Or _
+                Strings.Left(txtM23ElectronicsMounting.Text, 2) = "E2" Then
             Else
                 MsgBox("Value entered was not in the correct format." & Chr(13) & _
                     "Check the format.", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, _
@@ -300,7 +300,7 @@ Partial Public Class frmSpecifyMeter
     ''' Same rules as the M23 cable-length box.
     ''' </summary>
     Private Sub txtM22ElectronicsMountingM22_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtM22ElectronicsMountingM22.Enter
-        If txtM22ElectronicsMountingM22.Text.ToString <> "E2" Then
+        If txtM22ElectronicsMountingM22.Text <> "E2" Then
             txtM22ElectronicsMountingM22.Clear()
             MsgBox("Enter the remote cable length in feet.", MsgBoxStyle.OKOnly + MsgBoxStyle.Information, "Remote Cable Length")
             txtM22ElectronicsMountingM22.Clear()
@@ -318,24 +318,24 @@ Partial Public Class frmSpecifyMeter
         End If
 
         Try
-            Dim cLength As Double = CDbl(txtM22ElectronicsMountingM22.Text.ToString)
+            Dim cLength As Double = CDbl(txtM22ElectronicsMountingM22.Text)
             If cLength > 50 Then
                 txtM22ElectronicsMountingM22.Text = Format(50#, cDefaults.LengthDisplayDigitsFormat.ToString)
                 MsgBox("The remote cable length cannot be above 50.0 feet." & Chr(13) & _
                     "The value has been placed at the maximum of 50.0 feet.", _
                     MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Cable Length Error")
             End If
-            Dim sLength As String = txtM22ElectronicsMountingM22.Text.ToString
-            txtM22ElectronicsMountingM22.Text = "E4(" & Format(CInt(sLength.ToString), "##") & ")"
+            Dim sLength As String = txtM22ElectronicsMountingM22.Text
+            txtM22ElectronicsMountingM22.Text = "E4(" & Format(CInt(sLength), "##") & ")"
 
-            cCurrentlySpecifiedMeter.ElectronicsMounting = txtM22ElectronicsMountingM22.Text.ToString
+            cCurrentlySpecifiedMeter.ElectronicsMounting = txtM22ElectronicsMountingM22.Text
             bApplicationChangesMade = True
             txtM22DisplayOption.Focus()
 
         Catch
 
-            If Strings.Left(txtM22ElectronicsMountingM22.Text.ToString, 2) = "E4" Or _
-                Strings.Left(txtM22ElectronicsMountingM22.Text.ToString, 2) = "E2" Then
+            If Strings.Left(txtM22ElectronicsMountingM22.Text, 2) = "E4" Or _
+                Strings.Left(txtM22ElectronicsMountingM22.Text, 2) = "E2" Then
             Else
                 MsgBox("Value entered was not in the correct format." & Chr(13) & _
                     "Check the format.", MsgBoxStyle.OKOnly + MsgBoxStyle.Critical, _
@@ -397,7 +397,7 @@ Partial Public Class frmSpecifyMeter
     Private Sub cboM23ProcessConnection_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboM23ProcessConnection.SelectionChangeCommitted
         ' InStr is 1-based and returns 0 when "Flange" is absent, so entries without it change
         ' nothing.
-        Dim iValue As Integer = InStr(CStr(cboM23ProcessConnection.Text.ToString), "Flange")
+        Dim iValue As Integer = InStr(cboM23ProcessConnection.Text, "Flange")
         If iValue <= 0 Then
             Exit Sub
         End If
@@ -407,7 +407,7 @@ Partial Public Class frmSpecifyMeter
         Dim fIndex As Integer
         ' The match is on the exact list text. Text that contains "Flange" but matches no case
         ' keeps the previous code.
-        Select Case CStr(cboM23ProcessConnection.Text.ToString)
+        Select Case cboM23ProcessConnection.Text
 
             Case "Compression, 2 inch 150# Flange"
                 cCurrentlySpecifiedMeter.ProcessConnection_Flange = "CF"

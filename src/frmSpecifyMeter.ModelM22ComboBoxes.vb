@@ -163,7 +163,7 @@ Partial Public Class frmSpecifyMeter
 		
 		' The size is looked up by "name" in the Inline meter table. Inline sizes are always in
 		' inches.
-		iResult = dvDataView.Find(cboM22Size.Text.ToString)
+		iResult = dvDataView.Find(cboM22Size.Text)
 		
 		cmeters.cMeterM22.MeterSizeName = dvDataView.Item(iResult).Item("name")
 		cmeters.cMeterM22.MeterInsideDiameter = dvDataView.Item(iResult).Item("InsideDia")
@@ -275,7 +275,7 @@ Partial Public Class frmSpecifyMeter
 		dvDataView.Dispose()
 
         ' Mounting code E2 makes the code box read-only. Every other code leaves it editable.
-        If Me.txtM22ElectronicsMountingM22.Text.ToString = "E2" Then
+        If Me.txtM22ElectronicsMountingM22.Text = "E2" Then
             Me.txtM22ElectronicsMountingM22.ReadOnly = True
         Else
             Me.txtM22ElectronicsMountingM22.ReadOnly = False

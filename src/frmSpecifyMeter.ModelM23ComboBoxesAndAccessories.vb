@@ -54,7 +54,7 @@ Partial Public Class frmSpecifyMeter
         dvView.Dispose()
 		
 		' Order code E2 makes the text box read-only; any other code leaves it editable.
-		If txtM23ElectronicsMounting.Text.ToString = "E2" Then
+		If txtM23ElectronicsMounting.Text = "E2" Then
             txtM23ElectronicsMounting.ReadOnly = True
 		Else
             txtM23ElectronicsMounting.ReadOnly = False
@@ -574,7 +574,7 @@ Partial Public Class frmSpecifyMeter
 		
 		'use this code to provide an icon to a MDI child window
 		sFileName = Application.StartupPath & "/MeterSmall.ico"
-		bmp = New Bitmap(sFileName.ToString)
+		bmp = New Bitmap(sFileName)
 		' The image list must hold at least 21 images. The new bitmap is appended at the end, so
 		' it takes slot 20 only when that was the last image.
 		ImageList1.Images.RemoveAt(20)
@@ -586,7 +586,7 @@ Partial Public Class frmSpecifyMeter
 		Try
 			' Any exception is swallowed, so a failed save keeps the meter's old serial number
 			' with no message. Cut, copy and paste are disabled once focus leaves the box.
-			cCurrentlySpecifiedMeter.SerialNumber = txtSerialNumber.Text.ToString
+			cCurrentlySpecifiedMeter.SerialNumber = txtSerialNumber.Text
 			ToolBar1.Buttons(11).Enabled = False
 			ToolBar1.Buttons(12).Enabled = False
 			ToolBar1.Buttons(13).Enabled = False
