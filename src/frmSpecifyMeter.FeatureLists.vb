@@ -52,7 +52,7 @@ Partial Public Class frmSpecifyMeter
         dsAvailableAccessories = New DataSet
         ' "240" is accepted here as well as "MODEL_M22". Unlike SetupMeterAccessories, this
         ' neither rebinds the grid nor updates the specified meter.
-        If MeterType = "MODEL_M22" Or MeterType = "240" Then    'Model M22 insertion meter
+        If MeterType = "MODEL_M22" Or MeterType = InlineModel Then    'Model M22 insertion meter
             dsAvailableAccessories = dsMeterAccessories.Copy
         Else    'MODEL_M23
             dsAvailableAccessories = dsInsertionAccessories.Copy

@@ -14,8 +14,8 @@ Partial Public Class frmSpecifyMeter
 		Dim cSizedmeters As clsSizedMeters
 		
 		If Me.cboM22ParentModelNumber.SelectedIndex = 0 Then
-			txtM22ParentModelNumber.Text = "240"
-			cCurrentlySpecifiedMeter.ParentNumber = "240"
+			txtM22ParentModelNumber.Text = InlineModel
+			cCurrentlySpecifiedMeter.ParentNumber = InlineModel
 			gbModelM22.Visible = True
 			gbModelM23.Visible = False
 		Else
@@ -24,8 +24,8 @@ Partial Public Class frmSpecifyMeter
 				cCurrentlySpecifiedMeter = Nothing
 				cCurrentlySpecifiedMeter = New clsSpecifiedMeter
 				
-				txtM22ParentModelNumber.Text = "241"
-				cCurrentlySpecifiedMeter.ParentNumber = "241"
+				txtM22ParentModelNumber.Text = InsertionModel
+				cCurrentlySpecifiedMeter.ParentNumber = InsertionModel
 				dsAvailableAccessories = Nothing
 				dsAvailableAccessories = New DataSet
 				' Copy gives this meter its own accessory list, so editing it never alters
@@ -468,7 +468,7 @@ Partial Public Class frmSpecifyMeter
 		lblModelCode.Text = "Model Code: "
 		' Parts are joined with "-", but flange and meter size are joined with nothing. An inline
 		' code reads "Model Code: 240-fluid-flangesize-mounting-...".
-		If cCurrentlySpecifiedMeter.ParentNumber = "240" Then
+		If cCurrentlySpecifiedMeter.ParentNumber = InlineModel Then
 			lblModelCode.Text = lblModelCode.Text & Me.txtM22ParentModelNumber.Text & "-"
 			lblModelCode.Text = lblModelCode.Text & Me.txtM22ProcessFluid.Text & "-"
 			lblModelCode.Text = lblModelCode.Text & Me.txtM22Flange.Text
@@ -509,8 +509,8 @@ Partial Public Class frmSpecifyMeter
                 cCurrentlySpecifiedMeter = Nothing
                 cCurrentlySpecifiedMeter = New clsSpecifiedMeter
                 
-                txtM22ParentModelNumber.Text = "240"
-                cCurrentlySpecifiedMeter.ParentNumber = "240"
+                txtM22ParentModelNumber.Text = InlineModel
+                cCurrentlySpecifiedMeter.ParentNumber = InlineModel
                 dsAvailableAccessories = Nothing
                 dsAvailableAccessories = New DataSet
                 ' Inline meters use dsMeterAccessories. Copy keeps the master set unchanged.
@@ -552,8 +552,8 @@ Partial Public Class frmSpecifyMeter
             End If
             
         Else
-            txtM23ParentModelNumber.Text = "241"
-            cCurrentlySpecifiedMeter.ParentNumber = "241"
+            txtM23ParentModelNumber.Text = InsertionModel
+            cCurrentlySpecifiedMeter.ParentNumber = InsertionModel
             gbModelM22.Visible = False
             gbModelM23.Visible = True
 

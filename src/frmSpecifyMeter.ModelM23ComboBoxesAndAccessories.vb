@@ -452,12 +452,12 @@ Partial Public Class frmSpecifyMeter
 		
 		' Any meter type other than MODEL_M22 is treated as Model 241.
 		If cSelectedMeter.MeterType.ToString = "MODEL_M22" Then 'Model 240 meter
-			cCurrentlySpecifiedMeter.ParentNumber = "240"
+			cCurrentlySpecifiedMeter.ParentNumber = InlineModel
 			cCurrentlySpecifiedMeter.MeterSizeName = cSelectedMeter.cMeterM22.MeterSizeName
 			cCurrentlySpecifiedMeter.InsideDiameter = cSelectedMeter.cMeterM22.MeterInsideDiameter
 			cCurrentlySpecifiedMeter.InsidiameterUnit = cSelectedMeter.cMeterM22.MeterInsideDiameterUnit
 		Else
-			cCurrentlySpecifiedMeter.ParentNumber = "241"
+			cCurrentlySpecifiedMeter.ParentNumber = InsertionModel
 			cCurrentlySpecifiedMeter.MeterSizeName = cSelectedMeter.cMeterM23.MeterSizeName
 			cCurrentlySpecifiedMeter.InsideDiameter = cSelectedMeter.cMeterM23.MeterInsideDiameter
 			cCurrentlySpecifiedMeter.InsidiameterUnit = cSelectedMeter.cMeterM23.MeterInsideDiameterUnit
@@ -487,7 +487,7 @@ Partial Public Class frmSpecifyMeter
 		' then collects the data from the frmSpecifyMeter form
 		Dim rtn As Boolean = False 'init to false
 		
-		If cSpecifiedMeter.ParentNumber = "240" Then
+		If cSpecifiedMeter.ParentNumber = InlineModel Then
 			If txtM22ParentModelNumber.Text = "" Or txtM22ProcessFluid.Text = "" Or txtM22MeterSize.Text = "" Or txtM22Flange.Text = "" Or txtM22ElectronicsMountingM22.Text = "" Or txtM22DisplayOption.Text = "" Or txtM22InputPower.Text = "" Or txtM22OutputSignal.Text = "" Or txtM22ProcessTemperature.Text = "" Or txtM22PressureTransducer.Text = "" Then
 				Return rtn
 			End If
