@@ -28,8 +28,6 @@ Partial Public Class frmSpecifyMeter
 
 #Region "Public Objects/Methods"
     Public Sub SetupMeterAccessories(ByVal MeterType As String)
-        dsAvailableAccessories = Nothing
-        dsAvailableAccessories = New DataSet
         ' Any value other than "MODEL_M22" falls through to the insertion accessories.
         If MeterType = "MODEL_M22" Then     'Model M22 insertion meter
 
@@ -48,8 +46,6 @@ Partial Public Class frmSpecifyMeter
 
     End Sub
     Public Sub LoadMeterAccessories(ByVal MeterType As String)
-        dsAvailableAccessories = Nothing
-        dsAvailableAccessories = New DataSet
         ' "240" is accepted here as well as "MODEL_M22". Unlike SetupMeterAccessories, this
         ' neither rebinds the grid nor updates the specified meter.
         If MeterType = "MODEL_M22" Or MeterType = InlineModel Then    'Model M22 insertion meter

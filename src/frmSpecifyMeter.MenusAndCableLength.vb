@@ -95,7 +95,6 @@ Partial Public Class frmSpecifyMeter
 
     Public Sub SetupSpecifiedMeter(ByRef cMeter As clsSpecifiedMeter)
 
-        cCurrentlySpecifiedMeter = Nothing
         cCurrentlySpecifiedMeter = cMeter
         iMeterIndex = 1
 
@@ -111,8 +110,8 @@ Partial Public Class frmSpecifyMeter
     End Sub
 
     Public Sub RemoveAvailableAccessories(ByRef cMeter As clsSpecifiedMeter)
-        Dim dsSelectedAccs As New DataSet
-		Dim dsAllAccsCopy As New DataSet
+        Dim dsSelectedAccs As DataSet
+		Dim dsAllAccsCopy As DataSet
 		
 		dsSelectedAccs = cMeter.SelectedAccessories
         LoadMeterAccessories(cMeter.ParentNumber)

@@ -21,18 +21,13 @@ Partial Public Class frmSpecifyMeter
 		Else
 			iAnswer = MsgBox("WARNING: You are changing the type of meter." & vbCr & "Do you want to create a NEW meter?", MsgBoxStyle.YesNo, "Changing Meter Type")
 			If iAnswer = MsgBoxResult.Yes Then
-				cCurrentlySpecifiedMeter = Nothing
 				cCurrentlySpecifiedMeter = New clsSpecifiedMeter
 				
 				txtM22ParentModelNumber.Text = InsertionModel
 				cCurrentlySpecifiedMeter.ParentNumber = InsertionModel
-				dsAvailableAccessories = Nothing
-				dsAvailableAccessories = New DataSet
 				' Copy gives this meter its own accessory list, so editing it never alters
 				' dsInsertionAccessories.
 				dsAvailableAccessories = dsInsertionAccessories.Copy
-				dsSelectedAccessories = Nothing
-				dsSelectedAccessories = New DataSet
 				dsSelectedAccessories = cCurrentlySpecifiedMeter.SelectedAccessories
 				dgSelectedAccessories.DataSource = dsSelectedAccessories.Tables("Accessories")
 				dgAvailableAccessories.DataSource = dsAvailableAccessories.Tables(0)
@@ -506,17 +501,12 @@ Partial Public Class frmSpecifyMeter
         If Me.cboM23ParentModelNumber.SelectedIndex = 0 Then
             iAnswer = MsgBox("WARNING: You are changing the type of meter." & vbCr & "Do you want to create a NEW meter?", MsgBoxStyle.YesNo, "Changing Meter Type")
             If iAnswer = MsgBoxResult.Yes Then
-                cCurrentlySpecifiedMeter = Nothing
                 cCurrentlySpecifiedMeter = New clsSpecifiedMeter
                 
                 txtM22ParentModelNumber.Text = InlineModel
                 cCurrentlySpecifiedMeter.ParentNumber = InlineModel
-                dsAvailableAccessories = Nothing
-                dsAvailableAccessories = New DataSet
                 ' Inline meters use dsMeterAccessories. Copy keeps the master set unchanged.
                 dsAvailableAccessories = dsMeterAccessories.Copy
-                dsSelectedAccessories = Nothing
-                dsSelectedAccessories = New DataSet
                 dsSelectedAccessories = cCurrentlySpecifiedMeter.SelectedAccessories
                 dgSelectedAccessories.DataSource = dsSelectedAccessories.Tables("Accessories")
                 dgAvailableAccessories.DataSource = dsAvailableAccessories.Tables(0)
