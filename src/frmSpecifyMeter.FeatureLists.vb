@@ -6,10 +6,6 @@ Imports System.Data.OleDb
 Partial Public Class frmSpecifyMeter
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
 #Region "Private Objects/Methods"
 
     ''' <summary>
