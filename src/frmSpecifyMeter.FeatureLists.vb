@@ -305,7 +305,7 @@ Partial Public Class frmSpecifyMeter
         cboBox.Text = cboBox.Items(0)
         dv.Dispose()
     End Sub
-    Private Sub UpdateProcessControlsCombo(ByRef dsDataSet As DataSet, ByRef cboBox As ComboBox, ByVal sTableName As String)
+    Private Sub UpdateProcessConnectionCombo(ByRef dsDataSet As DataSet, ByRef cboBox As ComboBox, ByVal sTableName As String)
         Dim r As Integer
         Dim dv As DataView
         Dim RowCount1 As Integer
@@ -335,7 +335,7 @@ Partial Public Class frmSpecifyMeter
         cboBox.Text = cboBox.Items(0)
         dv.Dispose()
     End Sub
-    Private Sub UpdateM22ProcessPressure(ByRef dsDataSet As DataSet, ByRef cboBox As ComboBox, ByVal sTableName As String)
+    Private Sub UpdateM22PressureTransducerCombo(ByRef dsDataSet As DataSet, ByRef cboBox As ComboBox, ByVal sTableName As String)
         Dim r As Integer
         Dim dv As DataView
         Dim RowCount1 As Integer

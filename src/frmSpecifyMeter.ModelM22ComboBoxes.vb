@@ -101,7 +101,7 @@ Partial Public Class frmSpecifyMeter
 		' The output signal and pressure choices depend on the fluid code, so both are refreshed
 		' after it changes.
 		UpdateOutputSignalCombo(dsDataSetM22Features, cboM22OutputSignal, txtM22OutputSignal, "OutputSignal", txtM22ProcessFluid.Text, txtM22InputPower.Text)
-		UpdateM22ProcessPressure(dsDataSetM22Features, cboM22PressureTransducer, "PressureTransducer")
+		UpdateM22PressureTransducerCombo(dsDataSetM22Features, cboM22PressureTransducer, "PressureTransducer")
 		
 		dvDataView.Dispose()
 		UpdateModelCode()

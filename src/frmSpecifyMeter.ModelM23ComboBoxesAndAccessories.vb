@@ -27,7 +27,7 @@ Partial Public Class frmSpecifyMeter
 		
 		indexFound = dvView.Find((cboM23ProbeLength.Text))
 		txtM23ProbeLength.Text = CStr(dvView(indexFound).Item("ordercode"))
-        UpdateProcessControlsCombo(dsDataSetM23Features, cboM23ProcessConnection, "ProcessConnection")
+        UpdateProcessConnectionCombo(dsDataSetM23Features, cboM23ProcessConnection, "ProcessConnection")
 		
 		' dispose of the dataview
         dvView.Dispose()
