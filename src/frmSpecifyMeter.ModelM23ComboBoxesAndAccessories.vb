@@ -27,7 +27,7 @@ Partial Public Class frmSpecifyMeter
 		
 		indexFound = dvView.Find((cboM23ProbeLength.Text))
 		txtM23ProbeLength.Text = CStr(dvView(indexFound).Item("ordercode"))
-        UpdateProcessControlsCombo(dsDataSetM23Features, cboM23ProcessConnection, "ProcessConnection")
+        UpdateProcessConnectionCombo(dsDataSetM23Features, cboM23ProcessConnection, "ProcessConnection")
 		
 		' dispose of the dataview
         dvView.Dispose()
@@ -54,7 +54,7 @@ Partial Public Class frmSpecifyMeter
         dvView.Dispose()
 		
 		' Order code E2 makes the text box read-only; any other code leaves it editable.
-		If txtM23ElectronicsMounting.Text.ToString = "E2" Then
+		If txtM23ElectronicsMounting.Text = "E2" Then
             txtM23ElectronicsMounting.ReadOnly = True
 		Else
             txtM23ElectronicsMounting.ReadOnly = False
@@ -452,12 +452,12 @@ Partial Public Class frmSpecifyMeter
 		
 		' Any meter type other than MODEL_M22 is treated as Model 241.
 		If cSelectedMeter.MeterType.ToString = "MODEL_M22" Then 'Model 240 meter
-			cCurrentlySpecifiedMeter.ParentNumber = "240"
+			cCurrentlySpecifiedMeter.ParentNumber = InlineModel
 			cCurrentlySpecifiedMeter.MeterSizeName = cSelectedMeter.cMeterM22.MeterSizeName
 			cCurrentlySpecifiedMeter.InsideDiameter = cSelectedMeter.cMeterM22.MeterInsideDiameter
 			cCurrentlySpecifiedMeter.InsidiameterUnit = cSelectedMeter.cMeterM22.MeterInsideDiameterUnit
 		Else
-			cCurrentlySpecifiedMeter.ParentNumber = "241"
+			cCurrentlySpecifiedMeter.ParentNumber = InsertionModel
 			cCurrentlySpecifiedMeter.MeterSizeName = cSelectedMeter.cMeterM23.MeterSizeName
 			cCurrentlySpecifiedMeter.InsideDiameter = cSelectedMeter.cMeterM23.MeterInsideDiameter
 			cCurrentlySpecifiedMeter.InsidiameterUnit = cSelectedMeter.cMeterM23.MeterInsideDiameterUnit
@@ -487,7 +487,7 @@ Partial Public Class frmSpecifyMeter
 		' then collects the data from the frmSpecifyMeter form
 		Dim rtn As Boolean = False 'init to false
 		
-		If cSpecifiedMeter.ParentNumber = "240" Then
+		If cSpecifiedMeter.ParentNumber = InlineModel Then
 			If txtM22ParentModelNumber.Text = "" Or txtM22ProcessFluid.Text = "" Or txtM22MeterSize.Text = "" Or txtM22Flange.Text = "" Or txtM22ElectronicsMountingM22.Text = "" Or txtM22DisplayOption.Text = "" Or txtM22InputPower.Text = "" Or txtM22OutputSignal.Text = "" Or txtM22ProcessTemperature.Text = "" Or txtM22PressureTransducer.Text = "" Then
 				Return rtn
 			End If
@@ -574,7 +574,7 @@ Partial Public Class frmSpecifyMeter
 		
 		'use this code to provide an icon to a MDI child window
 		sFileName = Application.StartupPath & "/MeterSmall.ico"
-		bmp = New Bitmap(sFileName.ToString)
+		bmp = New Bitmap(sFileName)
 		' The image list must hold at least 21 images. The new bitmap is appended at the end, so
 		' it takes slot 20 only when that was the last image.
 		ImageList1.Images.RemoveAt(20)
@@ -586,7 +586,7 @@ Partial Public Class frmSpecifyMeter
 		Try
 			' Any exception is swallowed, so a failed save keeps the meter's old serial number
 			' with no message. Cut, copy and paste are disabled once focus leaves the box.
-			cCurrentlySpecifiedMeter.SerialNumber = txtSerialNumber.Text.ToString
+			cCurrentlySpecifiedMeter.SerialNumber = txtSerialNumber.Text
 			ToolBar1.Buttons(11).Enabled = False
 			ToolBar1.Buttons(12).Enabled = False
 			ToolBar1.Buttons(13).Enabled = False

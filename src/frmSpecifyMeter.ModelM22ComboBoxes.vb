@@ -14,25 +14,20 @@ Partial Public Class frmSpecifyMeter
 		Dim cSizedmeters As clsSizedMeters
 		
 		If Me.cboM22ParentModelNumber.SelectedIndex = 0 Then
-			txtM22ParentModelNumber.Text = "240"
-			cCurrentlySpecifiedMeter.ParentNumber = "240"
+			txtM22ParentModelNumber.Text = InlineModel
+			cCurrentlySpecifiedMeter.ParentNumber = InlineModel
 			gbModelM22.Visible = True
 			gbModelM23.Visible = False
 		Else
 			iAnswer = MsgBox("WARNING: You are changing the type of meter." & vbCr & "Do you want to create a NEW meter?", MsgBoxStyle.YesNo, "Changing Meter Type")
 			If iAnswer = MsgBoxResult.Yes Then
-				cCurrentlySpecifiedMeter = Nothing
 				cCurrentlySpecifiedMeter = New clsSpecifiedMeter
 				
-				txtM22ParentModelNumber.Text = "241"
-				cCurrentlySpecifiedMeter.ParentNumber = "241"
-				dsAvailableAccessories = Nothing
-				dsAvailableAccessories = New DataSet
+				txtM22ParentModelNumber.Text = InsertionModel
+				cCurrentlySpecifiedMeter.ParentNumber = InsertionModel
 				' Copy gives this meter its own accessory list, so editing it never alters
 				' dsInsertionAccessories.
 				dsAvailableAccessories = dsInsertionAccessories.Copy
-				dsSelectedAccessories = Nothing
-				dsSelectedAccessories = New DataSet
 				dsSelectedAccessories = cCurrentlySpecifiedMeter.SelectedAccessories
 				dgSelectedAccessories.DataSource = dsSelectedAccessories.Tables("Accessories")
 				dgAvailableAccessories.DataSource = dsAvailableAccessories.Tables(0)
@@ -106,7 +101,7 @@ Partial Public Class frmSpecifyMeter
 		' The output signal and pressure choices depend on the fluid code, so both are refreshed
 		' after it changes.
 		UpdateOutputSignalCombo(dsDataSetM22Features, cboM22OutputSignal, txtM22OutputSignal, "OutputSignal", txtM22ProcessFluid.Text, txtM22InputPower.Text)
-		UpdateM22ProcessPressure(dsDataSetM22Features, cboM22PressureTransducer, "PressureTransducer")
+		UpdateM22PressureTransducerCombo(dsDataSetM22Features, cboM22PressureTransducer, "PressureTransducer")
 		
 		dvDataView.Dispose()
 		UpdateModelCode()
@@ -126,7 +121,6 @@ Partial Public Class frmSpecifyMeter
 
         dvDataView.Dispose()
         UpdateModelCode()
-        Dim sTemp As String
 	End Sub
     Private Sub cboM22Material_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboM22Material.SelectedIndexChanged
 		UpdateMaterialSize()
@@ -164,7 +158,7 @@ Partial Public Class frmSpecifyMeter
 		
 		' The size is looked up by "name" in the Inline meter table. Inline sizes are always in
 		' inches.
-		iResult = dvDataView.Find(cboM22Size.Text.ToString)
+		iResult = dvDataView.Find(cboM22Size.Text)
 		
 		cmeters.cMeterM22.MeterSizeName = dvDataView.Item(iResult).Item("name")
 		cmeters.cMeterM22.MeterInsideDiameter = dvDataView.Item(iResult).Item("InsideDia")
@@ -276,7 +270,7 @@ Partial Public Class frmSpecifyMeter
 		dvDataView.Dispose()
 
         ' Mounting code E2 makes the code box read-only. Every other code leaves it editable.
-        If Me.txtM22ElectronicsMountingM22.Text.ToString = "E2" Then
+        If Me.txtM22ElectronicsMountingM22.Text = "E2" Then
             Me.txtM22ElectronicsMountingM22.ReadOnly = True
         Else
             Me.txtM22ElectronicsMountingM22.ReadOnly = False
@@ -461,18 +455,15 @@ Partial Public Class frmSpecifyMeter
 	''' previous warnings stay.
 	''' </summary>
 	Public Sub UpdateModelCode()
-		Dim lblModelCode As System.Windows.Forms.Label
-		
 		If CollectSpecifiedMeterData(cCurrentlySpecifiedMeter) = True Then
 			cCurrentlySpecifiedMeter.SpecifiedMeterWarnings = ValidateAll(cCurrentlySpecifiedMeter)
 			txtSpecifiedMeterWarnings.Text = cCurrentlySpecifiedMeter.SpecifiedMeterWarnings
 		End If
 		
-		lblModelCode = Me.lblModelCode
 		lblModelCode.Text = "Model Code: "
 		' Parts are joined with "-", but flange and meter size are joined with nothing. An inline
 		' code reads "Model Code: 240-fluid-flangesize-mounting-...".
-		If cCurrentlySpecifiedMeter.ParentNumber = "240" Then
+		If cCurrentlySpecifiedMeter.ParentNumber = InlineModel Then
 			lblModelCode.Text = lblModelCode.Text & Me.txtM22ParentModelNumber.Text & "-"
 			lblModelCode.Text = lblModelCode.Text & Me.txtM22ProcessFluid.Text & "-"
 			lblModelCode.Text = lblModelCode.Text & Me.txtM22Flange.Text
@@ -495,7 +486,6 @@ Partial Public Class frmSpecifyMeter
 			lblModelCode.Text = lblModelCode.Text & Me.txtM23PressureTransducer.Text & "-"
 			lblModelCode.Text = lblModelCode.Text & Me.txtM23ProcessConnection.Text
 		End If
-		lblModelCode = Nothing
 	End Sub
 	
 	''' <summary>
@@ -511,17 +501,12 @@ Partial Public Class frmSpecifyMeter
         If Me.cboM23ParentModelNumber.SelectedIndex = 0 Then
             iAnswer = MsgBox("WARNING: You are changing the type of meter." & vbCr & "Do you want to create a NEW meter?", MsgBoxStyle.YesNo, "Changing Meter Type")
             If iAnswer = MsgBoxResult.Yes Then
-                cCurrentlySpecifiedMeter = Nothing
                 cCurrentlySpecifiedMeter = New clsSpecifiedMeter
                 
-                txtM22ParentModelNumber.Text = "240"
-                cCurrentlySpecifiedMeter.ParentNumber = "240"
-                dsAvailableAccessories = Nothing
-                dsAvailableAccessories = New DataSet
+                txtM22ParentModelNumber.Text = InlineModel
+                cCurrentlySpecifiedMeter.ParentNumber = InlineModel
                 ' Inline meters use dsMeterAccessories. Copy keeps the master set unchanged.
                 dsAvailableAccessories = dsMeterAccessories.Copy
-                dsSelectedAccessories = Nothing
-                dsSelectedAccessories = New DataSet
                 dsSelectedAccessories = cCurrentlySpecifiedMeter.SelectedAccessories
                 dgSelectedAccessories.DataSource = dsSelectedAccessories.Tables("Accessories")
                 dgAvailableAccessories.DataSource = dsAvailableAccessories.Tables(0)
@@ -557,8 +542,8 @@ Partial Public Class frmSpecifyMeter
             End If
             
         Else
-            txtM23ParentModelNumber.Text = "241"
-            cCurrentlySpecifiedMeter.ParentNumber = "241"
+            txtM23ParentModelNumber.Text = InsertionModel
+            cCurrentlySpecifiedMeter.ParentNumber = InsertionModel
             gbModelM22.Visible = False
             gbModelM23.Visible = True
 

@@ -6,10 +6,6 @@ Imports System.Data.OleDb
 Partial Public Class frmSpecifyMeter
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
 #Region "Private Objects/Methods"
 
     ''' <summary>
@@ -28,8 +24,6 @@ Partial Public Class frmSpecifyMeter
 
 #Region "Public Objects/Methods"
     Public Sub SetupMeterAccessories(ByVal MeterType As String)
-        dsAvailableAccessories = Nothing
-        dsAvailableAccessories = New DataSet
         ' Any value other than "MODEL_M22" falls through to the insertion accessories.
         If MeterType = "MODEL_M22" Then     'Model M22 insertion meter
 
@@ -48,11 +42,9 @@ Partial Public Class frmSpecifyMeter
 
     End Sub
     Public Sub LoadMeterAccessories(ByVal MeterType As String)
-        dsAvailableAccessories = Nothing
-        dsAvailableAccessories = New DataSet
         ' "240" is accepted here as well as "MODEL_M22". Unlike SetupMeterAccessories, this
         ' neither rebinds the grid nor updates the specified meter.
-        If MeterType = "MODEL_M22" Or MeterType = "240" Then    'Model M22 insertion meter
+        If MeterType = "MODEL_M22" Or MeterType = InlineModel Then    'Model M22 insertion meter
             dsAvailableAccessories = dsMeterAccessories.Copy
         Else    'MODEL_M23
             dsAvailableAccessories = dsInsertionAccessories.Copy
@@ -313,7 +305,7 @@ Partial Public Class frmSpecifyMeter
         cboBox.Text = cboBox.Items(0)
         dv.Dispose()
     End Sub
-    Private Sub UpdateProcessControlsCombo(ByRef dsDataSet As DataSet, ByRef cboBox As ComboBox, ByVal sTableName As String)
+    Private Sub UpdateProcessConnectionCombo(ByRef dsDataSet As DataSet, ByRef cboBox As ComboBox, ByVal sTableName As String)
         Dim r As Integer
         Dim dv As DataView
         Dim RowCount1 As Integer
@@ -343,7 +335,7 @@ Partial Public Class frmSpecifyMeter
         cboBox.Text = cboBox.Items(0)
         dv.Dispose()
     End Sub
-    Private Sub UpdateM22ProcessPressure(ByRef dsDataSet As DataSet, ByRef cboBox As ComboBox, ByVal sTableName As String)
+    Private Sub UpdateM22PressureTransducerCombo(ByRef dsDataSet As DataSet, ByRef cboBox As ComboBox, ByVal sTableName As String)
         Dim r As Integer
         Dim dv As DataView
         Dim RowCount1 As Integer
