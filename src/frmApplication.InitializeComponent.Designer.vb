@@ -982,10 +982,10 @@ Partial Class frmApplication
         'Label5
         '
         Me.Label5.Location = New System.Drawing.Point(16, 184)
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
-        InitializeComponentPart6()
+        InitializeProcessConditionControls()
+        InitializeLookupAndApplicationAdapters()
+        InitializeSavedApplicationAdapters()
+        InitializeSizedMetersAndAdapters()
+        InitializeLiquifiedGasAdapterAndForm()
     End Sub
 End Class

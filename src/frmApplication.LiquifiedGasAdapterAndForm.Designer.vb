@@ -14,7 +14,7 @@ Partial Public Class frmApplication
     ''' The set of InitializeComponent methods is just too long to fit in one method.
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeLiquifiedGasAdapterAndForm()
 
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmApplication))
 

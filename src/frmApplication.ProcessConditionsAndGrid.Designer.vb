@@ -5,7 +5,7 @@ Partial Public Class frmApplication
     ''' Continues InitializeComponent after Label5's Location: the process-condition controls, the
     ''' status bar and the pipe adapter.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart2()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeProcessConditionControls()
         Me.Label5.AutoSize = True
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(44, 16)
@@ -289,7 +289,7 @@ Partial Public Class frmApplication
     ''' The unit, fluid, defaults and application adapters. Their callers set the select text,
     ''' except UpdateApplicationTable, which fills and inserts through OleDbDaApplication's own.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeLookupAndApplicationAdapters()
         Me.OleDbDaUnits.SelectCommand = Me.OleDbSelectCommand2
         Me.OleDbSelectCommand2.Connection = Me.OleDbConUnits
         Me.OleDbDaFluids.SelectCommand = Me.OleDbSelectCommand3
@@ -334,7 +334,7 @@ Partial Public Class frmApplication
     ''' adapter, the sized-meters group and grid, the other-gas and accessory adapters and the
     ''' customer button.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart5()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeSizedMetersAndAdapters()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmApplication))
         Me.OleDbDeleteCommand10.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_Minimum1", System.Data.OleDb.OleDbType.[Double], 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "Minimum", System.Data.DataRowVersion.Original, Nothing))
         Me.OleDbDeleteCommand10.Parameters.Add(New System.Data.OleDb.OleDbParameter("Original_Nominal", System.Data.OleDb.OleDbType.[Double], 0, System.Data.ParameterDirection.Input, False, CType(0, Byte), CType(0, Byte), "Nominal", System.Data.DataRowVersion.Original, Nothing))

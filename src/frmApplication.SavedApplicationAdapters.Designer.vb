@@ -1,7 +1,7 @@
 Partial Public Class frmApplication
     Inherits System.Windows.Forms.Form
 
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart4()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeSavedApplicationAdapters()
         '
         'OleDbDaOtherLiquids
         '
