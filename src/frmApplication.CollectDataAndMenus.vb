@@ -3,7 +3,6 @@ Option Explicit On
 Imports System.Data.OleDb
 Imports System
 Imports System.Drawing.Printing
-Imports ADODB
 Imports VB = Microsoft.VisualBasic
 Partial Public Class frmApplication
 	Inherits System.Windows.Forms.Form

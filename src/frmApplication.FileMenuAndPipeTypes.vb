@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports ADODB
 
 Partial Public Class frmApplication
     Inherits System.Windows.Forms.Form

@@ -2,9 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Math
-Imports VortexSizer.ApplicationUnits
-Imports VortexSizer.GlobalDB
-Imports VortexSizer.Constants
 
 
 Partial Public Class frmApplication

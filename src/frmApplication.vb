@@ -4,7 +4,6 @@ Imports System.Math
 Imports System.Web.Mail
 Imports System.Data.OleDb
 Imports VB = Microsoft.VisualBasic
-Imports Microsoft.VisualBasic.Compatibility
 
 #End Region
 
