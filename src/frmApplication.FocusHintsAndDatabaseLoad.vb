@@ -521,30 +521,30 @@ Partial Public Class frmApplication
         'If there are no specified meters then we don't want to show the form
         If Not colSpecifiedMeters Is Nothing Then
             If colSpecifiedMeters.Count > 0 Then
-                Dim frmSpecifyMeter_Renamed As New frmSpecifyMeter(Me)
+                Dim fSpecifyMeter As New frmSpecifyMeter(Me)
 
                 ' Meters are sized before the dialog sets up its combo boxes and the first meter.
                 Call SizeMeters()
                 'Perform any special operations here.
-                With frmSpecifyMeter_Renamed.gbModelM22
+                With fSpecifyMeter.gbModelM22
                     .Top = 8
                     .Left = 8
                     .Width = 500
                 End With
 
-                With frmSpecifyMeter_Renamed.gbModelM23
+                With fSpecifyMeter.gbModelM23
                     .Top = 8
                     .Left = 8
                     .Width = 500
                 End With
 
-                frmSpecifyMeter_Renamed.UpdateM22ComboBoxes()
-                frmSpecifyMeter_Renamed.UpdateM23ComboBoxes()
+                fSpecifyMeter.UpdateM22ComboBoxes()
+                fSpecifyMeter.UpdateM23ComboBoxes()
 
                 ' Each specified meter's accessories are removed from the available lists before
                 ' the dialog is shown.
                 For Each cSpecifiedMeter In colSpecifiedMeters
-                    Call frmSpecifyMeter_Renamed.RemoveAvailableAccessories(cSpecifiedMeter)
+                    Call fSpecifyMeter.RemoveAvailableAccessories(cSpecifiedMeter)
                 Next cSpecifiedMeter
 
 
@@ -554,16 +554,16 @@ Partial Public Class frmApplication
                     ' is never Nothing here.
                     Exit For
                 Next cSpecifiedMeter
-                Call frmSpecifyMeter_Renamed.SetupSpecifiedMeter(cSpecifiedMeter)
+                Call fSpecifyMeter.SetupSpecifiedMeter(cSpecifiedMeter)
                 ' The dialog's status panel 1 shows the text from panel 2 of this form.
-                frmSpecifyMeter_Renamed.StatusBar1.Panels(1).Text = sbStatus.Panels(2).Text
+                fSpecifyMeter.StatusBar1.Panels(1).Text = sbStatus.Panels(2).Text
                 ' The wait cursor set in LoadFromDatabase is cleared before the modal dialog
                 ' opens.
                 Me.Cursor = Cursors.Arrow
-                Call frmSpecifyMeter_Renamed.ShowDialog()
+                Call fSpecifyMeter.ShowDialog()
                 ' A form shown with ShowDialog is not disposed when it closes, so it is disposed
                 ' here.
-                frmSpecifyMeter_Renamed.Dispose()
+                fSpecifyMeter.Dispose()
 
             End If
         End If
@@ -571,19 +571,19 @@ Partial Public Class frmApplication
 
 
     Friend Sub LoadApplicationFromDatabase()
-        Dim frmDataBaseOpen_Renamed As New frmDataBaseOpen
+        Dim fDataBaseOpen As New frmDataBaseOpen
 
         ' The grid lists only the application table of the open dialog's dataset.
-        frmDataBaseOpen_Renamed.DataGrid1.PreferredColumnWidth = 85
-        frmDataBaseOpen_Renamed.DataGrid1.DataSource = frmDataBaseOpen_Renamed.dsAppOpenOnly.Application
-        frmDataBaseOpen_Renamed.DataGrid1.Tag = "ApplicationFind"
-        frmDataBaseOpen_Renamed.ShowDialog()
+        fDataBaseOpen.DataGrid1.PreferredColumnWidth = 85
+        fDataBaseOpen.DataGrid1.DataSource = fDataBaseOpen.dsAppOpenOnly.Application
+        fDataBaseOpen.DataGrid1.Tag = "ApplicationFind"
+        fDataBaseOpen.ShowDialog()
 
         ' The load runs only when a grid row is current. CurrentRowIndex is -1 when the grid has
         ' no current row.
-        If frmDataBaseOpen_Renamed.btnOpen.DialogResult = System.Windows.Forms.DialogResult.OK And Not (frmDataBaseOpen_Renamed.DataGrid1.CurrentRowIndex = -1) Then
+        If fDataBaseOpen.btnOpen.DialogResult = System.Windows.Forms.DialogResult.OK And Not (fDataBaseOpen.DataGrid1.CurrentRowIndex = -1) Then
             ' The grid's current row position is passed as the record to read.
-            cApplication.GetApplicationInformation(OleDbConNewAppUpdate, OleDbDaApplication, frmDataBaseOpen_Renamed.DataGrid1.CurrentRowIndex)
+            cApplication.GetApplicationInformation(OleDbConNewAppUpdate, OleDbDaApplication, fDataBaseOpen.DataGrid1.CurrentRowIndex)
 
             ' A company name of a single space means the application has no customer. A new
             ' clsCustomer then replaces the old one, so the previous customer's details do not
@@ -624,7 +624,7 @@ Partial Public Class frmApplication
         ' form is filled. It is also cleared when the open dialog is cancelled.
         bApplicationChangesMade = False
         ' The open dialog is disposed whether or not an application was loaded.
-        frmDataBaseOpen_Renamed.Dispose()
+        fDataBaseOpen.Dispose()
     End Sub
 
 End Class

@@ -185,9 +185,9 @@ Partial Public Class frmApplication
 	''' "Application" it restores the entry layout.
 	''' </summary>
 	Private Sub ResetForm()
-		Dim frmOtherGas_Renamed As frmOtherGas
-		Dim frmOtherLiquid_Renamed As frmOtherLiquid
-		Dim frmLiquifiedGas_Renamed As frmLiquifiedGas
+		Dim frmGas As frmOtherGas
+		Dim frmLiquid As frmOtherLiquid
+		Dim frmLiqGas As frmLiquifiedGas
 		Dim sFluidType As String
 
 		Select Case btnAddEditFluid.Text
@@ -196,29 +196,29 @@ Partial Public Class frmApplication
 				' Fluid types without a case here do nothing.
 				Select Case sFluidType
 					Case "Other Gas"
-						frmOtherGas_Renamed = New frmOtherGas
-						frmOtherGas_Renamed.ShowDialog()
+						frmGas = New frmOtherGas
+						frmGas.ShowDialog()
 						' The fluid lists are rebuilt whether or not the dialog was confirmed.
 						Call SetupIdealGas()
-						If frmOtherGas_Renamed.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK Then _
-							cboFluid.Text = frmOtherGas_Renamed.txtName.Text
+						If frmGas.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK Then _
+							cboFluid.Text = frmGas.txtName.Text
 						' A form shown with ShowDialog is not disposed on close, so its name box
 						' can still be read above and must be disposed here.
-						frmOtherGas_Renamed.Dispose()
+						frmGas.Dispose()
 					Case "Other Liquid"
-						frmOtherLiquid_Renamed = New frmOtherLiquid
-						frmOtherLiquid_Renamed.ShowDialog()
+						frmLiquid = New frmOtherLiquid
+						frmLiquid.ShowDialog()
 						Call SetupOtherLiquid()
-						If frmOtherLiquid_Renamed.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK Then _
-							cboFluid.Text = frmOtherLiquid_Renamed.txtName.Text
-						frmOtherLiquid_Renamed.Dispose()
+						If frmLiquid.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK Then _
+							cboFluid.Text = frmLiquid.txtName.Text
+						frmLiquid.Dispose()
 					Case "Liquified Gas"
-						frmLiquifiedGas_Renamed = New frmLiquifiedGas
-						frmLiquifiedGas_Renamed.ShowDialog()
+						frmLiqGas = New frmLiquifiedGas
+						frmLiqGas.ShowDialog()
 						Call SetupLiquifiedGas()
-						If frmLiquifiedGas_Renamed.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK Then _
-							cboFluid.Text = frmLiquifiedGas_Renamed.txtName.Text
-						frmLiquifiedGas_Renamed.Dispose()
+						If frmLiqGas.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK Then _
+							cboFluid.Text = frmLiqGas.txtName.Text
+						frmLiqGas.Dispose()
 				End Select
 			Case "Application"
 				btnAddEditFluid.Text = "Add/Edit Fluid"
