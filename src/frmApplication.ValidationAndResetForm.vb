@@ -233,14 +233,14 @@ Partial Public Class frmApplication
 
 				gbSizedMeters.Visible = False
 
-				Dim gb As GroupBox = gbProcessConditions
 				' These fixed bounds put the process conditions back in their entry-mode place.
-				gb.Left = 8
-				gb.Top = 184
-				gb.Width = 536
-				gb.Height = 208
-				gb.Visible = True
-				gb = Nothing
+				With gbProcessConditions
+					.Left = 8
+					.Top = 184
+					.Width = 536
+					.Height = 208
+					.Visible = True
+				End With
 				lblApplicationName.Visible = True
 				txtApplicationName.Visible = True
 				btnCustomer.Visible = True
