@@ -197,7 +197,7 @@ Partial Public Class frmApplication
             ' All three conditions are converted to deg F first, so the 750 limit holds whatever
             ' temperature unit is chosen. The limit is 750 °F, which is (750 - 32) * 5 / 9 =
             ' 398.88 °C. The test is strictly greater than, so exactly 750 is accepted.
-            If ConvertTemperatureTo("deg F", cApplication.cProcessCondMin) > 750 Or ConvertTemperatureTo("deg F", cApplication.cProcessCondNom) > 750 Or ConvertTemperatureTo("deg F", cApplication.cProcessCondMax) > 750 Then
+            If ConvertTemperatureTo("deg F", cApplication.cProcessCondMin) > MAXIMUM_TEMPERATURE Or ConvertTemperatureTo("deg F", cApplication.cProcessCondNom) > MAXIMUM_TEMPERATURE Or ConvertTemperatureTo("deg F", cApplication.cProcessCondMax) > MAXIMUM_TEMPERATURE Then
                 MsgBox("Temperature value cannot exceed 750.0°F (398.88°C)" & vbCrLf & "Change the maximum temperature input to less than 750.0°F (398.88°C)", MsgBoxStyle.Critical, "Temperature Input Error")
             Else
                 SizeMeters()

@@ -193,7 +193,7 @@ Partial Public Class frmApplication
         'Start the splash screen
         tmrSplash.Enabled = True
 
-        mnuSizingHelp.Text = "TalraNia Help..."
+        mnuSizingHelp.Text = HelpMenuStr
         ' Mono's tool bar takes the focus on a click, where .NET's does not: Cut, Copy and Paste
         ' act on the box the user was in.
         GetType(Control).GetMethod("SetStyle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ToolBar1, New Object() {ControlStyles.Selectable, False})

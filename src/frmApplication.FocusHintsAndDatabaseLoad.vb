@@ -480,9 +480,9 @@ Partial Public Class frmApplication
     Private Sub LoadFromDatabase()
         Dim Res As MsgBoxResult
         If bApplicationChangesMade = True Then
-            ' Style 4 gives Yes and No buttons, and Chr(13) breaks the line. Answering No drops
+            ' YesNo gives Yes and No buttons, and Chr(13) breaks the line. Answering No drops
             ' the edits when the new application loads.
-            Res = MsgBox("The application has changes." & Chr(13) & "Save these changes to the database?", 4, "Save Changes")
+            Res = MsgBox("The application has changes." & Chr(13) & "Save these changes to the database?", MsgBoxStyle.YesNo, "Save Changes")
             If Res = vbYes Then
                 Call StoreToDatabase()
             End If
