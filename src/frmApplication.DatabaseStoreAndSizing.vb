@@ -1,9 +1,6 @@
 Partial Public Class frmApplication
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-#End Region
-
 #Region "Application Form Classes"
 #Region "Application Form Subroutines"
     Public Sub UpdateFormWithApp()

@@ -2,8 +2,6 @@ Option Strict Off
 Option Explicit On
 Partial Public Class frmApplication
 	Inherits System.Windows.Forms.Form
-#Region "Windows Form Designer generated code "
-#End Region
     Private Sub txtFlowRateMin_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFlowRateMin.LostFocus
         Try
             If Trim(txtFlowRateMin.Text) <> "" Then
