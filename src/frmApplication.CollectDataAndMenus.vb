@@ -337,9 +337,8 @@ Partial Public Class frmApplication
 
     Private Sub mnuPrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrintPreview.Click
         Dim fPrint As New frmPrint
-        Dim result As DialogResult
         fPrint.PrintPreviewCustomerData(colSpecifiedMeters)
-        result = fPrint.PrintPreviewDialog1.ShowDialog()
+        fPrint.PrintPreviewDialog1.ShowDialog()
 
         fPrint.Dispose()
 

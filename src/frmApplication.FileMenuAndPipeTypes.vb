@@ -442,7 +442,6 @@ Partial Public Class frmApplication
     Private Sub txtOtherInsideDiameter_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOtherInsideDiameter.Validating
         'Validate user input
 
-        Dim iResponse As Integer
         Dim sngDia As Single
         Dim sngOD As Single
         Dim sngWall As Single

@@ -102,7 +102,7 @@ Partial Public Class frmApplication
             dblInsideDiameter = CDbl(FormatNumber(txtOtherInsideDiameter.Text, 1, TriState.True, TriState.False, TriState.False))
             dblWallThickness = CDbl(FormatNumber(txtOtherWallThickness.Text, 1, TriState.True, TriState.False, TriState.False))
             dblOutsideDiameter = dblInsideDiameter + 2 * dblWallThickness
-            txtOtherOutsideDia.Text = CStr(FormatNumber(dblOutsideDiameter, 1, TriState.True, TriState.False, TriState.False))
+            txtOtherOutsideDia.Text = FormatNumber(dblOutsideDiameter, 1, TriState.True, TriState.False, TriState.False)
         Catch
             MsgBox("Error Populating Other Pipe Type Information", MsgBoxStyle.Critical, "Other Information Error")
         End Try
