@@ -198,24 +198,24 @@ Partial Public Class frmApplication
         ' act on the box the user was in.
         GetType(Control).GetMethod("SetStyle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ToolBar1, New Object() {ControlStyles.Selectable, False})
 
-        Dim curDir As String = System.Windows.Forms.Application.StartupPath
+        Dim sStartupPath As String = System.Windows.Forms.Application.StartupPath
         ' Icons are read from the program's startup folder. A missing file makes the Bitmap or
         ' Icon constructor throw during Load.
-        Dim lFilePath As String = curDir + "/SpecifyMeter.ico"
-        Dim TypeBitmapProg As New Bitmap(lFilePath.ToString)
-        btnSpecifyMeter.Image = TypeBitmapProg
+        Dim sIconPath As String = sStartupPath + "/SpecifyMeter.ico"
+        Dim bmpIcon As New Bitmap(sIconPath.ToString)
+        btnSpecifyMeter.Image = bmpIcon
 
-        lFilePath = curDir + "/SizeMeter.ico"
-        TypeBitmapProg = New Bitmap(lFilePath.ToString)
-        btnSizeMeters.Image = TypeBitmapProg
+        sIconPath = sStartupPath + "/SizeMeter.ico"
+        bmpIcon = New Bitmap(sIconPath.ToString)
+        btnSizeMeters.Image = bmpIcon
 
         Me.Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath + "\MeterSmall.ico")
-        lFilePath = curDir + "/MeterSmall.ico"
-        TypeBitmapProg = New Bitmap(lFilePath.ToString)
+        sIconPath = sStartupPath + "/MeterSmall.ico"
+        bmpIcon = New Bitmap(sIconPath.ToString)
         ' RemoveAt(10) needs at least eleven images in ImageList1. Add puts the new icon at the
         ' end, not at index 10, so every image after 10 moves down one place.
         ImageList1.Images.RemoveAt(10)
-        ImageList1.Images.Add(TypeBitmapProg)
+        ImageList1.Images.Add(bmpIcon)
 
     End Sub
 

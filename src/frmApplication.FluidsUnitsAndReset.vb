@@ -441,14 +441,14 @@ Partial Public Class frmApplication
     End Sub
 
     Private Sub mnuAddOtherLiquid_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAddOtherLiquid.Click
-        Dim fa As New frmOtherLiquid
-        fa.ShowDialog()
-        If fa.btnOK.DialogResult = DialogResult.OK Then
+        Dim fOtherLiquid As New frmOtherLiquid
+        fOtherLiquid.ShowDialog()
+        If fOtherLiquid.btnOK.DialogResult = DialogResult.OK Then
             If cboFluidType.Text = "Other Liquid" Then SetupOtherLiquid()
             cboFluidType.Text = "Other Liquid"
-            cboFluid.Text = fa.txtName.Text
+            cboFluid.Text = fOtherLiquid.txtName.Text
         End If
-        fa.Dispose()
+        fOtherLiquid.Dispose()
     End Sub
 
 #End Region
