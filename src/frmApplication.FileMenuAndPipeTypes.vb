@@ -202,16 +202,16 @@ Partial Public Class frmApplication
         ' Icons are read from the program's startup folder. A missing file makes the Bitmap or
         ' Icon constructor throw during Load.
         Dim sIconPath As String = sStartupPath + "/SpecifyMeter.ico"
-        Dim bmpIcon As New Bitmap(sIconPath.ToString)
+        Dim bmpIcon As New Bitmap(sIconPath)
         btnSpecifyMeter.Image = bmpIcon
 
         sIconPath = sStartupPath + "/SizeMeter.ico"
-        bmpIcon = New Bitmap(sIconPath.ToString)
+        bmpIcon = New Bitmap(sIconPath)
         btnSizeMeters.Image = bmpIcon
 
         Me.Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath + "\MeterSmall.ico")
         sIconPath = sStartupPath + "/MeterSmall.ico"
-        bmpIcon = New Bitmap(sIconPath.ToString)
+        bmpIcon = New Bitmap(sIconPath)
         ' RemoveAt(10) needs at least eleven images in ImageList1. Add puts the new icon at the
         ' end, not at index 10, so every image after 10 moves down one place.
         ImageList1.Images.RemoveAt(10)
