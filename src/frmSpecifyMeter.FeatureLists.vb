@@ -25,7 +25,7 @@ Partial Public Class frmSpecifyMeter
 #Region "Public Objects/Methods"
     Public Sub SetupMeterAccessories(ByVal MeterType As String)
         ' Any value other than "MODEL_M22" falls through to the insertion accessories.
-        If MeterType = "MODEL_M22" Then     'Model M22 insertion meter
+        If MeterType = "MODEL_M22" Then     'Model M22 in-line meter
 
             dsAvailableAccessories = dsMeterAccessories.Copy
 
@@ -44,7 +44,7 @@ Partial Public Class frmSpecifyMeter
     Public Sub LoadMeterAccessories(ByVal MeterType As String)
         ' "240" is accepted here as well as "MODEL_M22". Unlike SetupMeterAccessories, this
         ' neither rebinds the grid nor updates the specified meter.
-        If MeterType = "MODEL_M22" Or MeterType = InlineModel Then    'Model M22 insertion meter
+        If MeterType = "MODEL_M22" Or MeterType = InlineModel Then    'Model M22 in-line meter
             dsAvailableAccessories = dsMeterAccessories.Copy
         Else    'MODEL_M23
             dsAvailableAccessories = dsInsertionAccessories.Copy
